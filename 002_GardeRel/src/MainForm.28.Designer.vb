@@ -1,0 +1,57 @@
+Partial Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dialToOpenVScrollBar As System.Windows.Forms.VScrollBar
+    Friend WithEvents FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CallSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DialToOpenListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents datOpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents datSaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents mobilePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents infoToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DataMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadSettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadCallsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadDialToOpenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadSettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadCallsMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadDialToOpensMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mobileDigLabel2 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel3 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabelA As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel9 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel8 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel7 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel6 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel5 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel4 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabelB As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel0 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabelC As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabel1 As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabelD As System.Windows.Forms.Label
+    Friend WithEvents mobileDigLabelE As System.Windows.Forms.Label
+    Friend WithEvents mobileDisplayTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents signalStrengthGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents SigRec1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigRec4 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigRec3 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigRec2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigRec7 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigRec6 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+End Class

@@ -1,0 +1,82 @@
+Option Compare Text
+
+Imports System.Threading
+Imports System.IO
+
+Partial Public Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Public Property RM As System.Resources.ResourceManager
+    Public Property culture As System.Globalization.CultureInfo
+
+    Private Sub checkUpdates()
+        Dim LatestVer As String, CurrentVer As String
+        Dim response As DialogResult
+        ' Any failure, such as no network, a timeout or a bad reply, silently ends the check with
+        ' no message.
+        Try
+
+
+            Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://upgrade.example/LatestSoftware/GSMSK/version.txt")
+            ' Timeout is in milliseconds: 10000 means the check waits at most 10 seconds.
+            request.Timeout = 10000
+            Dim response1 As System.Net.HttpWebResponse = request.GetResponse()
+            Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response1.GetResponseStream())
+            LatestVer = sr.ReadToEnd
+            CurrentVer = Application.ProductVersion
+
+            ' Option Compare Text makes this a case-insensitive text comparison, character by
+            ' character, not a numeric one, so both version strings must share the same layout.
+            If LatestVer > CurrentVer Then
+                response = MessageBox.Show(RM.GetString("NewVersion", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                If response = Windows.Forms.DialogResult.Yes Then
+                    'call code to upgrade
+                    Dim upgradeURL As String = "https://software.example/?expand=GSMSK"
+                    Me.Cursor = Cursors.WaitCursor
+                    Process.Start(upgradeURL)
+                    Me.Cursor = Cursors.Default
+                    ' End stops the process outright once the download page has been opened.
+                    Application.Exit()
+                    End
+                End If
+            End If
+        Catch ex As Exception
+            ' skip it - unable to retrieve data
+        End Try
+    End Sub
+
+    Private Sub NewMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewMenuItem.Click
+
+        Dim dResult As DialogResult
+        Dim bResult As Boolean
+        Dim oldFilename As String
+
+        bResult = False
+        ' Kept so that a failed creation can restore the previous file name.
+        oldFilename = fVXDatFiles.DataFileName
+        dResult = datSaveFileDialog.ShowDialog()
+        If dResult = Windows.Forms.DialogResult.OK Then
+            fVXDatFiles.DataFileName = datSaveFileDialog.FileName
+            PopulateListWithDefaults()
+            bResult = fVXDatFiles.CreateFile()
+            If bResult = True Then
+                fVXSerial.InfoStatus = fVXDatFiles.DataFileName & " " & RM.GetString("CreatedSuccessfully", culture)
+            Else
+                fVXSerial.InfoStatus = RM.GetString("UnableToCreate", culture)
+                fVXDatFiles.DataFileName = oldFilename
+            End If
+        End If
+        ' This also runs when the dialog is cancelled, so the title always matches the current
+        ' file name.
+        If Trim$(fVXDatFiles.DataFileName) = "" Then
+            Me.Text = RM.GetString("FenmenexGSMIntercom", culture)
+        Else
+            Me.Text = RM.GetString("FenmenexGSMIntercom", culture) & "  (" & fVXDatFiles.DataFileName & ")"
+        End If
+        updateView()
+        fVXDatFiles.FlagSaveRequired = False
+
+
+    End Sub
+
+End Class

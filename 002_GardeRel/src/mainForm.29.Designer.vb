@@ -1,0 +1,55 @@
+Partial Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SigRec5 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents SigButton As System.Windows.Forms.Button
+    Friend WithEvents InfoGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SignalLabel As System.Windows.Forms.Label
+    Friend WithEvents BalanceLabel As System.Windows.Forms.Label
+    Friend WithEvents BalanceButton As System.Windows.Forms.Button
+    Friend WithEvents commGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents offlinePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents onlinePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents commStatusLabel As System.Windows.Forms.Label
+    Friend WithEvents commDetectButton As System.Windows.Forms.Button
+    Friend WithEvents commRefreshButton As System.Windows.Forms.Button
+    Friend WithEvents portsComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents serialTimer As System.Windows.Forms.Timer
+    Friend WithEvents firmwareButton As System.Windows.Forms.Button
+    Friend WithEvents FirmwareLabel As System.Windows.Forms.Label
+    Friend WithEvents updateTimer As System.Windows.Forms.Timer
+    Friend WithEvents backgroundTimer As System.Windows.Forms.Timer
+    Friend WithEvents LaNameNote As System.Windows.Forms.Label
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GBServer As System.Windows.Forms.GroupBox
+    Friend WithEvents LBDTO0 As System.Windows.Forms.Label
+    Friend WithEvents OpenIDCheck9 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck8 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck7 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck6 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck5 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck4 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck3 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck2 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck1 As System.Windows.Forms.CheckBox
+    Friend WithEvents OpenIDCheck0 As System.Windows.Forms.CheckBox
+    Friend WithEvents SpeechBoardModeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SpeechBoardVolumeNumericUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SpeechBoardModeLabel As System.Windows.Forms.Label
+    Friend WithEvents SpeechBoardVolumeLabel As System.Windows.Forms.Label
+    Friend WithEvents UploadCallInRangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FromToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripComboBoxFromRange As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripComboBoxTooRange As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents SortMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ByApartmentNoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ByNameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents LBTimeBand0 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TBNumericUpDown9 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TBNumericUpDown8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TBNumericUpDown7 As System.Windows.Forms.NumericUpDown
+End Class

@@ -1,0 +1,55 @@
+Partial Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBProxCodeU1 As System.Windows.Forms.TextBox
+    Friend WithEvents TBProxCodeU0 As System.Windows.Forms.TextBox
+    Friend WithEvents BUFobRead6 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead5 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead4 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead3 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead2 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead1 As System.Windows.Forms.Button
+    Friend WithEvents BUFobRead0 As System.Windows.Forms.Button
+    Friend WithEvents BuFind As System.Windows.Forms.Button
+    Friend WithEvents LaProxFound As System.Windows.Forms.Label
+    Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportOldDatFileToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportCallsFromExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportDTOFromExcelToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportCallsToExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportDTOToExcelToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportProxFromExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportProxToExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tradeCodeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents tradeCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents adminCodeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents adminCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents ServiceDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TBServiceText As System.Windows.Forms.TextBox
+    Friend WithEvents LaServiceMessage As System.Windows.Forms.Label
+    Friend WithEvents LaNextService As System.Windows.Forms.Label
+    Friend WithEvents TBServiceNumber As System.Windows.Forms.TextBox
+    Friend WithEvents LaServiceNumber As System.Windows.Forms.Label
+    Friend WithEvents CBSpkDoor As System.Windows.Forms.CheckBox
+    Friend WithEvents CBSpkGate As System.Windows.Forms.CheckBox
+    Friend WithEvents LaBaud As System.Windows.Forms.Label
+    Friend WithEvents NetherlandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FrenchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CBDSHARP As System.Windows.Forms.CheckBox
+    Friend WithEvents dialToOpen2TabPage As System.Windows.Forms.TabPage
+    Friend WithEvents dialToOpen3TabPage As System.Windows.Forms.TabPage
+    Friend WithEvents aux3ModeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents aux3ModeLabel As System.Windows.Forms.Label
+    Friend WithEvents aux2ModeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents aux2ModeLabel As System.Windows.Forms.Label
+    Friend WithEvents aux3MessageTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents aux3MessageLabel As System.Windows.Forms.Label
+    Friend WithEvents aux1MessageTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents aux1MessageLabel As System.Windows.Forms.Label
+    Friend WithEvents LaNameNote2 As System.Windows.Forms.Label
+    Friend WithEvents openID2Label As System.Windows.Forms.Label
+    Friend WithEvents openID2TextBox0 As System.Windows.Forms.TextBox
+    Friend WithEvents openName2Label As System.Windows.Forms.Label
+End Class

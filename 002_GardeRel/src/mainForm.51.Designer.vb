@@ -1,0 +1,56 @@
+Partial Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LaTempDTOHrs As System.Windows.Forms.Label
+    Friend WithEvents NUDTempDTOHr4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NUDTempDTOHr3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NUDTempDTOHr2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NUDTempDTOHr1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NUDTempDTOHr0 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LaTempDTOTele As System.Windows.Forms.Label
+    Friend WithEvents TBTempDTONo4 As System.Windows.Forms.TextBox
+    Friend WithEvents TBTempDTONo3 As System.Windows.Forms.TextBox
+    Friend WithEvents TBTempDTONo2 As System.Windows.Forms.TextBox
+    Friend WithEvents TBTempDTONo1 As System.Windows.Forms.TextBox
+    Friend WithEvents TBTempDTONo0 As System.Windows.Forms.TextBox
+    Friend WithEvents LaTempDTO As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents LaFindDTOInfo As System.Windows.Forms.Label
+    Friend WithEvents BuFindDTO As System.Windows.Forms.Button
+    Friend WithEvents LaFindDTOTele As System.Windows.Forms.Label
+    Friend WithEvents TBFindDTO As System.Windows.Forms.TextBox
+    Friend WithEvents LaFindDTO As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents LaFindDTO2Info As System.Windows.Forms.Label
+    Friend WithEvents BuFindDTO2 As System.Windows.Forms.Button
+    Friend WithEvents LaFindDTO2Tele As System.Windows.Forms.Label
+    Friend WithEvents TBFindDTO2 As System.Windows.Forms.TextBox
+    Friend WithEvents LaFindDTO2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents LaFindDTO3Info As System.Windows.Forms.Label
+    Friend WithEvents BuFindDTO3 As System.Windows.Forms.Button
+    Friend WithEvents LaFindDTO3Tele As System.Windows.Forms.Label
+    Friend WithEvents TBFindDTO3 As System.Windows.Forms.TextBox
+    Friend WithEvents LaFindDTO3 As System.Windows.Forms.Label
+    Friend WithEvents PBFenmenex As System.Windows.Forms.PictureBox
+    Friend WithEvents LaLANIP As System.Windows.Forms.Label
+    Friend WithEvents LaPublicIP As System.Windows.Forms.Label
+    Friend WithEvents LaPubIp As System.Windows.Forms.Label
+    Friend WithEvents LaPort As System.Windows.Forms.Label
+    Friend WithEvents TBPort As System.Windows.Forms.TextBox
+    Friend WithEvents BuDisconnect As System.Windows.Forms.Button
+    Friend WithEvents BUConnectAsServer As System.Windows.Forms.Button
+    Friend WithEvents LaServer As System.Windows.Forms.Label
+    Friend WithEvents TimerServer As System.Windows.Forms.Timer
+    Friend WithEvents ShapeContainer4 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents SHServerRec As Microsoft.VisualBasic.PowerPacks.OvalShape
+    Friend WithEvents LaLocalIP As System.Windows.Forms.Label
+    Friend WithEvents LaPrimNICRefresh As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt0 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt9 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt8 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt7 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt6 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt5 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateApt4 As System.Windows.Forms.Button
+End Class

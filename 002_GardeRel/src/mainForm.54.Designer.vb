@@ -1,0 +1,49 @@
+Partial Class mainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BuUpdateDTO32 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateDTO31 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateDTO30 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempDTO4 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempDTO3 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempDTO2 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempDTO1 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempDTO0 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempCode4 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempCode3 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempCode2 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempCode1 As System.Windows.Forms.Button
+    Friend WithEvents BuUpdateTempCode0 As System.Windows.Forms.Button
+    Friend WithEvents BuSPN As System.Windows.Forms.Button
+    Friend WithEvents ItalianoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CBButNo9 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo8 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo7 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo6 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo1 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBButNo0 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBFA_But9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But5 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBFA_But0 As System.Windows.Forms.CheckBox
+    Friend WithEvents LaFAButton As System.Windows.Forms.Label
+    Friend WithEvents CBFWDSMS As System.Windows.Forms.CheckBox
+    Friend WithEvents CBLockSpeechVol As System.Windows.Forms.CheckBox
+    Friend WithEvents RBEditByCardNo As System.Windows.Forms.RadioButton
+    Friend WithEvents RBEditBySiteUserCode As System.Windows.Forms.RadioButton
+    Friend WithEvents LaCardNo0 As System.Windows.Forms.TextBox
+    Friend WithEvents LaCardNo9 As System.Windows.Forms.TextBox
+    Friend WithEvents LaCardNo8 As System.Windows.Forms.TextBox
+    Friend WithEvents LaCardNo7 As System.Windows.Forms.TextBox
+    Friend WithEvents LaCardNo6 As System.Windows.Forms.TextBox
+End Class
