@@ -555,7 +555,7 @@ Partial Public Class DataRdWr
             ' Lines past 1549 are skipped and the counter stops, so a batch near the end writes
             ' fewer than 16 lines.
             If tempInteger <= 1549 Then
-                templine = fVXDatfiles.Item(tempInteger)
+                templine = fVXDatfiles.GetListLine(tempInteger)
                 ' A Mid assignment replaces characters but never lengthens the string, so the line
                 ' must reach 56 characters before columns 53 to 56 are set.
                 If templine.Length < 56 Then
@@ -629,7 +629,7 @@ Partial Public Class DataRdWr
         Dim templine As String
         For n = 0 To 15 Step 1
             If tempInteger <= 2549 Then
-                templine = fVXDatfiles.Item(tempInteger)
+                templine = fVXDatfiles.GetListLine(tempInteger)
                 If templine.Length < 56 Then
                     templine += Space(56 - templine.Length)
                 End If

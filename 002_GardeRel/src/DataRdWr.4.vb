@@ -18,7 +18,7 @@ Partial Public Class DataRdWr
             If LineToWrite.Length < 3 Then
                 LineToWrite = Space(3 - LineToWrite.Length) & LineToWrite
             End If
-            Dim line As String = fVXDatfiles.line(DatIndx)
+            Dim line As String = fVXDatfiles.GetListLine(DatIndx)
             Mid(line, 37, 3) = LineToWrite
             fVXDatfiles.UpdateListLine(line, DatIndx)
             DatIndx += 1
@@ -155,7 +155,7 @@ Partial Public Class DataRdWr
                 Proceed = True
             End If
             If Proceed Then
-                Dim sLine As String = fVXDatfiles.line(DatIndx)
+                Dim sLine As String = fVXDatfiles.GetListLine(DatIndx)
                 ' Pads the line to 57 characters so the writes at columns 55 to 57 land, because
                 ' the Mid statement never lengthens a string.
                 If sLine.Length < 57 Then
@@ -354,7 +354,7 @@ Partial Public Class DataRdWr
             If LineToWrite.Length < 3 Then
                 LineToWrite = Space(3 - LineToWrite.Length) & LineToWrite
             End If
-            Dim line As String = fVXDatfiles.line(DatIndx)
+            Dim line As String = fVXDatfiles.GetListLine(DatIndx)
             Mid(line, 13, 3) = LineToWrite
             fVXDatfiles.UpdateListLine(line, DatIndx)
             DatIndx += 1

@@ -294,7 +294,7 @@ Partial Public Class DataRdWr
             Case 1509, 2245, 3516, 4015
 
                 'write encrypted phone number
-                memLocationlist = fVXSerial.EncryptTeleNo(Trim(fVXDatfiles.Item(11)))
+                memLocationlist = fVXSerial.EncryptTeleNo(Trim(fVXDatfiles.GetListLine(11)))
 
                 ' The encrypted number fills from byte 3 and the rest up to byte 18 is zeroed.
                 ' EncryptTeleNo must return at most 16 bytes, or the index runs past byte 18.
@@ -490,7 +490,7 @@ Partial Public Class DataRdWr
 
                     ' Only a first character of "1" enables this. Anything else, including an
                     ' empty item, sends 0.
-                    If Mid(fVXDatfiles.Item(49), 1, 1) = "1" Then
+                    If Mid(fVXDatfiles.GetListLine(49), 1, 1) = "1" Then
                         RxData(13) = 1
                     Else
                         RxData(13) = 0
@@ -503,7 +503,7 @@ Partial Public Class DataRdWr
                 If fVXSerial.DeviceType = "VXR" Then
 
                     Try
-                        val = Mid(fVXDatfiles.Item(5300), 1, 4)
+                        val = Mid(fVXDatfiles.GetListLine(5300), 1, 4)
 
                         ' Reads the four flag characters as bits 1, 2, 4 and 8, added to &H50. For
                         ' example, "1010" gives &H50 + 1 + 4 = &H55. "0000" and any other text
@@ -566,7 +566,7 @@ Partial Public Class DataRdWr
                 Else
 
                     Try
-                        val = Mid(fVXDatfiles.Item(5300), 1, 3)
+                        val = Mid(fVXDatfiles.GetListLine(5300), 1, 3)
 
                         ' Same rule as the VXR branch with three flags, so "011" gives &H50 + 2 +
                         ' 4 = &H56.
@@ -606,7 +606,7 @@ Partial Public Class DataRdWr
 
                 Try
 
-                    If Mid(fVXDatfiles.Item(5301), 1, 1) = "1" Then
+                    If Mid(fVXDatfiles.GetListLine(5301), 1, 1) = "1" Then
                         RxData(15) = 1
                     Else
                         RxData(15) = 0
@@ -621,8 +621,8 @@ Partial Public Class DataRdWr
                     ' Preset so that non-numeric text or a value outside -48 to 48 is sent as 0.
                     RxData(16) = 0
 
-                    If IsNumeric(Trim(Mid(fVXDatfiles.Item(5302), 1, 3))) Then
-                        p = Trim(Mid(fVXDatfiles.Item(5302), 1, 3))
+                    If IsNumeric(Trim(Mid(fVXDatfiles.GetListLine(5302), 1, 3))) Then
+                        p = Trim(Mid(fVXDatfiles.GetListLine(5302), 1, 3))
                         If p >= -48 And p <= 48 Then
                             If p < 0 Then
                                 ' Negative offsets use sign and magnitude, not two's complement:
@@ -645,7 +645,7 @@ Partial Public Class DataRdWr
 
                 Try
 
-                    If Mid(fVXDatfiles.Item(5303), 1, 1) = "1" Then
+                    If Mid(fVXDatfiles.GetListLine(5303), 1, 1) = "1" Then
                         RxData(17) = 1
                     Else
                         RxData(17) = 0

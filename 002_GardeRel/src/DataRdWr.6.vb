@@ -262,7 +262,7 @@ Partial Public Class DataRdWr
         ' two-digit fields at positions 1, 4 and 7, then a zero. A blank or non-numeric field is
         ' sent as 0. The increment only changes the local copy of datFileLocation.
         For x = 0 To 3
-            localString = fVXDatfiles.Holiday(datFileLocation)
+            localString = fVXDatfiles.GetListLine(datFileLocation)
 
             If Trim(Mid(localString, 1, 2)) = "" Or Not IsNumeric(Mid(localString, 1, 2)) Then
                 arrayToSend(x * 4 + 3) = 0

@@ -21,7 +21,7 @@ Partial Public Class DataRdWr
         ' &HFF; the second record starts at byte 11. Record strings need at least 18 characters or
         ' Substring throws.
         For i As Integer = 0 To 1
-            tempString = fVXDatfiles.Item(datFileLocation)
+            tempString = fVXDatfiles.GetListLine(datFileLocation)
 
             If Trim(tempString.Substring(4, 8)) = "" Then
                 For j As Integer = 3 To 6
@@ -77,7 +77,7 @@ Partial Public Class DataRdWr
         tstBuff(2) = tempBytes.Item(1)
 
         For i As Integer = 0 To 15
-            tempString = fVXDatfiles.Item(datFileLocation)
+            tempString = fVXDatfiles.GetListLine(datFileLocation)
 
             ' One byte per record over 16 records: &HC0 for an empty code slot, &HFF for a used
             ' one.
@@ -111,7 +111,7 @@ Partial Public Class DataRdWr
         tstBuff(2) = tempBytes.Item(1)
 
         For i As Integer = 0 To 15
-            tempString = fVXDatfiles.Item(datFileLocation)
+            tempString = fVXDatfiles.GetListLine(datFileLocation)
 
             ' Blank or non-numeric hours default to 1. The value must be 0–255, or the Byte
             ' conversion throws OverflowException.

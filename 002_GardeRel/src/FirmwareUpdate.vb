@@ -110,7 +110,7 @@ Public Class FirmwareUpdate
         TBHexData.Text = ""
 
         For j = 0 To MaxItems - 1
-            StrBuffer = fVXHexDat.Item(j)
+            StrBuffer = fVXHexDat.GetListLine(j)
 
             dataLength = System.Convert.ToInt32(Mid(StrBuffer, 2, 2), 16)
             BLocation = System.Convert.ToInt32(Mid(StrBuffer, 4, 4), 16)

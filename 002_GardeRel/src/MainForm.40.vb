@@ -208,7 +208,7 @@ Partial Public Class mainForm
                 ToolStripProgressBar1.Value = i
                 If CaseOfFile Then
                     Try
-                        dataTeleDigit = fVXDatFiles.Item(i + head)
+                        dataTeleDigit = fVXDatFiles.GetListLine(i + head)
                         Dim str As String
                         ' Record layout: 1-4 memory, 5-36 phone, 37-68 divert 1, 69-74 apartment
                         ' number, 75-90 apartment name, 91-96 access code, 97 dial-to-open, 98
@@ -224,7 +224,7 @@ Partial Public Class mainForm
                     End Try
                 Else
                     Try
-                        dataTeleDigit = fVXDatFiles.Item(i + head)
+                        dataTeleDigit = fVXDatFiles.GetListLine(i + head)
                         ' Row i + 2 is used because row 1 holds the headers.
                         xlSheet.Cells(i + 2, 1) = Trim(Mid(dataTeleDigit, 1, 4))
                         xlSheet.Cells(i + 2, 2) = Trim(Mid(dataTeleDigit, 5, 32))
@@ -455,7 +455,7 @@ Partial Public Class mainForm
                 ToolStripProgressBar1.Value = i
                 If CaseOfFile Then
                     Try
-                        dataTeleDigit = fVXDatFiles.Item(i + head)
+                        dataTeleDigit = fVXDatFiles.GetListLine(i + head)
                         Dim str As String
                         ' Record layout: 1-4 location, 5-36 phone, 37-52 name, 53 access. Records
                         ' shorter than 53 characters give empty trailing fields.
@@ -467,7 +467,7 @@ Partial Public Class mainForm
                     End Try
                 Else
                     Try
-                        dataTeleDigit = fVXDatFiles.Item(i + head)
+                        dataTeleDigit = fVXDatFiles.GetListLine(i + head)
                         ' Row 1 holds the headers, so data starts at row 2.
                         xlSheet.Cells(i + 2, 1) = Trim(Mid(dataTeleDigit, 1, 4))
                         xlSheet.Cells(i + 2, 2) = Trim(Mid(dataTeleDigit, 5, 32))

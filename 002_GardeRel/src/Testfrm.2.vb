@@ -39,8 +39,8 @@ Partial Public Class Testfrm
     ''' CodelockTest holds 14 (0 to 13). These bounds must stay in step with the reset loops in the
     ''' constructor, or those loops go out of range.
     ''' </summary>
-    Dim TestResults(10) As Boolean
-    Dim CodelockTest(13) As Boolean
+    Public TestResults(10) As Boolean
+    Public CodelockTest(13) As Boolean
 
     ''' <summary>
     ''' Each test window gets its own serial helper, so its state is not shared with other forms.

@@ -2532,4 +2532,7 @@ Partial Public Class mainForm
 
     End Sub
 
+    Private Function Comparer(x As Date, y As Date) As Integer
+        Return Date.Compare(x, y)
+    End Function
 End Class

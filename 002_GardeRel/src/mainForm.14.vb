@@ -27,7 +27,7 @@ Partial Public Class mainForm
 
             For i1 = 0 To 499
 
-                st = fVXDatFiles.Item(50 + i1)
+                st = fVXDatFiles.GetListLine(50 + i1)
                 ' The first section uses a 3-character number field: slot 7 becomes "7" and two
                 ' spaces, then the line from character 4 on. A line shorter than 4 characters
                 ' keeps only the padded number. Space throws on a negative count, so a slot over
@@ -39,7 +39,7 @@ Partial Public Class mainForm
 
             For i2 = 0 To 1999
 
-                st = fVXDatFiles.Item(1550 + i2)
+                st = fVXDatFiles.GetListLine(1550 + i2)
                 ' Later sections use a 4-character field, which fits slots up to 9999: slot 12
                 ' becomes "12" and two spaces, then the line from character 5 on.
                 st = i2.ToString & Space(4 - i2.ToString.Length) & Mid(st, 5, st.Length)
@@ -52,7 +52,7 @@ Partial Public Class mainForm
 
             For i1 = 0 To 749
 
-                st = fVXDatFiles.Item(50 + i1)
+                st = fVXDatFiles.GetListLine(50 + i1)
                 st = i1.ToString & Space(3 - i1.ToString.Length) & Mid(st, 4, st.Length)
                 fVXDatFiles.UpdateListLine(st, 50 + i1)
 
@@ -60,7 +60,7 @@ Partial Public Class mainForm
 
             For i2 = 0 To 1999
 
-                st = fVXDatFiles.Item(1550 + i2)
+                st = fVXDatFiles.GetListLine(1550 + i2)
                 st = i2.ToString & Space(4 - i2.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 1550 + i2)
 
@@ -68,7 +68,7 @@ Partial Public Class mainForm
 
             For i3 = 0 To 31
 
-                st = fVXDatFiles.Item(4800 + i3)
+                st = fVXDatFiles.GetListLine(4800 + i3)
                 st = i3.ToString & Space(4 - i3.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4800 + i3)
 
@@ -76,7 +76,7 @@ Partial Public Class mainForm
 
             For i4 = 0 To 199
 
-                st = fVXDatFiles.Item(1050 + i4)
+                st = fVXDatFiles.GetListLine(1050 + i4)
                 st = i4.ToString & Space(4 - i4.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 1050 + i4)
 
@@ -89,7 +89,7 @@ Partial Public Class mainForm
             ' 999 fills all 3 characters.
             For i1 = 0 To 999
 
-                st = fVXDatFiles.Item(50 + i1)
+                st = fVXDatFiles.GetListLine(50 + i1)
                 st = i1.ToString & Space(3 - i1.ToString.Length) & Mid(st, 4, st.Length)
                 fVXDatFiles.UpdateListLine(st, 50 + i1)
 
@@ -97,7 +97,7 @@ Partial Public Class mainForm
 
             For i2 = 0 To 1999
 
-                st = fVXDatFiles.Item(1550 + i2)
+                st = fVXDatFiles.GetListLine(1550 + i2)
                 st = i2.ToString & Space(4 - i2.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 1550 + i2)
 
@@ -105,7 +105,7 @@ Partial Public Class mainForm
 
             For i3 = 0 To 31
 
-                st = fVXDatFiles.Item(4800 + i3)
+                st = fVXDatFiles.GetListLine(4800 + i3)
                 st = i3.ToString & Space(4 - i3.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4800 + i3)
 
@@ -113,7 +113,7 @@ Partial Public Class mainForm
 
             For i4 = 0 To 199
 
-                st = fVXDatFiles.Item(1050 + i4)
+                st = fVXDatFiles.GetListLine(1050 + i4)
                 st = i4.ToString & Space(4 - i4.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 1050 + i4)
 
@@ -125,7 +125,7 @@ Partial Public Class mainForm
             ' "500".
             For i1 = 1 To 500
 
-                st = fVXDatFiles.Item(49 + i1)
+                st = fVXDatFiles.GetListLine(49 + i1)
                 st = i1.ToString & Space(3 - i1.ToString.Length) & Mid(st, 4, st.Length)
                 fVXDatFiles.UpdateListLine(st, 49 + i1)
 
@@ -133,7 +133,7 @@ Partial Public Class mainForm
 
             For i2 = 0 To 999
 
-                st = fVXDatFiles.Item(550 + i2)
+                st = fVXDatFiles.GetListLine(550 + i2)
                 st = i2.ToString & Space(4 - i2.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 550 + i2)
 
@@ -141,7 +141,7 @@ Partial Public Class mainForm
 
             For i3 = 0 To 31
 
-                st = fVXDatFiles.Item(4800 + i3)
+                st = fVXDatFiles.GetListLine(4800 + i3)
                 st = i3.ToString & Space(4 - i3.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4800 + i3)
 
@@ -153,7 +153,7 @@ Partial Public Class mainForm
 
                 For i4 = 0 To 1999
 
-                    st = fVXDatFiles.Item(1550 + i4)
+                    st = fVXDatFiles.GetListLine(1550 + i4)
                     st = i4.ToString & Space(4 - i4.ToString.Length) & Mid(st, 5, st.Length)
                     fVXDatFiles.UpdateListLine(st, 1550 + i4)
 
@@ -163,7 +163,7 @@ Partial Public Class mainForm
 
                 For i4 = 0 To 999
 
-                    st = fVXDatFiles.Item(1550 + i4)
+                    st = fVXDatFiles.GetListLine(1550 + i4)
                     st = i4.ToString & Space(4 - i4.ToString.Length) & Mid(st, 5, st.Length)
                     fVXDatFiles.UpdateListLine(st, 1550 + i4)
 
@@ -173,7 +173,7 @@ Partial Public Class mainForm
 
             For i5 = 0 To 399
 
-                st = fVXDatFiles.Item(4000 + i5)
+                st = fVXDatFiles.GetListLine(4000 + i5)
                 st = i5.ToString & Space(4 - i5.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4000 + i5)
 
@@ -181,7 +181,7 @@ Partial Public Class mainForm
 
             For i6 = 0 To 31
 
-                st = fVXDatFiles.Item(4900 + i6)
+                st = fVXDatFiles.GetListLine(4900 + i6)
                 st = i6.ToString & Space(4 - i6.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4900 + i6)
 
@@ -191,7 +191,7 @@ Partial Public Class mainForm
 
             For i1 = 1 To 500
 
-                st = fVXDatFiles.Item(49 + i1)
+                st = fVXDatFiles.GetListLine(49 + i1)
                 st = i1.ToString & Space(3 - i1.ToString.Length) & Mid(st, 4, st.Length)
                 fVXDatFiles.UpdateListLine(st, 49 + i1)
 
@@ -199,7 +199,7 @@ Partial Public Class mainForm
 
             For i2 = 0 To 999
 
-                st = fVXDatFiles.Item(550 + i2)
+                st = fVXDatFiles.GetListLine(550 + i2)
                 st = i2.ToString & Space(4 - i2.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 550 + i2)
 
@@ -207,7 +207,7 @@ Partial Public Class mainForm
 
             For i3 = 0 To 999
 
-                st = fVXDatFiles.Item(1550 + i3)
+                st = fVXDatFiles.GetListLine(1550 + i3)
                 st = i3.ToString & Space(4 - i3.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 1550 + i3)
 
@@ -215,7 +215,7 @@ Partial Public Class mainForm
 
             For i4 = 0 To 999
 
-                st = fVXDatFiles.Item(2550 + i4)
+                st = fVXDatFiles.GetListLine(2550 + i4)
                 st = i4.ToString & Space(4 - i4.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 2550 + i4)
 
@@ -223,7 +223,7 @@ Partial Public Class mainForm
 
             For i5 = 0 To 31
 
-                st = fVXDatFiles.Item(4800 + i5)
+                st = fVXDatFiles.GetListLine(4800 + i5)
                 st = i5.ToString & Space(4 - i5.ToString.Length) & Mid(st, 5, st.Length)
                 fVXDatFiles.UpdateListLine(st, 4800 + i5)
 

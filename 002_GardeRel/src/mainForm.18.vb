@@ -6,8 +6,6 @@ Imports System.IO
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Public Property RM As System.Resources.ResourceManager
-    Public Property culture As System.Globalization.CultureInfo
 
     Private Sub checkUpdates()
         Dim LatestVer As String, CurrentVer As String

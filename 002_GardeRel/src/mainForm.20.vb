@@ -17,22 +17,20 @@ Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
 #Region "Variable Declarations"
-    Public Property RM As ResourceManager
-    Public Property culture As CultureInfo
 
 #End Region
 
 #Region "Event Handlers"
 
-    Private TeleNoTextBox() As TextBox
-    Private DivertNoTextBox() As TextBox
-    Private Divert2NoTextBox() As TextBox
-    Private Divert3NoTextBox() As TextBox
-    Private AptNoTextBox() As TextBox
-    Private AccessCodeTextBox() As TextBox
-    Private OpenTeleNoTextBox() As TextBox
-    Private OpenTeleNo2TextBox() As TextBox
-    Private OpenTeleNo3TextBox() As TextBox
+    Private TeleNoTextBox(9) As TextBox
+    Private DivertNoTextBox(9) As TextBox
+    Private Divert2NoTextBox(9) As TextBox
+    Private Divert3NoTextBox(9) As TextBox
+    Private AptNoTextBox(9) As TextBox
+    Private AccessCodeTextBox(9) As TextBox
+    Private OpenTeleNoTextBox(9) As TextBox
+    Private OpenTeleNo2TextBox(9) As TextBox
+    Private OpenTeleNo3TextBox(9) As TextBox
 
     Private Sub callSetupVScrollBar_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles callSetupVScrollBar.Scroll
         ' Only the end of a scroll reloads, so dragging the thumb does not reload at every

@@ -6,7 +6,7 @@ Imports System.Threading
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Dim UpdateAptLine() As Button
+    Dim UpdateAptLine(9) As Button
     Dim buttonsDisabled As Boolean
 
     Private Sub UploadWhat(ByVal Settings As Boolean, ByVal CallSettings As Boolean, ByVal DialToOpen As Boolean, ByVal tempDialToOpen As Boolean, ByVal ProxKeys As Boolean, ByVal DialToOpen2 As Boolean, ByVal DialToOpen3 As Boolean, ByVal PinCodes As Boolean, ByVal RangeFrom As Integer, ByVal RangeTo As Integer)

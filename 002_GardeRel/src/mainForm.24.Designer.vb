@@ -2,7 +2,7 @@ Partial Class mainForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents mainVXMenuStrip As System.Windows.Forms.MenuStrip
-    Friend WithEvents VXSerialPort As System.IO.Ports.SerialPort
+    Friend WithEvents VXSerialPort As MonoSerialPort
     Friend WithEvents TabPage1 As System.Windows.Forms.TabControl
     Friend WithEvents mainTabPage As System.Windows.Forms.TabPage
     Friend WithEvents settingsTabPage As System.Windows.Forms.TabPage

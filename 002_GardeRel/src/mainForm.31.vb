@@ -15,8 +15,6 @@ Partial Public Class mainForm
     Dim PhoneDisabled As Boolean
     Public pendingRequests As List(Of String)
 
-    Public Property RM As System.Resources.ResourceManager
-    Public Property culture As System.Globalization.CultureInfo
 
 #End Region 'Global variables
 

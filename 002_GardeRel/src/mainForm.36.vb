@@ -9,17 +9,17 @@ Imports Newtonsoft.Json
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Dim ProxCodeU() As TextBox
-    Dim ProxCodeL() As TextBox
-    Dim ProxCardNo() As TextBox
-    Dim ProxFobRead() As Button
+    Dim ProxCodeU(10) As TextBox
+    Dim ProxCodeL(10) As TextBox
+    Dim ProxCardNo(9) As TextBox
+    Dim ProxFobRead(10) As Button
 
     Dim HidDeviceList() As HidDevice
     Dim HidPIC18 As HidDevice
     Dim PIC18Detected As Boolean
 
     Dim InData() As Byte
-    Dim OutData() As Byte
+    Dim OutData(64) As Byte
     Dim cardType As Byte
     Dim UIDlen As Byte
     Dim SAK As Byte
@@ -27,11 +27,10 @@ Partial Public Class mainForm
     Dim NUID_Hi As Byte
     Dim NUID_Hr As Byte
     Dim NUID_Hs As Byte
-    Dim UID() As Byte
-    Dim CL1() As Byte
-    Dim CL2() As Byte
-    Dim CL3() As Byte
-    Dim NumericPID As Integer
+    Dim UID(9) As Byte
+    Dim CL1(5) As Byte
+    Dim CL2(5) As Byte
+    Dim CL3(5) As Byte
 
     Dim ProxBatch_CancelJobs As Boolean
     Dim LastProxReadUser As String

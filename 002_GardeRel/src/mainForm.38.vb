@@ -18,9 +18,9 @@ Partial Public Class mainForm
     Dim PBMouseLastX_V As Integer
     Dim PBMouseLastY_V As Integer
     '============================Events screen=================================
-    Dim EventDateFrom As Date
-    Dim EventDateTo As Date
-    Dim TempCheckedEvents() As Boolean
+    Dim EventDateFrom As Date = Now
+    Dim EventDateTo As Date = Now
+    Dim TempCheckedEvents(32) As Boolean
     Dim EventList As List(Of String())
 
 

@@ -184,7 +184,7 @@ Partial Public Class mainForm
                     Try
                         ' Records are read at index i + 4000, so the 400 codes come from 4000 to
                         ' 4399.
-                        codeStr = Me.fVXDatFiles.GetDataForDatFile(i + 4000)
+                        codeStr = Me.fVXDatFiles.GetListLine(i + 4000)
                         ' Each record is fixed width: characters 1-4 location, 5-12 code, 13-28
                         ' name, 29 access level, 30-32 relays RLY1 to RLY3. Trim drops the
                         ' padding.
@@ -201,7 +201,7 @@ Partial Public Class mainForm
 
                 Else
                     Try
-                        codeStr = Me.fVXDatFiles.GetDataForDatFile(i + 4000)
+                        codeStr = Me.fVXDatFiles.GetListLine(i + 4000)
                         ' Row 1 holds the headings, so code i goes to row i + 2, and the last code
                         ' lands on row 401.
                         xlWorksheet.Cells(i + 2, 1) = Trim(Mid(codeStr, 1, 4))

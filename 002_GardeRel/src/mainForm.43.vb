@@ -98,7 +98,7 @@ Partial Public Class mainForm
             ToolStripProgressBar1.Value = 0
 
             For i = 1 To ValueCount
-                dataString = cvsFile.LineText(i)
+                dataString = cvsFile.GetListLine(i)
                 ' A blank line still adds one empty item to every list. This keeps all lists
                 ' aligned by position, so the write loop finds an entry for every index.
                 If dataString.Trim = "" Then
@@ -607,7 +607,7 @@ Partial Public Class mainForm
         End If
 
         For j = 0 To ValueCount
-            Str2 = fVXDatFiles.LineText(j + listDataStart)
+            Str2 = fVXDatFiles.GetListLine(j + listDataStart)
 
             ' Only the first four characters of the existing data line are kept, and everything
             ' after them is rebuilt from the imported lists. That includes the lock-code and

@@ -5,8 +5,6 @@ Imports Microsoft.Office.Interop
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Public Property RM As System.Resources.ResourceManager
-    Public Property culture As System.Globalization.CultureInfo
 
     ''' <summary>
     ''' Asks for confirmation and a file, then reads one row per slot from a CSV file or from the

@@ -80,7 +80,7 @@ Partial Public Class mainForm
             ToolStripProgressBar1.Value = 0
 
             For fids = 1 To 1000
-                StrPos3 = OurCSVFile.DataFile(fids)
+                StrPos3 = OurCSVFile.GetListLine(fids)
                 ' A blank line still adds three empty fields, so list positions keep matching
                 ' entry numbers and the configuration line gets blank fields.
                 If StrPos3.Trim = "" Then
@@ -352,7 +352,7 @@ Partial Public Class mainForm
             ToolStripProgressBar1.Value = 0
 
             For fids = 1 To 200
-                StrPos3 = OurCSVFile.DataFile(fids)
+                StrPos3 = OurCSVFile.GetListLine(fids)
                 If StrPos3.Trim = "" Then
                     ExcelTeleName.Add("")
                     ExcelTeleNumber.Add("")

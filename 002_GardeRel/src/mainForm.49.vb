@@ -160,7 +160,7 @@ Partial Public Class mainForm
                 ' A record that is missing or malformed is skipped by the empty Catch, so the loop
                 ' always runs over all 400 slots.
                 Try
-                    SN = fVXDatFiles.ElementsInList(i + lima)
+                    SN = fVXDatFiles.GetListLine(i + lima)
                     loci = Mid(SN, 1, 4)
                     tmpstr = Trim(Mid(SN, 5, 8))
                     tmpstr = Trim(Mid(SN, 13, 16))
@@ -197,7 +197,7 @@ Partial Public Class mainForm
 
                 For i = 0 To lim
                     Try
-                        SN = fVXDatFiles.ElementsInList(i + lima)
+                        SN = fVXDatFiles.GetListLine(i + lima)
                         loci = Mid(SN, 1, 4)
                         tmpstr = Trim(Mid(SN, 5, 8))
                         tmpstr = Trim(Mid(SN, 13, 16))
@@ -246,7 +246,7 @@ Partial Public Class mainForm
         'Find 1 code by exact code
         For i = 0 To lim
             Try
-                SN = fVXDatFiles.ElementsInList(i + lima)
+                SN = fVXDatFiles.GetListLine(i + lima)
                 loci = Mid(SN, 1, 4)
                 tmpcode = Trim(Mid(SN, 5, 8))
                 tmpstr = Trim(Mid(SN, 13, 16))
@@ -274,7 +274,7 @@ Partial Public Class mainForm
             'Find 1 code by exact code
             For i = 0 To lim
                 Try
-                    SN = fVXDatFiles.ElementsInList(i + lima)
+                    SN = fVXDatFiles.GetListLine(i + lima)
                     loci = Mid(SN, 1, 4)
                     tmpcode = Trim(Mid(SN, 5, 8))
 

@@ -10,28 +10,28 @@ Partial Public Class mainForm
     ''' The ten access-level radio buttons. Index i is RBACCLEV i, the mapping the click handler
     ''' relies on.
     ''' </summary>
-    Dim ALRB() As RadioButton
-    Dim ALREADER1() As CheckBox
-    Dim ALREADER2() As CheckBox
-    Dim ALREADER3() As CheckBox
-    Dim ALREADER4() As CheckBox
-    Dim ALREADER5() As CheckBox
-    Dim ALREADER6() As CheckBox
-    Dim ALREADER7() As CheckBox
-    Dim ALREADER8() As CheckBox
+    Dim ALRB(9) As RadioButton
+    Dim ALREADER1(9) As CheckBox
+    Dim ALREADER2(9) As CheckBox
+    Dim ALREADER3(9) As CheckBox
+    Dim ALREADER4(9) As CheckBox
+    Dim ALREADER5(9) As CheckBox
+    Dim ALREADER6(9) As CheckBox
+    Dim ALREADER7(9) As CheckBox
+    Dim ALREADER8(9) As CheckBox
     ''' <summary>
     ''' There is one array per relay, indexed by code row 0 to 9. The same index in CodeRly1,
     ''' CodeRly2 and CodeRly3 belongs to the same code.
     ''' </summary>
-    Dim CodeRly1() As CheckBox
-    Dim CodeRly2() As CheckBox
-    Dim CodeRly3() As CheckBox
+    Dim CodeRly1(9) As CheckBox
+    Dim CodeRly2(9) As CheckBox
+    Dim CodeRly3(9) As CheckBox
     ''' <summary>
     ''' These are the same per-relay arrays for the five temporary-code rows, indexed 0 to 4.
     ''' </summary>
-    Dim TempCodeRly1() As CheckBox
-    Dim TempCodeRly2() As CheckBox
-    Dim TempCodeRly3() As CheckBox
+    Dim TempCodeRly1(4) As CheckBox
+    Dim TempCodeRly2(4) As CheckBox
+    Dim TempCodeRly3(4) As CheckBox
 
 
     Private Sub BuAccAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BuAccAll.Click

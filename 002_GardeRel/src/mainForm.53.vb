@@ -64,7 +64,7 @@ Partial Public Class mainForm
             ' Substring throws for a line shorter than 162 characters, and the field reads below
             ' all run first. Either failure skips that entry without stopping the scan.
             Try
-                Dim datLine = fVXDatFiles.dat(i + offset)
+                Dim datLine = fVXDatFiles.GetListLine(i + offset)
                 RetStr = Trim(datLine.Substring(0, 4))                'entry number from dat string
                 aptidstr = Trim(datLine.Substring(68, 6))                'id from dat string
                 matchdata = Trim(datLine.Substring(74, 16))
@@ -129,7 +129,7 @@ Partial Public Class mainForm
             ' always wins over an earlier substring match.
             For j = 0 To maxPointer
                 Try
-                    Dim datLine = fVXDatFiles.dat(j + offset)
+                    Dim datLine = fVXDatFiles.GetListLine(j + offset)
                     RetStr = Trim(datLine.Substring(0, 4))                'entry number from dat string
                     aptidstr = Trim(datLine.Substring(68, 6))                'id from dat string
                     matchdata = Trim(datLine.Substring(74, 16))
@@ -225,7 +225,7 @@ Partial Public Class mainForm
         Dim i As Integer
         For i = 0 To maxPointer
             Try
-                Dim datLine = fVXDatFiles.dat(i + offset)
+                Dim datLine = fVXDatFiles.GetListLine(i + offset)
                 RetStr = Trim(datLine.Substring(0, 4))                'entry number from dat string
                 aptidstr = Trim(datLine.Substring(68, 6))                'id from dat string
                 matchdata = Trim(datLine.Substring(74, 16))
@@ -279,7 +279,7 @@ Partial Public Class mainForm
 
             For j = 0 To maxPointer
                 Try
-                    Dim datLine = fVXDatFiles.dat(j + offset)
+                    Dim datLine = fVXDatFiles.GetListLine(j + offset)
                     RetStr = Trim(datLine.Substring(0, 4))                'entry number from dat string
                     aptidstr = Trim(datLine.Substring(68, 6))                'id from dat string
                     matchdata = Trim(datLine.Substring(74, 16))

@@ -26,7 +26,7 @@ Partial Public Class mainForm
         ' and the scan goes on.
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.item(i + start)
+                http = Me.fVXDatFiles.GetListLine(i + start)
                 ' Record layout: chars 1-4 hold the slot location, 5-36 the 32-char number and
                 ' 37-52 the 16-char name. Mid is 1-based.
                 loc = Mid(http, 1, 4)
@@ -74,7 +74,7 @@ foundEND:
             ' earlier substring match.
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.item(i + start)
+                    http = Me.fVXDatFiles.GetListLine(i + start)
 
                     loc = Mid(http, 1, 4)
                     tempstring2 = Trim(Mid(http, 5, 32))
@@ -142,7 +142,7 @@ foundEND:
             Dim http As String
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.item(i + start)
+                    http = Me.fVXDatFiles.GetListLine(i + start)
                     loc = Mid(http, 1, 4)
                     tempstring2 = Trim(Mid(http, 5, 32))
                     tempDTO = Trim(Mid(http, 37, 16))
@@ -188,7 +188,7 @@ foundEND:
             Dim http2 As String
             For i = 0 To count
                 Try
-                    http2 = Me.fVXDatFiles.item(i + start)
+                    http2 = Me.fVXDatFiles.GetListLine(i + start)
                     loc = Mid(http2, 1, 4)
                     ' Only the 32-char field after the location is compared here. The name field
                     ' is not read for sets.
@@ -250,7 +250,7 @@ foundEND2:
         Dim http As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.item(i + start)
+                http = Me.fVXDatFiles.GetListLine(i + start)
                 loc = Mid(http, 1, 4)
                 tempstring2 = Trim(Mid(http, 5, 32))
                 tempDTO = Trim(Mid(http, 37, 16))
@@ -287,7 +287,7 @@ foundEND2:
         Else
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.item(i + start)
+                    http = Me.fVXDatFiles.GetListLine(i + start)
 
                     loc = Mid(http, 1, 4)
                     tempstring2 = Trim(Mid(http, 5, 32))
@@ -339,7 +339,7 @@ foundEND2:
         Dim http As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.item(i + start)
+                http = Me.fVXDatFiles.GetListLine(i + start)
                 loc = Mid(http, 1, 4)
                 tempstring2 = Trim(Mid(http, 5, 32))
                 tempDTO = Trim(Mid(http, 37, 16))
@@ -399,7 +399,7 @@ foundEND:
         Dim http As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.item(i + start)
+                http = Me.fVXDatFiles.GetListLine(i + start)
                 loc = Mid(http, 1, 4)
                 tempstring2 = Trim(Mid(http, 5, 32))
                 tempDTO = Trim(Mid(http, 37, 16))
@@ -435,7 +435,7 @@ foundEND3:
         Else
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.item(i + start)
+                    http = Me.fVXDatFiles.GetListLine(i + start)
 
                     loc = Mid(http, 1, 4)
                     tempstring2 = Trim(Mid(http, 5, 32))
@@ -487,7 +487,7 @@ foundEND3:
         Dim http As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.item(i + start)
+                http = Me.fVXDatFiles.GetListLine(i + start)
                 loc = Mid(http, 1, 4)
                 tempstring2 = Trim(Mid(http, 5, 32))
                 tempDTO = Trim(Mid(http, 37, 16))

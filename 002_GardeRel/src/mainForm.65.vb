@@ -7,7 +7,7 @@ Partial Public Class mainForm
     Private Sub accessCodeTextBox_KeyPress(sender As System.Object, e As System.EventArgs) Handles accessCodeTextBox0.KeyPress, accessCodeTextBox1.KeyPress, accessCodeTextBox2.KeyPress, accessCodeTextBox3.KeyPress, accessCodeTextBox4.KeyPress, accessCodeTextBox5.KeyPress, accessCodeTextBox6.KeyPress, accessCodeTextBox7.KeyPress, accessCodeTextBox8.KeyPress, accessCodeTextBox9.KeyPress
 
         Dim i As Integer
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
         Select Case CType(sender, TextBox).Name
             Case "accessCodeTextBox0"
                 i = 0
@@ -34,7 +34,7 @@ Partial Public Class mainForm
 
     Private Sub OpenIDCheck0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles OpenIDCheck0.KeyPress, OpenIDCheck1.KeyPress, OpenIDCheck2.KeyPress, OpenIDCheck3.KeyPress, OpenIDCheck4.KeyPress, OpenIDCheck5.KeyPress, OpenIDCheck6.KeyPress, OpenIDCheck7.KeyPress, OpenIDCheck8.KeyPress, OpenIDCheck9.KeyPress
         Dim i As Integer
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
         Select Case CType(sender, TextBox).Name
             Case "OpenIDCheck0"
                 i = 0
@@ -61,7 +61,7 @@ Partial Public Class mainForm
 
     Private Sub TBNumericUpDown0_KeyPress(sender As Object, e As EventArgs) Handles TBNumericUpDown0.KeyPress, TBNumericUpDown1.KeyPress, TBNumericUpDown2.KeyPress, TBNumericUpDown3.KeyPress, TBNumericUpDown4.KeyPress, TBNumericUpDown5.KeyPress, TBNumericUpDown6.KeyPress, TBNumericUpDown7.KeyPress, TBNumericUpDown8.KeyPress, TBNumericUpDown9.KeyPress
         Dim i As Integer
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
         Select Case CType(sender, TextBox).Name
             Case "TBNumericUpDown0"
                 i = 0
@@ -87,29 +87,29 @@ Partial Public Class mainForm
     End Sub
 
     Private Sub openTeleNoTextBox0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles openTeleNoTextBox0.KeyPress, openTeleNoTextBox1.KeyPress, openTeleNoTextBox2.KeyPress, openTeleNoTextBox3.KeyPress, openTeleNoTextBox4.KeyPress, openTeleNoTextBox5.KeyPress, openTeleNoTextBox6.KeyPress, openTeleNoTextBox7.KeyPress, openTeleNoTextBox8.KeyPress, openTeleNoTextBox9.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
 
     End Sub
 
     Private Sub NUDDTOAL0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles NUDDTOAL0.KeyPress, NUDDTOAL1.KeyPress, NUDDTOAL2.KeyPress, NUDDTOAL3.KeyPress, NUDDTOAL4.KeyPress, NUDDTOAL5.KeyPress, NUDDTOAL6.KeyPress, NUDDTOAL7.KeyPress, NUDDTOAL8.KeyPress, NUDDTOAL9.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
 
     End Sub
 
     Private Sub TBTempDTONo0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBTempDTONo0.KeyPress, TBTempDTONo1.KeyPress, TBTempDTONo2.KeyPress, TBTempDTONo3.KeyPress, TBTempDTONo4.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
 
     End Sub
 
     Private Sub openTeleNo2TextBox0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles openTeleNo2TextBox0.KeyPress, openTeleNo2TextBox1.KeyPress, openTeleNo2TextBox2.KeyPress, openTeleNo2TextBox3.KeyPress, openTeleNo2TextBox4.KeyPress, openTeleNo2TextBox5.KeyPress, openTeleNo2TextBox6.KeyPress, openTeleNo2TextBox7.KeyPress, openTeleNo2TextBox8.KeyPress, openTeleNo2TextBox9.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
     End Sub
 
     Private Sub openTeleNo3TextBox0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles openTeleNo3TextBox0.KeyPress, openTeleNo3TextBox1.KeyPress, openTeleNo3TextBox2.KeyPress, openTeleNo3TextBox3.KeyPress, openTeleNo3TextBox4.KeyPress, openTeleNo3TextBox5.KeyPress, openTeleNo3TextBox6.KeyPress, openTeleNo3TextBox7.KeyPress, openTeleNo3TextBox8.KeyPress, openTeleNo3TextBox9.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
     End Sub
     Private Sub TBProxCodeU0_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBProxCodeU0.KeyPress, TBProxCodeL0.KeyPress, TBProxCodeU1.KeyPress, TBProxCodeL1.KeyPress, TBProxCodeU2.KeyPress, TBProxCodeL2.KeyPress, TBProxCodeU3.KeyPress, TBProxCodeL3.KeyPress, TBProxCodeU4.KeyPress, TBProxCodeL4.KeyPress, TBProxCodeU5.KeyPress, TBProxCodeL5.KeyPress, TBProxCodeU6.KeyPress, TBProxCodeL6.KeyPress, TBProxCodeU7.KeyPress, TBProxCodeL7.KeyPress, TBProxCodeU8.KeyPress, TBProxCodeL8.KeyPress, TBProxCodeU9.KeyPress, TBProxCodeL9.KeyPress
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
 
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class mainForm
     ''' and temporary DTO lists are queued.
     ''' </summary>
     Private Sub BuUploadDTO_Click(sender As Object, e As EventArgs) Handles BuUploadDTO.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             ' Only the third flag is True. The position of the single True picks the section sent,
             ' so it must follow UploadWhat's parameter order.
             UploadWhat(False, False, True, False, False, False, False, False, 0, 0)
@@ -152,7 +152,7 @@ Partial Public Class mainForm
     ''' sends only DTO2.
     ''' </summary>
     Private Sub BuUploadDTO2_Click(sender As Object, e As EventArgs) Handles BuUploadDTO2.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             UploadWhat(False, False, False, False, False, True, False, False, 0, 0)
             If UpdateLineFail = False Then BuUploadDTO2.BackColor = Color.LightGray
         Else
@@ -174,7 +174,7 @@ Partial Public Class mainForm
     ''' Same flow for DTO3, using the seventh UploadWhat flag.
     ''' </summary>
     Private Sub BuUploadDTO3_Click(sender As Object, e As EventArgs) Handles BuUploadDTO3.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             UploadWhat(False, False, False, False, False, False, True, False, 0, 0)
             If UpdateLineFail = False Then BuUploadDTO3.BackColor = Color.LightGray
         Else
@@ -196,7 +196,7 @@ Partial Public Class mainForm
     ''' Same flow for the fob list, using the fifth UploadWhat flag.
     ''' </summary>
     Private Sub BuUploadProx_Click(sender As Object, e As EventArgs) Handles BuUploadProx.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             UploadWhat(False, False, False, False, True, False, False, False, 0, 0)
             If UpdateLineFail = False Then BuUploadProx.BackColor = Color.LightGray
         Else
@@ -220,11 +220,11 @@ Partial Public Class mainForm
     ''' and redraws the view itself.
     ''' </summary>
     Private Sub BuUploadTempDTO_Click(sender As Object, e As EventArgs) Handles BuUploadTempDTO.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             UploadTempDTO()
             If UpdateLineFail = False Then BuUploadTempDTO.BackColor = Color.LightGray
             ToolStripProgressBar1.Value = 0
-            InfoStatus = ""
+            fVXSerial.InfoStatus = ""
             ToolStripStatusLabel1.Text = ""
             updateView()
         Else
@@ -247,7 +247,7 @@ Partial Public Class mainForm
             CBRLY3CDE0.KeyPress, CBRLY3CDE1.KeyPress, CBRLY3CDE2.KeyPress, CBRLY3CDE3.KeyPress, CBRLY3CDE4.KeyPress, CBRLY3CDE5.KeyPress, CBRLY3CDE6.KeyPress, CBRLY3CDE7.KeyPress, CBRLY3CDE8.KeyPress, CBRLY3CDE9.KeyPress,
             NUDCODEAL0.KeyPress, NUDCODEAL1.KeyPress, NUDCODEAL2.KeyPress, NUDCODEAL3.KeyPress, NUDCODEAL4.KeyPress, NUDCODEAL5.KeyPress, NUDCODEAL6.KeyPress, NUDCODEAL8.KeyPress, NUDCODEAL9.KeyPress
 
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
 
     End Sub
 
@@ -257,13 +257,13 @@ Partial Public Class mainForm
             CBRLY3TMPCDE0.KeyPress, CBRLY3TMPCDE1.KeyPress, CBRLY3TMPCDE2.KeyPress, CBRLY3TMPCDE3.KeyPress, CBRLY3TMPCDE4.KeyPress,
             NUDTEMPCODEHr0.KeyPress, NUDTEMPCODEHr1.KeyPress, NUDTEMPCODEHr2.KeyPress, NUDTEMPCODEHr3.KeyPress, NUDTEMPCODEHr4.KeyPress
 
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then Exit Sub
     End Sub
     ''' <summary>
     ''' Same flow for the door codes, using the eighth UploadWhat flag.
     ''' </summary>
     Private Sub BuUploadCodes_Click(sender As Object, e As EventArgs) Handles BuUploadCodes.Click
-        If OnlineStatus = True Then
+        If fVXSerial.OnlineStatus = True Then
             UploadWhat(False, False, False, False, False, False, False, True, 0, 0)
             If UpdateLineFail = False Then BuUploadCodes.BackColor = Color.LightGray
         Else
@@ -376,7 +376,7 @@ Partial Public Class mainForm
     ''' serial mode nothing is queued here.
     ''' </summary>
     Private Sub BuIMEI_Click(sender As Object, e As EventArgs) Handles BuIMEI.Click
-        If OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then
+        If fVXSerial.OnlineStatus = False And fVXSerial.ServerOnlineStatus = False Then
             MessageBox.Show(RM.GetString("GoOnline", culture))
             Exit Sub
         Else
@@ -521,7 +521,7 @@ Partial Public Class mainForm
     ''' after the dialog closes. Errors while closing are ignored.
     ''' </summary>
     Private Sub LoadVoLTEFile_Click(sender As Object, e As EventArgs) Handles mnuLoadVoLTEFile.Click
-        OnlineStatus = False
+        fVXSerial.OnlineStatus = False
         If VXSerialPort.IsOpen Then
             Try
                 ' Pending bytes in both directions are dropped before the port is closed.

@@ -8,12 +8,12 @@ Partial Public Class mainForm
     ''' at once while it is set.
     ''' </summary>
     Private UpdatingView As Boolean
-    Private OpenRly1() As CheckBox
-    Private OpenRly2() As CheckBox
-    Private OpenRly3() As CheckBox
-    Private ProxRly1() As CheckBox
-    Private ProxRly2() As CheckBox
-    Private ProxRly3() As CheckBox
+    Private OpenRly1(9) As CheckBox
+    Private OpenRly2(9) As CheckBox
+    Private OpenRly3(9) As CheckBox
+    Private ProxRly1(9) As CheckBox
+    Private ProxRly2(9) As CheckBox
+    Private ProxRly3(9) As CheckBox
 
     Friend WithEvents CBDTOOP2_9 As System.Windows.Forms.CheckBox
     Friend WithEvents CBDTOOP2_2 As System.Windows.Forms.CheckBox

@@ -38,7 +38,7 @@ Partial Public Class mainForm
     ''' VB array bounds are upper indexes, so each of these holds 8193 entries, 0 to 8192. The 128
     ''' columns and 64 rows below give 128 x 64 = 8192 pixels, which is indexes 0 to 8191.
     ''' </summary>
-    Dim Logo1Pixels(8192) As Boolean
+    Public Logo1Pixels(8192) As Boolean
     Dim Logo1PixelsBackup(8192) As Boolean
     Dim MouseDownNow As Boolean = False
     Dim LastPixelWas As Int16 = 0
@@ -56,6 +56,39 @@ Partial Public Class mainForm
     Dim Logo1PixelsBackup_V(64) As Boolean
     Dim MouseDownNow_V As Boolean = False
     Dim LastPixelWas_V As Int16 = 0
+    Dim IDTextBox(9), NameTextBox(9), OpenIDTextBox(9), OpenNameTextBox(9), OpenID2TextBox(9), OpenName2TextBox(9) As TextBox
+    Dim OpenID3TextBox(9), OpenName3TextBox(9), ProxID(9), ProxName(9), ProxReg(9), CodeID(9) As TextBox
+    Dim CodeName(9), ALTB(9) As TextBox
+    Dim OpenIDCheck(9), TBSunday(9), TBMonday(9), TBTuesday(9), TBWednesday(9), TBThursday(9) As CheckBox
+    Dim TBFriday(9), TBSaturday(9), TBHoliday(9), ProxRegEnable(9), FASunday(9), FAMonday(9) As CheckBox
+    Dim FATuesday(9), FAWednesday(9), FAThursday(9), FAFriday(9), FASaturday(9), FAHoliday(9) As CheckBox
+    Dim FALatch(9), FAMom(9), FABUT(9), ACSunday(9), ACMonday(9), ACTuesday(9) As CheckBox
+    Dim ACWednesday(9), ACThursday(9), ACFriday(9), ACSaturday(9), ACHoliday(9) As CheckBox
+    Dim TBNumericUpdown(9), DCNumericUpdown(9), OpenALNUD(9), OpenAL2NUD(9), OpenAL3NUD(9), ProxALNUD(9) As NumericUpDown
+    Dim CodeALNUD(9) As NumericUpDown
+    Dim TBTimeOnHr(9), TBTimeOnMin(9), TBTimeOffHr(9), TBTimeOffMin(9), FATBTimeOnHr(9), FATBTimeOffHr(9) As Integer
+    Dim FATBTimeOnMin(9), FATBTimeOffMin(9), ACTBTimeOnHr(9), ACTBTimeOffHr(9), ACTBTimeOnMin(9), ACTBTimeOffMin(9) As Integer
+    Dim ProxW26(9), LBID(9), LBAPT(9), LBTELE(9), LBDIV1No(9), LBDIV2No(9) As Label
+    Dim LBDIV3No(9), LBNAME(9), LBCODE(9), LBDTO(9), LBTIMEBAND(9), LBDC(9) As Label
+    Dim PinCode(10) As TextBox
+    Dim TempCodeID(4), TempPinCode(4), TempDTOID(4), TempDTO(4), IDTextBox_R(4), TeleNoTextBox_R(4) As TextBox
+    Dim DivertNoTextBox_R(4), DivertNo2TextBox_R(4), DivertNo3TextBox_R(4), DivertNo4TextBox_R(4), DivertNo5TextBox_R(4), DivertNo6TextBox_R(4) As TextBox
+    Dim DivertNo7TextBox_R(4), DivertNo8TextBox_R(4), DivertNo9TextBox_R(4), NameTextBox_R(4) As TextBox
+    Dim TempPinHourNUD(4), TempDTOHourNUD(4), DND_R(4), DivertTo_R(4) As NumericUpDown
+    Dim FAOutput(9), FABUTNO(9) As ComboBox
+    Dim DoorName(15), DoorOP1(15), DoorOP2(15), DoorOP3(15) As TextBox
+    Dim TB0_R(4), TB1_R(4), TB2_R(4), TB3_R(4), TB4_R(4), TB5_R(4) As CheckBox
+    Dim TB6_R(4), TB7_R(4), TB8_R(4), TB9_R(4) As CheckBox
+    Dim LBID_R(4), LBTELE_R(4), LBDIV1No_R(4), LBDIV2No_R(4), LBDIV3No_R(4), LBDIV4No_R(4) As Label
+    Dim LBDIV5No_R(4), LBDIV6No_R(4), LBDIV7No_R(4), LBDIV8No_R(4), LBDIV9No_R(4), LBNAME_R(4) As Label
+    Dim LBTIMEBAND_R(4), LBTB0_R(4), LBTB1_R(4), LBTB2_R(4), LBTB3_R(4), LBTB4_R(4) As Label
+    Dim LBTB5_R(4), LBTB6_R(4), LBTB7_R(4), LBTB8_R(4), LBTB9_R(4) As Label
+    Dim HolidayDates(99) As Date
+    Dim server_TempPixels(9600) As Boolean
+    Public bypassSearch As Boolean
+    Public ShowOutputSelection As Boolean
+    Dim RetrieveTimeout As Integer
+    Dim FileNo, FileNoCount As Integer
 
     ''' <summary>
     ''' Sets up the form in a fixed order. First the default event range and logo pixel defaults,

@@ -84,7 +84,7 @@ Partial Class mainForm
         Me.CallSetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DialToOpenListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.VXSerialPort = New System.IO.Ports.SerialPort(Me.components)
+        Me.VXSerialPort = New MonoSerialPort(Me.components)
         Me.TabPage1 = New System.Windows.Forms.TabControl()
         Me.mainTabPage = New System.Windows.Forms.TabPage()
         Me.PBFenmenex = New System.Windows.Forms.PictureBox()
