@@ -1,7 +1,7 @@
-' Stand-in for the two members of System.IO.Ports.SerialPort that Mono lacks: Mono throws on
-' DiscardNull and never raises DataReceived. This port keeps the DiscardNull setting and raises
-' DataReceived from a watching thread when new bytes wait (at least ReceivedBytesThreshold of
-' them), as the framework does.
+' Stand-in for the members of System.IO.Ports.SerialPort that Mono lacks: Mono throws on
+' DiscardNull and ReceivedBytesThreshold and never raises DataReceived. This port keeps the
+' DiscardNull and ReceivedBytesThreshold settings and raises DataReceived from a watching thread
+' when new bytes wait (at least ReceivedBytesThreshold of them), as the framework does.
 Imports System.IO.Ports
 Imports System.Threading
 
@@ -10,6 +10,7 @@ Public Class MonoSerialPort
 
     Public Shadows Event DataReceived As SerialDataReceivedEventHandler
     Public Shadows Property DiscardNull As Boolean
+    Public Shadows Property ReceivedBytesThreshold As Integer = 1
 
     Public Sub New(container As System.ComponentModel.IContainer)
         MyBase.New(container)
