@@ -88,9 +88,8 @@ Partial Public Class mainForm
                 temp = ChrW(tempbytes(1))
                 temp = temp & ChrW(tempbytes(2))
                 cnt = CInt(temp)
-                ' frmTest is written here even outside a test, so it must exist before a signal
-                ' reply arrives.
-                frmTest.SignalLev = cnt
+                ' frmTest exists only in test mode, as for the clock and SIM replies below.
+                If InTest Then frmTest.SignalLev = cnt
                 SigStrength = cnt
                 temp = ChrW(tempbytes(3))
                 cnt = CInt(temp)
