@@ -30,6 +30,8 @@ Public Class PanelLine
             If (DateTime.Now - last).TotalMilliseconds > 200 Then frame.Clear()
             last = DateTime.Now
             For i = 0 To n - 1
+                Dim modemSaid = Core.Extras.Modem.Take(frame.Count, buffer(i)) ' AT command lines go to the modem
+                If modemSaid IsNot Nothing Then output.Write(modemSaid, 0, modemSaid.Length) : output.Flush() : Continue For
                 frame.Add(buffer(i))
                 If frame.Count = 20 Then
                     Dim answers = Core.Answer(frame.ToArray())
@@ -59,6 +61,7 @@ Public Module Program
         If opt.ContainsKey("firmware") Then core.Firmware = opt("firmware")
         If opt.ContainsKey("balance") Then core.Balance = Decimal.Parse(opt("balance"), inv)
         If opt.ContainsKey("signal") Then core.Signal = CInt(opt("signal"))
+        If opt.ContainsKey("memory") Then core.Extras.Loader.Folder = Path.GetDirectoryName(Path.GetFullPath(opt("memory")))
         Console.WriteLine("Panel " & core.Model & If(core.Locked, " (locked)", "") & " on " & opt("port"))
         Call New PanelLine(core, opt("port")).Run()
     End Sub
