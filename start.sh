@@ -13,7 +13,7 @@ if [ "${PANEL:-1}" != 0 ]; then
   socat pty,raw,echo=0,link=/dev/ttyUSB0 pty,raw,echo=0,link=stubs/panel/bin/panel.tty & SOCAT=$!
   while [ ! -e stubs/panel/bin/panel.tty ]; do sleep 0.1; done
   mono stubs/panel/bin/Release/net48/Panel.exe --port stubs/panel/bin/panel.tty \
-    --memory "stubs/panel/bin/memory-${PANEL_MODEL:-VXE}.bin" --model "${PANEL_MODEL:-VXE}" ${PANEL_LOCKED:+--locked} & PANELPID=$!
+    --memory "stubs/panel/bin/memory-${PANEL_MODEL:-VXE}.bin" --model "${PANEL_MODEL:-VXE}" $([ "${PANEL_LOCKED:-0}" != 0 ] && echo --locked) & PANELPID=$!
   trap 'kill $PANELPID $SOCAT' EXIT
   export LD_PRELOAD="$PWD/stubs/line/bin/ptyioctl.so"
 fi

@@ -35,7 +35,7 @@ Public Class PanelLine
                     Dim answers = Core.Answer(frame.ToArray())
                     frame.Clear()
                     For a = 0 To answers.Count - 1
-                        If a > 0 Then Thread.Sleep(100)
+                        If a > 0 Then Thread.Sleep(300)
                         output.Write(answers(a), 0, answers(a).Length)
                         output.Flush()
                     Next

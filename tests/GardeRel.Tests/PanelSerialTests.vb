@@ -24,8 +24,11 @@ Public Class PanelLineFixture
         Call New Panel.PanelLine(Core, panelEnd).Start()
     End Sub
 
+    ' The form identified on this line goes too, so a later test gets a fresh default form.
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
+            Global.GardeRel.My.MyProject.Forms.mainForm.VXSerialPort.Close()
+            Global.GardeRel.My.MyProject.Forms.mainForm = Nothing
             Socat.Kill()
             Directory.Delete(Folder, True)
         Catch
