@@ -157,6 +157,166 @@ Partial Public Class mainForm
         Next
     End Sub
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        'Convert Logo1Pixels to hexadecimal bytes: 8 pages of 128 columns, bit 0 the top row
+        Dim S As String = ""
+        Dim ByteValue As Integer
+        For Page As Integer = 0 To 7
+            For Column As Integer = 0 To 127
+                ByteValue = 0
+                For K As Integer = 0 To 7
+                    If Logo1Pixels((Page * 8 + K) * 128 + Column) Then ByteValue += 1 << K
+                Next
+                S = S + "0x" + Strings.Right("0" + Hex(ByteValue), 2) + ","
+            Next
+        Next
+        TBLogoBytes.Text = S
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        'Convert hexadecimal bytes, in the order Button1 writes them, back to Logo1Pixels
+        Dim Bytes() As String = TBLogoBytes.Text.Split(","c)
+        Dim ByteValue As Integer
+        For N As Integer = 0 To Math.Min(Bytes.Length, 1024) - 1
+            If Trim(Bytes(N)) <> "" Then
+                ByteValue = CInt("&H" & Strings.Right(Trim(Bytes(N)), 2))
+                For K As Integer = 0 To 7
+                    Logo1Pixels(((N \ 128) * 8 + K) * 128 + N Mod 128) = (ByteValue >> K And 1) = 1
+                Next
+            End If
+        Next
+        TabScreens.Refresh()
+    End Sub
+
+    Private Sub PictureBox1_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox1.Paint
+        'Generate the 128 x 64 pixel grid of the logo, cell i of a row at (i + 1) * 5
+        For Y As Integer = 0 To 63
+            For X As Integer = 0 To 127
+                If Logo1Pixels(Y * 128 + X) Then
+                    e.Graphics.FillRectangle(Brushes.Black, (X + 1) * 5, (Y + 1) * 5, 5, 5)
+                Else
+                    e.Graphics.DrawRectangle(Pens.LightGray, (X + 1) * 5, (Y + 1) * 5, 5, 5)
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Index y * 128 + x of the logo pixel under the pointer, by the (X - 5) \ 5 rule of the
+    ''' selection strips, or -1 off the logo.
+    ''' </summary>
+    Private Function Logo1PixelAt(ByVal e As MouseEventArgs) As Integer
+        Dim X As Integer = (e.X - 5) \ 5
+        Dim Y As Integer = (e.Y - 5) \ 5
+        If X < 0 Or X > 127 Or Y < 0 Or Y > 63 Then Return -1
+        Return Y * 128 + X
+    End Function
+
+    Private Sub PictureBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseDown
+        If CBLogoText.Checked Or CBLogoTextSmall.Checked Then
+            Dim Text As String = InputBox("Enter text")
+            Try
+                LogoTextPixelUpdate(Text, e.X, e.Y, CBLogoTextSmall.Checked)
+            Catch ex As IndexOutOfRangeException
+                ' Text running past the last row of the logo stops there.
+            End Try
+            TabScreens.Refresh()
+            Exit Sub
+        End If
+        If MouseDownNow = False Then
+            ' Backup is taken at the start of a drag: the block tools draw their block over it.
+            Array.Copy(Logo1Pixels, Logo1PixelsBackup, Logo1Pixels.Length)
+        End If
+        MouseDownNow = True
+        ' For the block tools LastPixelWas is the pixel where the drag began.
+        LastPixelWas = Logo1PixelAt(e)
+        Logo1PixelUpdate(e)
+    End Sub
+
+    Private Sub PictureBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseMove
+        If MouseDownNow = True Then
+            Logo1PixelUpdate(e)
+        End If
+    End Sub
+
+    Private Sub PictureBox1_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseUp
+        MouseDownNow = False
+    End Sub
+
+    Private Sub Logo1PixelUpdate(ByVal e As MouseEventArgs)
+        Dim Pixel As Integer = Logo1PixelAt(e)
+        If Pixel < 0 Or LastPixelWas < 0 Then Exit Sub
+        If CBBox.Checked Or CBEBox.Checked Then
+            Array.Copy(Logo1PixelsBackup, Logo1Pixels, Logo1Pixels.Length)
+            For Y As Integer = Math.Min(Pixel \ 128, LastPixelWas \ 128) To Math.Max(Pixel \ 128, LastPixelWas \ 128)
+                For X As Integer = Math.Min(Pixel Mod 128, LastPixelWas Mod 128) To Math.Max(Pixel Mod 128, LastPixelWas Mod 128)
+                    Logo1PixelSet(Y * 128 + X, CBBox.Checked)
+                Next
+            Next
+        ElseIf CBPaint.Checked Or CBErase.Checked Then
+            Logo1PixelSet(Pixel, CBPaint.Checked)
+        End If
+        PictureBox1.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Sets one pixel when its column and row are both selected in the strips.
+    ''' </summary>
+    Private Sub Logo1PixelSet(ByVal Pixel As Integer, ByVal Value As Boolean)
+        If Logo1HorizontalPixels(Pixel Mod 128) And Logo1VerticalPixels(Pixel \ 128) Then
+            Logo1Pixels(Pixel) = Value
+        End If
+    End Sub
+
+    Private Sub CBPaint_Click(sender As Object, e As EventArgs) Handles CBPaint.Click, CBErase.Click, CBBox.Click, CBEBox.Click, CBLogoText.Click
+        '------------ Only one Send picture mode at a time -------------------
+        If sender.Checked = True Then
+            For Each Mode As CheckBox In {CBPaint, CBErase, CBBox, CBEBox, CBLogoText, CBLogoTextSmall}
+                If Mode IsNot sender Then Mode.Checked = False
+            Next
+        Else : sender.Checked = True
+        End If
+    End Sub
+
+    Private Sub BuClear_Click(sender As Object, e As EventArgs) Handles BuClear.Click
+        Array.Clear(Logo1Pixels, 0, Logo1Pixels.Length)
+        TabScreens.Refresh()
+    End Sub
+
+    Private Sub BuLogoInvert_Click(sender As Object, e As EventArgs) Handles BuLogoInvert.Click
+        For I As Integer = 0 To 8191
+            Logo1Pixels(I) = Not Logo1Pixels(I)
+        Next
+        TabScreens.Refresh()
+    End Sub
+
+    Private Sub BuImageUp_Click(sender As Object, e As EventArgs) Handles BuImageUp.Click, BuImageDown.Click, BuImageLeft.Click, BuImageRight.Click
+        ' Each pixel takes the one a row or column behind it in the move; pixels moved past the
+        ' edge are lost and the row or column coming in is blank.
+        Dim Old() As Boolean = Logo1Pixels.Clone()
+        Dim DX As Integer = 0
+        Dim DY As Integer = 0
+        If sender Is BuImageUp Then DY = 1
+        If sender Is BuImageDown Then DY = -1
+        If sender Is BuImageLeft Then DX = 1
+        If sender Is BuImageRight Then DX = -1
+        For Y As Integer = 0 To 63
+            For X As Integer = 0 To 127
+                If X + DX >= 0 And X + DX <= 127 And Y + DY >= 0 And Y + DY <= 63 Then
+                    Logo1Pixels(Y * 128 + X) = Old((Y + DY) * 128 + X + DX)
+                Else
+                    Logo1Pixels(Y * 128 + X) = False
+                End If
+            Next
+        Next
+        TabScreens.Refresh()
+    End Sub
+
+    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
+        ' Converts the imported image again at the new threshold.
+        If LogoFilePath <> "" Then UpdatePixels()
+    End Sub
+
     Private Sub PBSelectHorizontal_Paint(sender As Object, e As PaintEventArgs) Handles PBSelectHorizontal.Paint
         Dim X, Y As Integer
         Y = 0 : X = 1
