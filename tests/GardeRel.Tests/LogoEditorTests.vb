@@ -13,7 +13,7 @@ Public Class LogoEditorTests
     End Sub
 
     ' Raises a control's event the way a user action does (OnClick of a CheckBox also toggles it).
-    Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
+    Private Shared Sub Raise(control As Object, method As String, e As EventArgs)
         control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
     End Sub
 
@@ -184,6 +184,46 @@ Public Class LogoEditorTests
         Finally
             form.TrackBar1.Value = 240
             GetType(mainForm).GetField("LogoFilePath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, Nothing)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HomeKeepsTheHomeScreenAndTheFullScreenApart()
+        form.fVXSerial.DeviceType = "VXC"
+        Drag(New Point(5, 2), New Point(5, 20))
+        Raise(form.CBHome, "OnClick", EventArgs.Empty)
+        ' The home screen is rows 8 to 55 only.
+        Assert.False(Px(5, 2))
+        Raise(form.BuClear, "OnClick", EventArgs.Empty)
+        Drag(New Point(6, 30))
+        Raise(form.CBHome, "OnClick", EventArgs.Empty)
+        Assert.False(form.CBHome.Checked)
+        Assert.True(Px(5, 2) And Px(5, 20))
+        Assert.False(Px(6, 30))
+        Raise(form.CBHome, "OnClick", EventArgs.Empty)
+        Assert.True(Px(6, 30))
+        Assert.Equal(1, SetCount())
+        Raise(form.CBHome, "OnClick", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub LogoSurvivesSaveAndReopenOfTheDatFile()
+        Dim file = Path.Combine(Path.GetTempPath(), "logo-" & Guid.NewGuid().ToString("N") & ".dat")
+        form.fVXSerial.DeviceType = "VXC"
+        Raise(form.CBBox, "OnClick", EventArgs.Empty)
+        Drag(New Point(100, 40), New Point(127, 63))
+        Drag(New Point(0, 0))
+        Try
+            form.fVXDatFiles.DataFileName = file
+            Raise(form.SaveMenuItem, "OnClick", EventArgs.Empty)
+            Raise(form.BuClear, "OnClick", EventArgs.Empty)
+            Assert.True(form.fVXDatFiles.OpenDatFile())
+            GetType(mainForm).GetMethod("updateView", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
+            Assert.Equal(28 * 24 + 1, SetCount())
+            Assert.True(Px(0, 0) And Px(100, 40) And Px(127, 63))
+        Finally
+            form.fVXDatFiles.DataFileName = ""
             IO.File.Delete(file)
         End Try
     End Sub
