@@ -185,6 +185,7 @@ Partial Public Class mainForm
                 Next
             End If
         Next
+        Me.fVXDatFiles.FlagSaveRequired = True
         TabScreens.Refresh()
     End Sub
 
@@ -220,6 +221,7 @@ Partial Public Class mainForm
             Catch ex As IndexOutOfRangeException
                 ' Text running past the last row of the logo stops there.
             End Try
+            Me.fVXDatFiles.FlagSaveRequired = True
             TabScreens.Refresh()
             Exit Sub
         End If
@@ -256,6 +258,7 @@ Partial Public Class mainForm
         ElseIf CBPaint.Checked Or CBErase.Checked Then
             Logo1PixelSet(Pixel, CBPaint.Checked)
         End If
+        Me.fVXDatFiles.FlagSaveRequired = True
         PictureBox1.Refresh()
     End Sub
 
@@ -280,6 +283,7 @@ Partial Public Class mainForm
 
     Private Sub BuClear_Click(sender As Object, e As EventArgs) Handles BuClear.Click
         Array.Clear(Logo1Pixels, 0, Logo1Pixels.Length)
+        Me.fVXDatFiles.FlagSaveRequired = True
         TabScreens.Refresh()
     End Sub
 
@@ -287,6 +291,7 @@ Partial Public Class mainForm
         For I As Integer = 0 To 8191
             Logo1Pixels(I) = Not Logo1Pixels(I)
         Next
+        Me.fVXDatFiles.FlagSaveRequired = True
         TabScreens.Refresh()
     End Sub
 
@@ -309,12 +314,16 @@ Partial Public Class mainForm
                 End If
             Next
         Next
+        Me.fVXDatFiles.FlagSaveRequired = True
         TabScreens.Refresh()
     End Sub
 
     Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
         ' Converts the imported image again at the new threshold.
-        If LogoFilePath <> "" Then UpdatePixels()
+        If LogoFilePath <> "" Then
+            UpdatePixels()
+            Me.fVXDatFiles.FlagSaveRequired = True
+        End If
     End Sub
 
     Private Sub PBSelectHorizontal_Paint(sender As Object, e As PaintEventArgs) Handles PBSelectHorizontal.Paint

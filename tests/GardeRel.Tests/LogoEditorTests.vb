@@ -40,7 +40,9 @@ Public Class LogoEditorTests
 
     <Fact>
     Public Sub DrawAndEraseSetThePixelsUnderTheDragWithinTheSelection()
+        form.fVXDatFiles.FlagSaveRequired = False
         Drag(New Point(2, 3), New Point(3, 3), New Point(4, 3))
+        Assert.True(form.fVXDatFiles.FlagSaveRequired)
         Assert.True(Px(2, 3) And Px(3, 3) And Px(4, 3))
         Assert.Equal(3, SetCount())
         Raise(form.CBErase, "OnClick", EventArgs.Empty)
