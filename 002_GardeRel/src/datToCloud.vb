@@ -101,7 +101,7 @@ Public Class datToCloud
         Dim LoginResponseObj = New With {.token = ""}
         Dim dataBytes() As Byte
 
-        Dim uri1st As New Uri("https://cloud.example/api/v1/dat/login")
+        Dim uri1st As New Uri(My.Settings.CloudLoginUrl)
         dataBytes = System.Text.Encoding.UTF8.GetBytes(jsoncred)
 
 
@@ -119,7 +119,7 @@ Public Class datToCloud
             Exit Sub
         End If
 
-        Dim uri2nd As New Uri("https://cloud.example/api/v1/dat/sites")
+        Dim uri2nd As New Uri(My.Settings.CloudSitesUrl)
 
         response = SendRequest(uri2nd, dataBytes, "application/json", "GET", token)
 
@@ -161,7 +161,7 @@ Public Class datToCloud
         Dim siteIdString As String = siteId.ToString
 
 
-        Dim gsmUri As New Uri("https://cloud.example/api/v1/dat/gsms/" + siteIdString)
+        Dim gsmUri As New Uri(My.Settings.CloudGsmsUrl + siteIdString)
         gsmResponse = SendRequest(gsmUri, dataBytes, "application/json", "GET", token)
 
         gsmObjects = JsonConvert.DeserializeObject(Of List(Of cloudGSMs))(gsmResponse)
@@ -196,7 +196,7 @@ Public Class datToCloud
             Exit Sub
         End If
 
-        Dim uploadUri As New Uri("https://cloud.example/api/v1/dat/upload")
+        Dim uploadUri As New Uri(My.Settings.CloudUploadUrl)
 
         dataBytes = System.Text.Encoding.UTF8.GetBytes(jsonstring)
 

@@ -124,7 +124,7 @@ Partial Public Class mainForm
 
             pubIp = Nothing 'Set to nothing so we can check if an error has occured
             'Get the public facing IP
-            pubIp = client.DownloadString("http://api.ipify.org")
+            pubIp = client.DownloadString(My.Settings.PublicIpUrl)
             LaPublicIP.Text = pubIp
 
             'Local IP
@@ -159,9 +159,10 @@ Partial Public Class mainForm
             Dim item As NetworkAdapter = TryCast(CBInterfaces.SelectedItem, NetworkAdapter)
             LaLocalIP.Text = item.IPv4Address
 
-            Dim iHost = "ipv4.icanhazip.com"
+            Dim iUri As New Uri(My.Settings.AdapterIpUrl)
+            Dim iHost = iUri.Host
             Dim he As System.Net.IPHostEntry = Dns.GetHostEntry(iHost)
-            Dim ipEP As System.Net.IPEndPoint = New System.Net.IPEndPoint(he.AddressList.First(), 80)
+            Dim ipEP As System.Net.IPEndPoint = New System.Net.IPEndPoint(he.AddressList.First(), iUri.Port)
 
             Using sock As New System.Net.Sockets.Socket(he.AddressList.First().AddressFamily, System.Net.Sockets.SocketType.Stream,
                        System.Net.Sockets.ProtocolType.Tcp)

@@ -15,7 +15,7 @@ Partial Public Class mainForm
         Try
 
 
-            Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://upgrade.example/LatestSoftware/GSMSK/version.txt")
+            Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(My.Settings.UpdateVersionUrl)
             ' Timeout is in milliseconds: 10000 means the check waits at most 10 seconds.
             request.Timeout = 10000
             Dim response1 As System.Net.HttpWebResponse = request.GetResponse()
@@ -29,7 +29,7 @@ Partial Public Class mainForm
                 response = MessageBox.Show(RM.GetString("NewVersion", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If response = Windows.Forms.DialogResult.Yes Then
                     'call code to upgrade
-                    Dim upgradeURL As String = "https://software.example/?expand=GSMSK"
+                    Dim upgradeURL As String = My.Settings.UpdateDownloadUrl
                     Me.Cursor = Cursors.WaitCursor
                     Process.Start(upgradeURL)
                     Me.Cursor = Cursors.Default

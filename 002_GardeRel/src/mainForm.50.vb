@@ -236,7 +236,7 @@ Partial Public Class mainForm
     Public Shared Function CheckForInternetConnection() As Boolean
         Try
             Dim myWebClient = New System.Net.WebClient()
-            myWebClient.OpenRead("http://www.google.com")
+            myWebClient.OpenRead(My.Settings.InternetCheckUrl)
             Return True
         Catch
             Return False

@@ -43,6 +43,87 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://cloud.example/api/v1/dat/login")>  _
+        Public ReadOnly Property CloudLoginUrl() As String
+            Get
+                Return CType(Me("CloudLoginUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://cloud.example/api/v1/dat/sites")>  _
+        Public ReadOnly Property CloudSitesUrl() As String
+            Get
+                Return CType(Me("CloudSitesUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://cloud.example/api/v1/dat/gsms/")>  _
+        Public ReadOnly Property CloudGsmsUrl() As String
+            Get
+                Return CType(Me("CloudGsmsUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://cloud.example/api/v1/dat/upload")>  _
+        Public ReadOnly Property CloudUploadUrl() As String
+            Get
+                Return CType(Me("CloudUploadUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.google.com")>  _
+        Public ReadOnly Property InternetCheckUrl() As String
+            Get
+                Return CType(Me("InternetCheckUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://upgrade.example/LatestSoftware/GSMSK/version.txt")>  _
+        Public ReadOnly Property UpdateVersionUrl() As String
+            Get
+                Return CType(Me("UpdateVersionUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://software.example/?expand=GSMSK")>  _
+        Public ReadOnly Property UpdateDownloadUrl() As String
+            Get
+                Return CType(Me("UpdateDownloadUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://api.ipify.org")>  _
+        Public ReadOnly Property PublicIpUrl() As String
+            Get
+                Return CType(Me("PublicIpUrl"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://ipv4.icanhazip.com")>  _
+        Public ReadOnly Property AdapterIpUrl() As String
+            Get
+                Return CType(Me("AdapterIpUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
