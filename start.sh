@@ -3,6 +3,16 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build 002_GardeRel/src/GardeRel.vbproj -c Release -v q -nologo
+# The web service stand-in (stubs/web) on 127.0.0.1:$WEB_PORT; the program's web addresses
+# (My.Settings in GardeRel.exe.config) are pointed at it.
+dotnet build stubs/web/WebService.vbproj -c Release -v q -nologo
+WEB_PORT=${WEB_PORT:-8719} WEB_DATA=${WEB_DATA:-stubs/web/webdata.json} WEB_UPLOADS=${WEB_UPLOADS:-$(mktemp -d)}
+mkdir -p "$WEB_UPLOADS"
+mono stubs/web/bin/Release/net48/WebService.exe "$WEB_PORT" "$WEB_DATA" "$WEB_UPLOADS" >"$WEB_UPLOADS/requests.log" 2>&1 &
+WEB_PID=$!; trap 'kill $WEB_PID' EXIT
+echo "web service stand-in: 127.0.0.1:$WEB_PORT, uploads and log in $WEB_UPLOADS"
+sed -i -E "s#<value>https?://(cloud\.example|www\.google\.com|upgrade\.example|software\.example|api\.ipify\.org|ipv4\.icanhazip\.com|127\.0\.0\.1:[0-9]+)#<value>http://127.0.0.1:$WEB_PORT#" \
+  002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
 export MONO_IOMAP=all LANG=en_GB.UTF-8
 RUN="mono 002_GardeRel/src/bin/Release/net48/GardeRel.exe"
-if [ -z "$DISPLAY" ]; then exec xvfb-run -a -s "-screen 0 1400x1000x24" $RUN; else exec $RUN; fi
+if [ -z "$DISPLAY" ]; then xvfb-run -a -s "-screen 0 1400x1000x24" $RUN; else $RUN; fi
