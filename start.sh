@@ -13,6 +13,11 @@ WEB_PID=$!; trap 'kill $WEB_PID' EXIT
 echo "web service stand-in: 127.0.0.1:$WEB_PORT, uploads and log in $WEB_UPLOADS"
 sed -i -E "s#<value>https?://(cloud\.example|www\.google\.com|upgrade\.example|software\.example|api\.ipify\.org|ipv4\.icanhazip\.com|127\.0\.0\.1:[0-9]+)#<value>http://127.0.0.1:$WEB_PORT#" \
   002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
+# All these addresses now share one loopback address, for which Mono (unlike .NET, which sets no
+# limit for loopback) keeps to 2 open connections, and the program leaves some answers open.
+grep -q connectionManagement 002_GardeRel/src/bin/Release/net48/GardeRel.exe.config || sed -i \
+  's#</configuration>#  <system.net><connectionManagement><add address="*" maxconnection="100" /></connectionManagement></system.net>\n</configuration>#' \
+  002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
 export MONO_IOMAP=all LANG=en_GB.UTF-8
 RUN="mono 002_GardeRel/src/bin/Release/net48/GardeRel.exe"
 if [ -z "$DISPLAY" ]; then xvfb-run -a -s "-screen 0 1400x1000x24" $RUN; else $RUN; fi

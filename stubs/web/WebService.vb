@@ -20,7 +20,7 @@ Module WebService
         Console.WriteLine("listening on 127.0.0.1:" & args(0))
         Do
             Dim ctx = listener.GetContext()
-            Dim status As Integer, text As String
+            Dim status As Integer = 0, text As String = ""
             Try
                 Answer(ctx.Request, status, text)
             Catch ex As Exception
