@@ -108,15 +108,20 @@ Public Class WebServiceTests
         Dim dialog As New datToCloud(Form.fVXDatFiles)
         dialog.TBEmail.Text = "ann@site.test"
         dialog.TBPassword.Text = "door1234"
-        Run(dialog, "BuNext_Click")
-        Assert.Equal({"Park House"}, dialog.CoSites.Items.Cast(Of String)())
-        dialog.CoSites.SelectedIndex = 0
-        Run(dialog, "BuNext_Click")
-        Assert.Equal({"Front gate"}, dialog.CoGSMs.Items.Cast(Of String)())
-        dialog.CoGSMs.SelectedIndex = 0
+        Dim sites, gsms As String()
+        Dim shown = Answering(DialogResult.Yes,
+            Sub()
+                Run(dialog, "BuNext_Click")
+                sites = dialog.CoSites.Items.Cast(Of String)().ToArray()
+                dialog.CoSites.SelectedIndex = 0
+                Run(dialog, "BuNext_Click")
+                gsms = dialog.CoGSMs.Items.Cast(Of String)().ToArray()
+                dialog.CoGSMs.SelectedIndex = 0
+                Run(dialog, "BuNext_Click")
+            End Sub)
 
-        Dim shown = Answering(DialogResult.Yes, Sub() Run(dialog, "BuNext_Click"))
-
+        Assert.Equal({"Park House"}, sites)
+        Assert.Equal({"Front gate"}, gsms)
         Assert.Equal({"MessageBoxForm: " & Form.RM.GetString("warningCloudUpload", Form.culture),
                       "MessageBoxForm: " & Form.RM.GetString("cloudUploadOK", Form.culture)}, shown)
         Assert.Equal(IO.File.ReadAllText(file), IO.File.ReadAllText(Path.Combine(Folder, "uploads", "7", "71", "site.dat")))
