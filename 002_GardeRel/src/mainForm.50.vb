@@ -98,6 +98,9 @@ Partial Public Class mainForm
 
         ' When the form is not visible, a click changes nothing and no data is saved or redrawn.
         If Visible Then
+            ' Mono flips a radio button's Checked before Click even with AutoCheck off (.NET leaves
+            ' it alone), so it is flipped back when that left other than one level checked.
+            If ALRB.Count(Function(r) r.Checked) <> 1 Then CType(sender, RadioButton).Checked = Not CType(sender, RadioButton).Checked
             ' updatedatList runs while the old level is still checked, and updateView runs only
             ' after the new level is checked. Swapping these steps would mix up the two levels.
             updatedatList()
