@@ -12,7 +12,7 @@ Public Class EventSearch
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
         Me.Text = mainForm.RM.GetString("eventSearch", mainForm.culture)
         CBEvent99.Text = mainForm.RM.GetString("ALL", mainForm.culture)
         CBEvent0.Text = mainForm.RM.GetString("CriticalEvent", mainForm.culture)

@@ -38,12 +38,12 @@ Public Class FirmwareUpdate
 
     Public Sub New(ByRef fVXSettingsSent As VXdatFiles, ByVal UpdateType As String)
         InitializeComponent()
-        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType.Assembly)
+        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType.Assembly) With {.IgnoreCase = True}
 
         UpdatingWhat = UpdateType
         CancelPressed = False
 
-        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType.Assembly)
+        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType.Assembly) With {.IgnoreCase = True}
         If UpdatingWhat = "FW" Then
             Me.Text = mainForm.RM.GetString("FirmwareUpdate", mainForm.culture)
         Else

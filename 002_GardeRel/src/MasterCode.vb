@@ -8,7 +8,7 @@ Public Class MasterCode
         InitializeComponent()
         ' This replaces the shared mainForm.RM, so every later lookup through mainForm uses this
         ' LangRes manager.
-        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
         La4DigitMasterCode.Text = mainForm.RM.GetString("EnterMaster", mainForm.culture)
     End Sub
     Private Sub TBMastercode1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TBMastercode1.KeyPress

@@ -48,7 +48,7 @@ Partial Public Class Testfrm
     Dim tVXSerial As New VXSerial
     Private Sub Testfrm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'update localisation
-        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
         ' The resource manager is created on the shared mainForm just above, so every form that
         ' reads mainForm.RM uses this new instance from now on.
         Text = mainForm.RM.GetString("FenmenexGSMTest", mainForm.culture)

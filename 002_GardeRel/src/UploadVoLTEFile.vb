@@ -68,7 +68,7 @@ Public Class UploadVoLTEFile
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        mainForm.RM = New ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
         ' GetString returns Nothing for a missing key, which leaves that caption empty.
         Me.Text = mainForm.RM.GetString("VoLTEFiles", mainForm.culture)
         LaPrompt.Text = mainForm.RM.GetString("CommandModeContactVX", mainForm.culture)

@@ -199,7 +199,7 @@ Partial Public Class VXPrint
         PrintWhat = ""
 
         ' Must be set before Load, which reads mainForm.RM to label the Close button.
-        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
 
         aPrintDocument.DocumentName = "FENMENEX GSM"
         TempAptIndex = 0
@@ -218,7 +218,7 @@ Partial Public Class VXPrint
         ' This overload selects the event list; fVXDatFiles stays Nothing in this mode.
         PrintWhat = "EVENTS"
 
-        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
 
         aPrintDocument.DocumentName = "FENMENEX GSM EVENTS"
         TempAptIndex = 0

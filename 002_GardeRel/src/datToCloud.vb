@@ -19,7 +19,7 @@ Public Class datToCloud
 
         InitializeComponent()
         ' Loads the language strings, and every caption below is looked up with mainForm.culture.
-        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly)
+        mainForm.RM = New System.Resources.ResourceManager("GardeRel.LangRes", mainForm.GetType().Assembly) With {.IgnoreCase = True}
         dataFilePath = fVXData.DataFileName
         Me.Text = mainForm.RM.GetString("UploadDatCloud", mainForm.culture)
         BuNext.Text = mainForm.RM.GetString("BuNext", mainForm.culture)

@@ -27,7 +27,7 @@ Partial Public Class mainForm
         ' Looks up the "GardeRel.LangRes" resources in this assembly. GetString falls back to the
         ' neutral resources when the chosen culture lacks a key, and returns Nothing when no
         ' resource has the key at all.
-        RM = New System.Resources.ResourceManager("GardeRel.LangRes", Me.GetType().Assembly)
+        RM = New System.Resources.ResourceManager("GardeRel.LangRes", Me.GetType().Assembly) With {.IgnoreCase = True}
         Me.Text = RM.GetString("FenmenexGSMIntercom", culture) + " " + My.Application.Info.Version.ToString
         FileMenuItem.Text = RM.GetString("mnuFile", culture)
         NewMenuItem.Text = RM.GetString("mnuNew", culture)
