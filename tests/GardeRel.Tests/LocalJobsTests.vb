@@ -3,11 +3,16 @@ Imports GardeRel
 
 ' The local jobs (no panel): File menu, grid editing rules, holidays, find and sort, language, About.
 Public Class LocalJobsTests
+    Implements IDisposable
     Private Shared ReadOnly SettingsFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "VIDEXGSM", "ZENNONIASettings.dat")
     Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "GardeRelLocal" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(Dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Dir, True)
     End Sub
 
     ' A new mainForm set to a panel model, as the PanelTypeDialog leaves it when no panel answers.
