@@ -295,7 +295,7 @@ Public Class LocalJobsTests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsVersionAndTestModeOpensTestForm()
+    Public Sub AboutShowsVersionAndTestModeEntryIsEnabled()
         Dim f = NewForm("VXC")
         Dim msg = Answer("OK", Sub() Fire(f, "AboutToolStripMenuItem_Click", f.AboutToolStripMenuItem))
         Assert.Contains(GetType(mainForm).Assembly.GetName().Version.ToString(), msg)
