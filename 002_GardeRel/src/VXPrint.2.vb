@@ -74,6 +74,9 @@ Partial Public Class VXPrint
             aPrintDocument.PrinterSettings.PrinterName = APrintDialog.PrinterSettings.PrinterName
             aPrintDocument.PrinterSettings.Copies = APrintDialog.PrinterSettings.Copies
             aPrintDocument.PrinterSettings.Collate = APrintDialog.PrinterSettings.Collate
+            ' Mono's preview control leaves its preview controller on the document; the printer
+            ' takes the document's default controller.
+            aPrintDocument.PrintController = New StandardPrintController()
 
             ' Any print exception is caught so the reset below still runs.
             Try
@@ -122,5 +125,85 @@ Partial Public Class VXPrint
         mainForm.RM.GetString("Laof", mainForm.culture) + " " + TotalPrintPages.ToString
 
     End Sub
+
+    Dim PrintLines As List(Of String)
+    Dim PrintFont As New Font(FontFamily.GenericMonospace, 9)
+
+    ''' <summary>
+    ''' Draws page fPageNumber: a title line with the page label, then the next slice of
+    ''' PrintLines. The preview runs from page 1; TSBPrint_Click sets fPageNumber to the From page
+    ''' and APrintRangeTo to the To page (0 for all pages). After the last page fPageNumber is 1
+    ''' again and the page label and paging buttons show the page count.
+    ''' </summary>
+    Private Sub aPrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles aPrintDocument.PrintPage
+        Dim LineHeight As Single = PrintFont.GetHeight(e.Graphics)
+        ' The title line and a blank line take two lines of every page.
+        Dim PageLines As Integer = Math.Max(1, CInt(Int(e.MarginBounds.Height / LineHeight)) - 2)
+        Dim Y As Single = e.MarginBounds.Top
+        Dim LastPage As Integer
+
+        If PrintLines Is Nothing Then MakePrintLines()
+        TotalPrintPages = Math.Max(1, CInt(Math.Ceiling(PrintLines.Count / PageLines)))
+
+        e.Graphics.DrawString(aPrintDocument.DocumentName & "   " & DeviceType & "   " & PageLabel(), PrintFont, Brushes.Black, e.MarginBounds.Left, Y)
+        Y += LineHeight
+        For i As Integer = (fPageNumber - 1) * PageLines To Math.Min(fPageNumber * PageLines, PrintLines.Count) - 1
+            Y += LineHeight
+            e.Graphics.DrawString(PrintLines(i), PrintFont, Brushes.Black, e.MarginBounds.Left, Y)
+        Next
+
+        LastPage = TotalPrintPages
+        If APrintRangeTo > 0 Then LastPage = APrintRangeTo
+        fPageNumber = fPageNumber + 1
+        e.HasMorePages = fPageNumber <= LastPage
+        If Not e.HasMorePages Then
+            fPageNumber = 1
+            LaPageNo.Text = PageLabel()
+            BuPageUp.Enabled = TotalPrintPages > 1
+        End If
+    End Sub
+
+    Private Function PageLabel() As String
+        Return fPageNumber.ToString + " " + mainForm.RM.GetString("Laof", mainForm.culture) + " " + TotalPrintPages.ToString
+    End Function
+
+    ''' <summary>
+    ''' One text line per printed line. Events: date, time, type and name of each row. Otherwise
+    ''' the settings records 0 to 49 that are not blank, then the call records 50 to 549 that hold
+    ''' a telephone, divert, apartment number or name, in the layout updatedatList writes (number
+    ''' 1-4, telephone 5-36, divert 37-68, apartment 69-74, name 75-90).
+    ''' </summary>
+    Private Sub MakePrintLines()
+        Dim RM As Resources.ResourceManager = mainForm.RM
+        Dim Rec As String
+        PrintLines = New List(Of String)
+        If PrintWhat = "EVENTS" Then
+            PrintLines.Add(Col(RM.GetString("TheDate", mainForm.culture), 10) & Col(RM.GetString("TheTime", mainForm.culture), 10) & _
+                           Col(RM.GetString("TheEvent", mainForm.culture), 36) & RM.GetString("TheData", mainForm.culture))
+            For Each EventRow As String() In SentEventsList
+                PrintLines.Add(Col(EventRow(2), 10) & Col(EventRow(3), 10) & Col(EventRow(0), 36) & EventRow(1))
+            Next
+        Else
+            PrintLines.Add(RM.GetString("Settings", mainForm.culture))
+            For i As Integer = 0 To 49
+                If Trim(fVXDatFiles(i)) <> "" Then PrintLines.Add(Col(i.ToString, 5) & Trim(fVXDatFiles(i)))
+            Next
+            PrintLines.Add("")
+            PrintLines.Add(RM.GetString("CallSetup", mainForm.culture))
+            PrintLines.Add(Col("", 5) & Col(RM.GetString("AptNo", mainForm.culture), 8) & Col(RM.GetString("Name", mainForm.culture), 18) & _
+                           Col(RM.GetString("TeleNo", mainForm.culture), 22) & RM.GetString("DivTeleNo", mainForm.culture))
+            For i As Integer = 50 To Math.Min(549, fVXDatFiles.GetListCount - 1)
+                Rec = fVXDatFiles(i)
+                If Trim(Mid(Rec, 5, 86)) <> "" Then
+                    PrintLines.Add(Col(Trim(Mid(Rec, 1, 4)), 5) & Col(Trim(Mid(Rec, 69, 6)), 8) & Col(Trim(Mid(Rec, 75, 16)), 18) & _
+                                   Col(Trim(Mid(Rec, 5, 32)), 22) & Trim(Mid(Rec, 37, 32)))
+                End If
+            Next
+        End If
+    End Sub
+
+    Private Function Col(ByVal Text As String, ByVal Width As Integer) As String
+        Return (Text & "").PadRight(Width)
+    End Function
 
 End Class
