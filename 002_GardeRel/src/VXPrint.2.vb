@@ -77,6 +77,9 @@ Partial Public Class VXPrint
             ' Mono's preview control leaves its preview controller on the document; the printer
             ' takes the document's default controller.
             aPrintDocument.PrintController = New StandardPrintController()
+            ' Mono's preview control leaves its preview controller on the document; the printer
+            ' takes the document's default controller.
+            aPrintDocument.PrintController = New StandardPrintController()
 
             ' Any print exception is caught so the reset below still runs.
             Try
