@@ -75,11 +75,11 @@ Partial Public Class VXPrint
             aPrintDocument.PrinterSettings.Copies = APrintDialog.PrinterSettings.Copies
             aPrintDocument.PrinterSettings.Collate = APrintDialog.PrinterSettings.Collate
             ' Mono's preview control leaves its preview controller on the document; the printer
-            ' takes the document's default controller.
-            aPrintDocument.PrintController = New StandardPrintController()
+            ' takes the standard controller (Mono's stand-in for it).
+            aPrintDocument.PrintController = New MonoPrintController()
             ' Mono's preview control leaves its preview controller on the document; the printer
-            ' takes the document's default controller.
-            aPrintDocument.PrintController = New StandardPrintController()
+            ' takes the standard controller (Mono's stand-in for it).
+            aPrintDocument.PrintController = New MonoPrintController()
 
             ' Any print exception is caught so the reset below still runs.
             Try
@@ -139,7 +139,9 @@ Partial Public Class VXPrint
     ''' again and the page label and paging buttons show the page count.
     ''' </summary>
     Private Sub aPrintDocument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles aPrintDocument.PrintPage
-        Dim LineHeight As Single = PrintFont.GetHeight(e.Graphics)
+        ' Page units are hundredths of an inch on the preview and on the printer alike, so the line
+        ' height at 100 dpi puts the same lines on each page of both.
+        Dim LineHeight As Single = PrintFont.GetHeight(100)
         ' The title line and a blank line take two lines of every page.
         Dim PageLines As Integer = Math.Max(1, CInt(Int(e.MarginBounds.Height / LineHeight)) - 2)
         Dim Y As Single = e.MarginBounds.Top
