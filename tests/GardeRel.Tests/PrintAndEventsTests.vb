@@ -8,6 +8,12 @@ Imports GardeRel
 ' Print preview pages (Mono renders them only with a printer installed: CUPS with cups-pdf) and
 ' the Events tab: open, search, reset.
 Public Class PrintAndEventsTests
+    Implements IDisposable
+
+    ' VXPrint and these tests use the program's default mainForm; each test leaves none behind.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.GardeRel.My.MyProject.Forms.mainForm = Nothing
+    End Sub
 
     ' Events as the download writes them (StoreEventsInXML): code, data, dd/mm/yy date, time.
     Private Shared ReadOnly SampleEvents As String()() = {
