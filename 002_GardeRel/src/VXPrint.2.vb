@@ -77,9 +77,6 @@ Partial Public Class VXPrint
             ' Mono's preview control leaves its preview controller on the document; the printer
             ' takes the standard controller (Mono's stand-in for it).
             aPrintDocument.PrintController = New MonoPrintController()
-            ' Mono's preview control leaves its preview controller on the document; the printer
-            ' takes the standard controller (Mono's stand-in for it).
-            aPrintDocument.PrintController = New MonoPrintController()
 
             ' Any print exception is caught so the reset below still runs.
             Try
