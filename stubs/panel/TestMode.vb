@@ -28,7 +28,7 @@ Public Class PanelExtras
         Dim out As New List(Of Byte())
         Select Case ChrW(frame(0))
             Case "T"c, "S"c
-                out.AddRange(Pause(300))
+                out.AddRange(Pause(2))
                 out.AddRange(coreSaid)
             Case "f"c
                 Loader.Take(frame)
@@ -36,11 +36,11 @@ Public Class PanelExtras
             Case "p"c, "j"c
                 out.Add(Ack)
                 Dim done = If(frame(0) = AscW("p"c), Loader.FinishFirmware(frame), Loader.FinishVoiceBlock(frame))
-                out.AddRange(Pause(If(frame(0) = AscW("p"c), 1000, 300)))
+                out.AddRange(Pause(If(frame(0) = AscW("p"c), 2, 0)))
                 out.Add(Ascii(If(done, "P", "F")))
             Case "t"c : out.AddRange(TestCommand(frame))
             Case "m"c
-                out.AddRange(Pause(500))
+                out.AddRange(Pause(2))
                 out.Add(Reply("m"c, Ascii(If(Modem.SimReady, "+CPIN: READY", "+CPIN: NO SIM") & """")))
             Case "h"c
                 Modem.Command("AT+CRESET")
@@ -78,10 +78,9 @@ Public Class PanelExtras
             Case "1"c, "2"c : VoiceProgramming = (sub1 = "1"c)
             Case "3"c
                 ' The I/O test: the GSM checks, then each input as the panel sees it change.
-                out.AddRange(Pause(1000))
+                out.AddRange(Pause(2))
                 out.Add(Reply("M"c, Ascii(Pass(Modem.IsOn) & Pass(Modem.SimReady) & Pass(Modem.IsOn AndAlso Modem.Signal < 99))))
                 For Each code In InputCodes()
-                    out.AddRange(Pause(300))
                     out.Add(Reply("b"c, New Byte() {code}))
                 Next
             Case "4"c : Diagnostics = False
@@ -92,7 +91,7 @@ Public Class PanelExtras
                     Next
                     Core.Save(0, PanelCore.EventBase)
                 End SyncLock
-                out.AddRange(Pause(2000))
+                out.AddRange(Pause(4))
                 out.Add(Ack)
             Case "6"c : Diagnostics = True
             Case "r"c : RecordStart = DateTime.Now
@@ -118,10 +117,11 @@ Public Class PanelExtras
         Return If(ok, "P", "F")
     End Function
 
-    ' Time for the line to wait: PanelLine leaves 100 ms between the answers it sends.
-    Private Shared Function Pause(ms As Integer) As List(Of Byte())
+    ' Time for the line to wait: PanelLine pauses between the answers it sends, so each empty
+    ' answer adds one pause.
+    Private Shared Function Pause(count As Integer) As List(Of Byte())
         Dim out As New List(Of Byte())
-        For i = 1 To ms \ 100
+        For i = 1 To count
             out.Add(New Byte() {})
         Next
         Return out
