@@ -4,7 +4,7 @@ Imports GardeRel
 
 ' Firmware and voice uploads, Test Mode and the VoLTE files form against the panel stand-in.
 Public Class FirmwareTestModeVoLTETests
-    Implements IClassFixture(Of PanelLineFixture)
+    Implements IClassFixture(Of PanelLineFixture), IDisposable
     Private ReadOnly Line As PanelLineFixture
     Private ReadOnly Form As mainForm = Global.GardeRel.My.MyProject.Forms.mainForm
     ' What the message boxes the program showed said, closed as they came up.
@@ -24,6 +24,11 @@ Public Class FirmwareTestModeVoLTETests
     Private Sub CloseMessageBoxes()
         Closer = New System.Windows.Forms.Timer With {.Interval = 100}
         Closer.Start()
+    End Sub
+
+    ' Other tests read the message boxes they cause, so the closer goes with the test.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Closer IsNot Nothing Then Closer.Dispose()
     End Sub
 
     Private Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
