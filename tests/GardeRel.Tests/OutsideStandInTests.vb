@@ -11,6 +11,8 @@ Public Class OutsideStandInTests
 
     Public Sub New()
         Directory.CreateDirectory(folder)
+        form.SaveFileDialog1.InitialDirectory = folder
+        form.OpenFileDialog1.InitialDirectory = folder
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -142,5 +144,14 @@ Public Class OutsideStandInTests
         Assert.Equal("4660", form.TBProxCodeU0.Text)
         Dim row = form.TBProxID0.Text.Trim().PadRight(4) & "4660".PadRight(8) & "22136".PadRight(8)
         Assert.Contains(Enumerable.Range(0, form.fVXDatFiles.GetListCount).Select(Function(n) form.fVXDatFiles(n)), Function(line) line.StartsWith(row))
+    End Sub
+
+    <Fact>
+    Public Sub WithNoReaderPluggedInTheReadButtonsStayOff()
+        form.fVXSerial.DeviceType = "VX5"
+        HoldingCard(Nothing, AddressOf ShowProxTab)
+
+        Assert.False(form.BUFobRead0.Enabled)
+        Assert.False(form.GBBatchFobs.Enabled)
     End Sub
 End Class
