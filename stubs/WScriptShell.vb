@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 
 <ProgId("WScript.Shell")>
 Public Class WshShell
-    Public Function Popup(text As String, Optional secondsToWait As Integer = 0, Optional title As String = "", Optional type As Integer = 0) As Integer
+    Public Function Popup(text As String, Optional secondsToWait As Integer = 0, Optional title As String = "") As Integer
         Using box As New Form With {.Text = title, .FormBorderStyle = FormBorderStyle.FixedDialog, .MinimizeBox = False, .MaximizeBox = False,
                                     .StartPosition = FormStartPosition.CenterScreen, .ShowInTaskbar = False, .TopMost = True,
                                     .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Padding = New Padding(12)}
