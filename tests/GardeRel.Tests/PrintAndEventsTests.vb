@@ -57,6 +57,8 @@ Public Class PrintAndEventsTests
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
         Dim form = Global.GardeRel.My.MyProject.Forms.mainForm
         Dim Name = EventsFile()
+        ' The dialog starts in the file's folder: the one Mono remembers may be gone.
+        form.xmlOpenDialog.InitialDirectory = Path.GetDirectoryName(Name)
         WhenShown(Of Form)(Sub(d)
                                ' Mono's file dialog is a form of its own: type the name, press Open.
                                Dim All = Descendants(d).ToList()
