@@ -253,13 +253,14 @@ Partial Public Class DataRdWr
         ' characters is still written whole and pushes later columns right.
         If tempInteger > 32 Then : tempInteger = 32 : End If
         ' Above address 99 the two slots are 98 to 129 and 130 to 161; otherwise they are 4 to 35
-        ' and 36 to 67. Writing the odd slot at 130 drops everything after it.
+        ' and 36 to 67.
         If EEAddr > 99 Then
             If Not odd Then
                 temp1 = fVXDatfiles.GetSubString(DatFileLocation, 0, 98) + fVXSerial.GetTeleAsString +
                     Space(32 - tempInteger) + fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 130)
             Else
-                temp1 = fVXDatfiles.GetSubString(DatFileLocation, 0, 130) + fVXSerial.GetTeleAsString + Space(32 - tempInteger)
+                temp1 = fVXDatfiles.GetSubString(DatFileLocation, 0, 130) + fVXSerial.GetTeleAsString + Space(32 - tempInteger) +
+                    fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 162)
             End If
         Else
             If Not odd Then

@@ -1,5 +1,8 @@
+Imports System.Net
 Imports System.Reflection
+Imports System.Threading
 Imports GardeRel
+Imports Panel
 
 ' The program's remote server session (mainForm.55-66.vb): the request frames it queues, the
 ' replies it decodes, and jobs run over a session with the panel stand-in (stubs/panel).
@@ -20,6 +23,82 @@ Public Class ServerSessionTests
 
     Private Shared Function Bytes(s As String) As Byte()
         Return System.Text.Encoding.ASCII.GetBytes(s)
+    End Function
+
+    Private Shared Sub Click(form As mainForm, handler As String, Optional sender As Object = Nothing)
+        Invoke(form, handler, If(sender, New Object), EventArgs.Empty)
+    End Sub
+
+    ' Runs the form's message loop until the condition holds; the session's replies, the server
+    ' timer and the message boxes of the server thread all need it.
+    Private Shared Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        Do Until condition()
+            If DateTime.Now > until Then Throw New TimeoutException()
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' Answers the first message box the server thread shows (the SMS text, the clear-log
+    ' question) with its default button.
+    Private Shared Function CloseMessage() As Boolean
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not TypeOf f Is mainForm AndAlso f.Visible Then
+                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ' RUN SERVER on a free loopback port, the SMS message closed, and the panel stand-in calling
+    ' in as it does after the SMS; returns once the program shows the panel online.
+    Private Shared Function StartSession(form As mainForm, panel As PanelCore) As Thread
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        form.LaLocalIP.Text = "127.0.0.1"
+        form.TBPort.Text = port.ToString()
+        Click(form, "BUConnectAsServer_Click")
+        WaitFor(AddressOf CloseMessage)
+        Dim session As New PanelSession(panel, "127.0.0.1:" & port) With {.PollPause = 200}
+        Dim t As New Thread(AddressOf session.Run) With {.IsBackground = True}
+        t.Start()
+        WaitFor(Function() form.fVXSerial.ServerOnlineStatus AndAlso form.fVXSerial.DeviceType = panel.Model AndAlso form.pendingRequests.Count = 0)
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub SessionUploadsACallRowAndDownloadsTheCallsBack()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        StartSession(form, panel)
+        Assert.Equal(panel.Firmware, form.FirmwareVer.Substring(form.FirmwareVer.Length - panel.Firmware.Length))
+        Assert.Equal(RM_Connected(form), form.LaServer.Text)
+
+        ' Row 0 of CALL SETUP is button 1, records 0-1 and 100-101 of the panel.
+        form.teleNoTextBox0.Text = "0123456789"
+        form.fVXDatFiles.FlagSaveRequired = False
+        Click(form, "BuUpdateApt0_Click", form.BuUpdateApt0)
+        WaitFor(Function() form.pendingRequests.Count = 0)
+        Dim uploaded = form.fVXDatFiles.GetListLine(50)
+        Assert.NotEqual(255, panel.Memory(0))
+
+        form.teleNoTextBox0.Text = ""
+        form.updatedatList()
+        Assert.NotEqual(uploaded, form.fVXDatFiles.GetListLine(50))
+        form.fVXDatFiles.FlagSaveRequired = False
+        Click(form, "DownloadCallsMenuItem1_Click")
+        Assert.Equal(25, form.pendingRequests.Count)
+        WaitFor(Function() form.pendingRequests.Count = 0)
+        Assert.Equal(uploaded, form.fVXDatFiles.GetListLine(50))
+        Assert.Equal("0123456789", form.teleNoTextBox0.Text)
+    End Sub
+
+    Private Shared Function RM_Connected(form As mainForm) As String
+        Return form.RM.GetString("Connected", form.culture)
     End Function
 
     <Fact>
