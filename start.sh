@@ -2,7 +2,8 @@
 # Builds GardeRel and starts it under Mono (inside Xvfb where there is no display).
 # Beside it runs the panel stand-in on a serial line (PANEL=0 leaves it out): socat joins
 # /dev/ttyUSB0 to the panel's end; PANEL_MODEL picks the model (default VXE), PANEL_LOCKED=1
-# starts it locked behind its master code.
+# starts it locked behind its master code. PANEL_SERVER=HOST:PORT (the LANIP and PORT the program
+# shows) makes the same panel also call the program's server for a remote session.
 set -e
 cd "$(dirname "$0")"
 dotnet build 002_GardeRel/src/GardeRel.vbproj -c Release -v q -nologo
@@ -13,7 +14,7 @@ if [ "${PANEL:-1}" != 0 ]; then
   socat pty,raw,echo=0,link=/dev/ttyUSB0 pty,raw,echo=0,link=stubs/panel/bin/panel.tty & SOCAT=$!
   while [ ! -e stubs/panel/bin/panel.tty ]; do sleep 0.1; done
   mono stubs/panel/bin/Release/net48/Panel.exe --port stubs/panel/bin/panel.tty \
-    --memory stubs/panel/bin/panel-memory.bin --model "${PANEL_MODEL:-VXE}" ${PANEL_LOCKED:+--locked} & PANELPID=$!
+    --memory stubs/panel/bin/panel-memory.bin --model "${PANEL_MODEL:-VXE}" ${PANEL_LOCKED:+--locked} ${PANEL_SERVER:+--server $PANEL_SERVER} & PANELPID=$!
   trap 'kill $PANELPID $SOCAT' EXIT
   export LD_PRELOAD="$PWD/stubs/line/bin/ptyioctl.so"
 fi

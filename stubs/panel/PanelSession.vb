@@ -3,7 +3,8 @@
 ' names its model, asks for requests and answers each from the same PanelCore memory and
 ' answers that serve the serial line. The program sends a request as "$" Base64 "$"; the panel
 ' answers in bare Base64.
-' Panel.exe --server HOST:PORT [--model VXE] [--memory FILE] ...   (HOST: the program's LANIP)
+' Panel.exe --server HOST:PORT [--port PATH] [--model VXE] [--memory FILE] ...
+' (HOST:PORT: the program's LANIP and PORT; with --port the serial line runs beside it.)
 Partial Public Class PanelCore
     Public Imei As String = "356938041234567"
     Public ServiceProvider As String = "Vodafone UK"
@@ -76,6 +77,19 @@ Public Class PanelSession
         Me.Core = core
         Host = server.Substring(0, server.LastIndexOf(":"c))
         Port = CInt(server.Substring(server.LastIndexOf(":"c) + 1))
+    End Sub
+
+    ' The panel calls in every two seconds until a server takes the call (as after the SMS),
+    ' and again after each session.
+    Public Shared Sub CallIn(core As PanelCore, server As String)
+        Console.WriteLine("Panel " & core.Model & " calls " & server)
+        Do
+            Try
+                Call New PanelSession(core, server).Run()
+            Catch ex As Exception When TypeOf ex Is Net.Sockets.SocketException OrElse TypeOf ex Is IOException
+            End Try
+            Thread.Sleep(2000)
+        Loop
     End Sub
 
     ' Calls the server, names the model ("VXE" is the type reply V plus "XE"), then answers each

@@ -2,6 +2,7 @@
 ' line (one end of a socat pty pair) and answers there what PanelCore answers.
 ' Panel.exe --port PATH [--memory FILE] [--model VXH] [--locked] [--firmware 4.07]
 '           [--balance 15.00] [--signal 21]
+' Panel.exe --server HOST:PORT [--port PATH] ...: also calls the program's server (PanelSession.vb)
 Public Class PanelLine
     Private ReadOnly Core As PanelCore
     Private ReadOnly PortPath As String
@@ -59,6 +60,10 @@ Public Module Program
         If opt.ContainsKey("firmware") Then core.Firmware = opt("firmware")
         If opt.ContainsKey("balance") Then core.Balance = Decimal.Parse(opt("balance"), inv)
         If opt.ContainsKey("signal") Then core.Signal = CInt(opt("signal"))
+        If opt.ContainsKey("server") Then
+            If opt.ContainsKey("port") Then Call New PanelLine(core, opt("port")).Start()
+            PanelSession.CallIn(core, opt("server")) : Return
+        End If
         Console.WriteLine("Panel " & core.Model & If(core.Locked, " (locked)", "") & " on " & opt("port"))
         Call New PanelLine(core, opt("port")).Run()
     End Sub
