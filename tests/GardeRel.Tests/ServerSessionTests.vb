@@ -40,16 +40,37 @@ Public Class ServerSessionTests
         Loop
     End Sub
 
-    ' Answers the first message box the server thread shows (the SMS text, the clear-log
-    ' question) with its default button.
-    Private Shared Function CloseMessage() As Boolean
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not TypeOf f Is mainForm AndAlso f.Visible Then
-                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
-                Return True
-            End If
+    Private Shared Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each inner In AllControls(c)
+                Yield inner
+            Next
         Next
-        Return False
+    End Function
+
+    ' Answers the next dialog that opens, on whichever thread shows it (the SMS message, a popup,
+    ' the AT input box, the clear-log question): types the text, if any, into its first text
+    ' box (or file name box) and presses the button; gives back the dialog's title and texts.
+    Private Shared Function AnswerNext(button As String, Optional typed As String = Nothing) As Tasks.Task(Of String)
+        Return Tasks.Task.Run(Function()
+                                  Do
+                                      Thread.Sleep(50)
+                                      Try
+                                          For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                              If TypeOf f Is mainForm OrElse Not f.Visible Then Continue For
+                                              Return CStr(f.Invoke(Function()
+                                                                       Dim texts = f.Text & ": " & String.Join(" ", AllControls(f).Select(Function(c) c.Text))
+                                                                       If typed IsNot Nothing Then AllControls(f).First(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).Text = typed
+                                                                       Dim b = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(c) c.Text.Replace("&", "") = button)
+                                                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                                                       Return texts
+                                                                   End Function))
+                                          Next
+                                      Catch ex As InvalidOperationException
+                                      End Try
+                                  Loop
+                              End Function)
     End Function
 
     ' RUN SERVER on a free loopback port, the SMS message closed, and the panel stand-in calling
@@ -61,8 +82,9 @@ Public Class ServerSessionTests
         probe.Stop()
         form.LaLocalIP.Text = "127.0.0.1"
         form.TBPort.Text = port.ToString()
+        Dim sms = AnswerNext("OK")
         Click(form, "BUConnectAsServer_Click")
-        WaitFor(AddressOf CloseMessage)
+        WaitFor(Function() sms.IsCompleted)
         Dim session As New PanelSession(panel, "127.0.0.1:" & port) With {.PollPause = 200}
         Dim t As New Thread(AddressOf session.Run) With {.IsBackground = True}
         t.Start()
@@ -100,6 +122,96 @@ Public Class ServerSessionTests
     Private Shared Function RM_Connected(form As mainForm) As String
         Return form.RM.GetString("Connected", form.culture)
     End Function
+
+    <Fact>
+    Public Sub ImeiSpnAndAtRepliesArePoppedUp()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        StartSession(form, panel)
+
+        Dim shown = AnswerNext("OK")
+        Click(form, "BuIMEI_Click")
+        WaitFor(Function() shown.IsCompleted)
+        Assert.Equal("IMEI: " & panel.Imei & " OK", shown.Result)
+
+        shown = AnswerNext("OK")
+        Click(form, "BuSPN_Click")
+        WaitFor(Function() shown.IsCompleted)
+        Assert.Equal("Service Provider: " & panel.ServiceProvider & " OK", shown.Result)
+
+        ' The AT command is typed into an input box; the modem's answer pops up.
+        Dim typed = AnswerNext("OK", "AT+CGSN")
+        Click(form, "BuATTest_Click")
+        Assert.Contains("Enter command", typed.Result)
+        shown = AnswerNext("OK")
+        WaitFor(Function() shown.IsCompleted)
+        Assert.Contains(panel.Imei, shown.Result)
+        Assert.StartsWith("AT REPLY", shown.Result)
+    End Sub
+
+    <Fact>
+    Public Sub EventLogDownloadStoresTheEventsAndClearsThePanelLog()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        panel.LogEvent(3, 0)
+        panel.LogEvent(9, 0)
+        StartSession(form, panel)
+        Dim xml = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+
+        ' What Server_DownloadEvents_Range does once its file dialog is answered: the header read.
+        GetType(mainForm).GetField("TempXMLFileName", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, xml)
+        form.pendingRequests.Add(form.ConvertToBase64("L"c, "0000", 1, 0, {}, False))
+        ' Power on, calling, call ended: location 1 full, location 2 half; the log is then cleared.
+        Dim clear = AnswerNext("Yes")
+        WaitFor(Function() clear.IsCompleted)
+        WaitFor(Function() form.pendingRequests.Count = 0)
+        Dim events = CType(Field(form, "EventsArray"), List(Of List(Of String)))
+        Assert.Equal({"0", "3", "9"}, events.Select(Function(ev) ev(0)))
+        Assert.Equal(3, File.ReadAllText(xml).Split({"<EVENT>"}, StringSplitOptions.None).Length - 1)
+        Assert.Equal(New Byte() {0, 16, 0, 0, 16}, panel.Memory.Skip(PanelCore.EventBase).Take(5))
+        File.Delete(xml)
+    End Sub
+
+    <Fact>
+    Public Sub StopServerSendsThePanelToSleepAndResetsTheServerPanel()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        Dim session = StartSession(form, panel)
+        form.pendingRequests.Add("queued")
+
+        Click(form, "BuDisconnect_Click")
+        ' Only the sleep request is left; the panel answers it and ends the call.
+        Assert.Equal(New Byte() {Asc("C"), 0, 0, 1}, Convert.FromBase64String(form.pendingRequests.Single()))
+        WaitFor(Function() Not session.IsAlive)
+        WaitFor(Function() Not CBool(Field(form, "runServer")))
+        Assert.False(form.fVXSerial.ServerOnlineStatus)
+        ' The stop countdown ends on the hundredth server tick.
+        For i = 1 To 100
+            Invoke(form, "TimerServer_Tick", form, EventArgs.Empty)
+        Next
+        Assert.Equal(form.RM.GetString("ServerStopped", form.culture), form.LaServer.Text)
+        Assert.True(form.BUConnectAsServer.Enabled)
+        Assert.False(form.SHServerRec.Visible)
+        Assert.Empty(form.pendingRequests)
+    End Sub
+
+    <Fact>
+    Public Sub ClearPendingDropsTheQueueAndTheSessionGoesOn()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        Dim session = StartSession(form, panel)
+        form.fVXDatFiles.FlagSaveRequired = False
+        Click(form, "DownloadCallsMenuItem1_Click")
+        Assert.Equal(25, form.pendingRequests.Count)
+
+        Click(form, "BuClearPending_Click")
+        Assert.Empty(form.pendingRequests)
+        WaitFor(Function() form.fVXSerial.InfoStatus.StartsWith("0 "))
+        ' The panel goes on asking and the program goes on answering "nothing queued".
+        Thread.Sleep(1000)
+        Assert.True(session.IsAlive)
+        Assert.True(form.fVXSerial.ServerOnlineStatus)
+    End Sub
 
     <Fact>
     Public Sub RequestsAreFramedAsHeaderByteAddressCountAndData()
