@@ -160,7 +160,7 @@ Partial Public Class mainForm
             If clientBitField(0) Then LastEventInMSBytes = True
 
             ' The routine returns early only when both indexes are 1 and the flag is clear. Any
-            ' other case, equal indexes included, still requests a download.
+            ' other case still requests a download.
             If EventIndexFrom = EventsIndexTo And Not LastEventInMSBytes Then
                 'Nothing more to do: there are no more events to read
                 If EventIndexFrom = 1 And EventsIndexTo = 1 Then
@@ -169,7 +169,20 @@ Partial Public Class mainForm
                 End If
             End If
             'There is some data, do next read !! Calculate new index
-            Server_DownloadEvents(EventIndexFrom, EventsIndexTo)
+            If EventIndexFrom < EventsIndexTo Or (EventIndexFrom = EventsIndexTo And LastEventInMSBytes) Then
+                ' As in the serial download (DownloadEvents_USB): with the flag clear the end
+                ' location holds no event yet, and events within one location are read alone, not
+                ' as a wrapped ring.
+                If Not LastEventInMSBytes Then EventsIndexTo = EventsIndexTo - 1
+                If EventIndexFrom = EventsIndexTo Then
+                    Dim noData(-1) As Byte
+                    pendingRequests.Add(ConvertToBase64("L", EventIndexFrom.ToString("0000"), 1, 0, noData, False))
+                Else
+                    Server_DownloadEvents(EventIndexFrom, EventsIndexTo)
+                End If
+            Else
+                Server_DownloadEvents(EventIndexFrom, EventsIndexTo)
+            End If
             UpdateServerProgress = True
 
 

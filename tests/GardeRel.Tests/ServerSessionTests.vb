@@ -297,16 +297,23 @@ Public Class ServerSessionTests
     Public Sub EventHeaderQueuesTheReadsAndBlocksAddEvents()
         Dim form As New mainForm
         form.fVXSerial.DeviceType = "VXE"
-        ' Header word (address 0): last event at byte 3 * 16, reading from byte 1 * 16.
-        Dim header As New List(Of Byte) From {Asc("L"), 0, 0, 1, 0, 3 * 16, 0, 0, 1 * 16}
+        ' Header word (address 0): end location 1 holding events in both halves (flag set), start 1.
+        ' As on the serial line, that one location is read, not the whole ring.
+        Dim header As New List(Of Byte) From {Asc("L"), 0, 0, 1, 0, 1 * 16, 1, 0, 1 * 16}
         header.AddRange(New Byte(10) {})
         form.pendingRequests.Add("header")
         Assert.Equal(2, Decode(form, header.ToArray()))
-        ' Events 1 to 3 are read one word each.
-        Assert.Equal(3, form.pendingRequests.Count)
-        Assert.Equal(New Byte() {Asc("L"), 0, &H10, 1}, Convert.FromBase64String(form.pendingRequests(0)))
+        Assert.Equal(New Byte() {Asc("L"), 0, &H10, 1}, Convert.FromBase64String(form.pendingRequests.Single()))
+        ' End location 3 not yet written (flag clear): locations 1 and 2 are read, one word each.
+        form.pendingRequests.Clear()
+        header(5) = 3 * 16
+        header(6) = 0
+        form.pendingRequests.Add("header")
+        Assert.Equal(2, Decode(form, header.ToArray()))
+        Assert.Equal(2, form.pendingRequests.Count)
+        form.pendingRequests.Add("third")
 
-        ' A word holds two events: record/id bytes, then day, month, year, hour, minute, second.
+        ' A word holds two events: code and data bytes, then year, month, day, hour, minute, second.
         Dim block As New List(Of Byte) From {Asc("L"), 0, &H10, 1}
         block.AddRange({&H8, &H5, 14, 12, 26, 10, 30, 15, &H8, &H6, 15, 12, 26, 11, 0, 0})
         Assert.Equal(2, Decode(form, block.ToArray()))
