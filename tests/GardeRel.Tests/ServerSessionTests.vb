@@ -92,11 +92,17 @@ Public Class ServerSessionTests
         Return t
     End Function
 
+    ' STOP SERVER at the end of a test, so no server loop outlives it.
+    Private Shared Sub EndSession(form As mainForm, session As Thread)
+        Click(form, "BuDisconnect_Click")
+        WaitFor(Function() Not session.IsAlive)
+    End Sub
+
     <Fact>
     Public Sub SessionUploadsACallRowAndDownloadsTheCallsBack()
         Dim form As New mainForm
         Dim panel As New PanelCore("VXE", False, "")
-        StartSession(form, panel)
+        Dim session = StartSession(form, panel)
         Assert.Equal(panel.Firmware, form.FirmwareVer.Substring(form.FirmwareVer.Length - panel.Firmware.Length))
         Assert.Equal(RM_Connected(form), form.LaServer.Text)
 
@@ -117,6 +123,7 @@ Public Class ServerSessionTests
         WaitFor(Function() form.pendingRequests.Count = 0)
         Assert.Equal(uploaded, form.fVXDatFiles.GetListLine(50))
         Assert.Equal("0123456789", form.teleNoTextBox0.Text)
+        EndSession(form, session)
     End Sub
 
     Private Shared Function RM_Connected(form As mainForm) As String
@@ -127,7 +134,7 @@ Public Class ServerSessionTests
     Public Sub ImeiSpnAndAtRepliesArePoppedUp()
         Dim form As New mainForm
         Dim panel As New PanelCore("VXE", False, "")
-        StartSession(form, panel)
+        Dim session = StartSession(form, panel)
 
         Dim shown = AnswerNext("OK")
         Click(form, "BuIMEI_Click")
@@ -147,6 +154,7 @@ Public Class ServerSessionTests
         WaitFor(Function() shown.IsCompleted)
         Assert.Contains(panel.Imei, shown.Result)
         Assert.StartsWith("AT REPLY", shown.Result)
+        EndSession(form, session)
     End Sub
 
     <Fact>
@@ -155,7 +163,7 @@ Public Class ServerSessionTests
         Dim panel As New PanelCore("VXE", False, "")
         panel.LogEvent(3, 0)
         panel.LogEvent(9, 0)
-        StartSession(form, panel)
+        Dim session = StartSession(form, panel)
         Dim xml = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
 
         ' What Server_DownloadEvents_Range does once its file dialog is answered: the header read.
@@ -170,6 +178,7 @@ Public Class ServerSessionTests
         Assert.Equal(3, File.ReadAllText(xml).Split({"<EVENT>"}, StringSplitOptions.None).Length - 1)
         Assert.Equal(New Byte() {0, 16, 0, 0, 16}, panel.Memory.Skip(PanelCore.EventBase).Take(5))
         File.Delete(xml)
+        EndSession(form, session)
     End Sub
 
     <Fact>
@@ -211,6 +220,7 @@ Public Class ServerSessionTests
         Thread.Sleep(1000)
         Assert.True(session.IsAlive)
         Assert.True(form.fVXSerial.ServerOnlineStatus)
+        EndSession(form, session)
     End Sub
 
     <Fact>
