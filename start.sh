@@ -23,6 +23,8 @@ grep -q connectionManagement 002_GardeRel/src/bin/Release/net48/GardeRel.exe.con
   's#</configuration>#  <system.net><connectionManagement><add address="*" maxconnection="100" /></connectionManagement></system.net>\n</configuration>#' \
   002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
 export MONO_IOMAP=all LANG=en_GB.UTF-8
+# Mono's file dialogs open in the desktop folder and complain when it is missing.
+mkdir -p "$HOME/Desktop"
 # Mono prints, and draws a print preview, only through an installed printer: cups-pdf's PDF queue.
 if command -v cupsd >/dev/null && [ "$(id -u)" = 0 ]; then
   pgrep -x cupsd >/dev/null || cupsd || true
