@@ -92,7 +92,7 @@ Partial Public Class mainForm
         ASCIIText = tradeCodeTextBox.Text
         exceptionflag = numberDataEnteredException(ASCIIText)
         If (exceptionflag = True) Or (ASCIIText.Length <> 4) Then
-            ExceptionMessage = RM.GetString("zAdminCodeError", culture)
+            ExceptionMessage = RM.GetString("zTradeCodeError", culture)
             ExceptionMessage = ExceptionMessage.Replace("????", ASCIIText)
             MessageBox.Show(ExceptionMessage)
             ASCIIText = "2222"
@@ -104,7 +104,7 @@ Partial Public Class mainForm
         ASCIIText = adminCodeTextBox.Text
         exceptionflag = numberDataEnteredException(ASCIIText)
         If (exceptionflag = True) Or (ASCIIText.Length <> 4) Then
-            ExceptionMessage = RM.GetString("zTradeCodeError", culture)
+            ExceptionMessage = RM.GetString("zAdminCodeError", culture)
             ExceptionMessage = ExceptionMessage.Replace("????", ASCIIText)
             MessageBox.Show(ExceptionMessage)
             ASCIIText = "0000"

@@ -290,7 +290,7 @@ Partial Public Class mainForm
                 ReceivedACK = False
                 SendTries(SEND_COMMAND, ReceivedACK, Buffer)
                 If (SEND_COMMAND = False) Or (ReceivedACK = False) Then
-                    msg = RM.GetString("UploadingSettings", culture)
+                    msg = RM.GetString("UploadingAPTFailed", culture)
                     msg = msg.Replace("xxxx", (Bfrom / 4).ToString())
                     If (UpdateLineFail = True) Then Exit Sub Else MessageBox.Show(msg)
                     UpdateLineFail = True
@@ -368,7 +368,7 @@ Partial Public Class mainForm
                 ReceivedACK = False
                 SendTries(SEND_COMMAND, ReceivedACK, Buffer)
                 If (SEND_COMMAND = False) Or (ReceivedACK = False) Then
-                    msg = RM.GetString("UploadingSettings", culture)
+                    msg = RM.GetString("UploadingAPTFailed", culture)
                     msg = msg.Replace("xxxx", (Bfrom / 4).ToString())
                     If (UpdateLineFail = True) Then Exit Sub Else MessageBox.Show(msg)
                     UpdateLineFail = True
