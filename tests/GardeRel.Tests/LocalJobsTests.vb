@@ -318,9 +318,16 @@ Public Class LocalJobsTests
         f.teleNoTextBox3.Text = "01x2"
         f.nameTextBox3.Text = "Zed"
         Dim msg = Answer("OK", Sub() f.updatedatList())
-        Assert.Equal(f.RM.GetString("TeleNoError", f.culture), msg)
+        Assert.Equal(f.RM.GetString("TeleNoError", f.culture).Replace("????", "01x2").Replace("xxxx", "4"), msg)
         Assert.DoesNotContain("01x2", f.fVXDatFiles(53))
         Assert.Contains("Zed", f.fVXDatFiles(53))
+    End Sub
+
+    <Fact>
+    Public Sub LetterInDialToOpenNumberIsReportedWithItsRow()
+        Dim f = NewForm("VXN")
+        f.openTeleNoTextBox2.Text = "01x2"
+        Assert.Contains("01x2 in row 3", Answer("OK", Sub() f.updatedatList()))
     End Sub
 
     <Fact>
