@@ -276,6 +276,7 @@ Public Class LocalJobsTests
                 Assert.Equal(lang.Item1, File.ReadAllLines(SettingsFile)(0))
                 Assert.Equal(lang.Item3, f.culture.Name)
                 Assert.Equal(f.RM.GetString("mnuFile", f.culture), f.FileMenuItem.Text)
+                If lang.Item1 = "FR" Then Assert.Equal("&Fichier", f.FileMenuItem.Text)
             Next
             Dim g As New mainForm
             Assert.True(g.ItalianoToolStripMenuItem.Checked)
