@@ -310,7 +310,8 @@ Partial Public Class mainForm
                     Str = ChrW(recDataArr(1))
                     Str = Str & ChrW(recDataArr(2))
                     If Integer.TryParse(Str, intVar) Then
-                        frmTest.SignalLev = intVar
+                        ' frmTest exists only in test mode, as in the serial reply.
+                        If InTest Then frmTest.SignalLev = intVar
                         SigStrength = intVar
                     End If
 

@@ -31,6 +31,19 @@ Partial Public Class PanelCore
                     Array.Copy(request, 5, Memory, address + request(4), request(3))
                     Save(address + request(4), request(3))
                     Return Ascii("A")
+                Case "F"c ' 128 bytes of firmware or voice: the serial line's loader takes them as its 16-byte frames
+                    For k = 0 To request(3) - 1
+                        Dim part(19) As Byte
+                        part(1) = CByte((address + k * 16) >> 8)
+                        part(2) = CByte((address + k * 16) And 255)
+                        Array.Copy(request, 4 + k * 16, part, 3, 16)
+                        Extras.Loader.Take(part)
+                    Next
+                    Return Ascii("A")
+                ' 'p' (firmware) and 'j' (each voice block, its address low byte first) carry the
+                ' CRC of the bytes sent; the verdict is "U" (kept) or "F".
+                Case "p"c : Return Ascii(If(Extras.Loader.FinishFirmware(address, Extras.Loader.PendingCrc()), "U", "F"))
+                Case "j"c : Return Ascii(If(Extras.Loader.FinishVoiceBlock(address, request(3) Or (CInt(request(4)) << 8) Or (CInt(request(5)) << 16), Extras.Loader.PendingCrc()), "U", "F"))
                 Case "i"c : Return Ascii("i" & Imei & """")
                 Case "n"c : Return Ascii("n" & ServiceProvider & """")
                 Case "a"c : Return Ascii("a" & Modem(System.Text.Encoding.ASCII.GetString(request, 4, request.Length - 4).Trim()))
@@ -70,7 +83,8 @@ Public Class PanelSession
     Private ReadOnly Core As PanelCore
     Private ReadOnly Host As String
     Private ReadOnly Port As Integer
-    ' How long the panel waits after "nothing queued" (Q, q) before it asks again.
+    ' How long the panel waits after "nothing queued" (Q, q), or after its balance reply, before
+    ' it asks again.
     Public PollPause As Integer = 1000
 
     Public Sub New(core As PanelCore, server As String)
@@ -117,6 +131,10 @@ Public Class PanelSession
                             Send(stream, {AscW("C"c)})
                             Console.WriteLine("Session ended by the program")
                             Exit Sub
+                        Case "B"c ' the program sends nothing after the balance: the panel polls again
+                            Send(stream, Core.AnswerSession(request))
+                            Thread.Sleep(PollPause)
+                            Send(stream, {AscW("P"c)})
                         Case Else
                             Send(stream, Core.AnswerSession(request))
                     End Select

@@ -85,7 +85,9 @@ Public Class ServerSessionTests
         Dim sms = AnswerNext("OK")
         Click(form, "BUConnectAsServer_Click")
         WaitFor(Function() sms.IsCompleted)
-        Dim session As New PanelSession(panel, "127.0.0.1:" & port) With {.PollPause = 200}
+        ' The poll pause outlasts the 200 ms the program waits before it reads, so the poll that
+        ' follows a balance reply comes in a read of its own.
+        Dim session As New PanelSession(panel, "127.0.0.1:" & port) With {.PollPause = 400}
         Dim t As New Thread(AddressOf session.Run) With {.IsBackground = True}
         t.Start()
         WaitFor(Function() form.fVXSerial.ServerOnlineStatus AndAlso form.fVXSerial.DeviceType = panel.Model AndAlso form.pendingRequests.Count = 0)
@@ -124,6 +126,62 @@ Public Class ServerSessionTests
         Assert.Equal(uploaded, form.fVXDatFiles.GetListLine(50))
         Assert.Equal("0123456789", form.teleNoTextBox0.Text)
         EndSession(form, session)
+    End Sub
+
+    <Fact>
+    Public Sub SignalUpdateShowsTheBarsAndLevelAndTheSessionGoesOn()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        Dim session = StartSession(form, panel)
+        Click(form, "SigButton_Click")
+        WaitFor(Function() form.pendingRequests.Count = 0, 10)
+        WaitFor(Function() form.SignalLabel.Text <> "")
+        Assert.Equal(form.RM.GetString("Good", form.culture) & " (" & panel.Signal & ")", form.SignalLabel.Text)
+        Assert.Equal(Drawing.Color.Green, form.SigRec5.FillColor)
+        Assert.Equal(RM_Connected(form), form.LaServer.Text)
+        EndSession(form, session)
+    End Sub
+
+    <Fact>
+    Public Sub CheckBalanceThenSpnThenStopServerRunInOneSession()
+        Dim form As New mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        Dim session = StartSession(form, panel)
+        Click(form, "BalanceButton_Click")
+        WaitFor(Function() form.pendingRequests.Count = 0)
+        Assert.Equal("15.00", Field(form, "BalanceLevel"))
+        Dim shown = AnswerNext("OK")
+        Click(form, "BuSPN_Click")
+        WaitFor(Function() shown.IsCompleted, 60)
+        Assert.Equal("Service Provider: " & panel.ServiceProvider & " OK", shown.Result)
+        EndSession(form, session)
+    End Sub
+
+    <Fact>
+    Public Sub VoiceUpdateRunsOverTheSessionIntoThePanelsLoader()
+        ' FirmwareUpdate queues on the program's default mainForm.
+        Global.GardeRel.My.MyProject.Forms.mainForm = Nothing
+        Dim form = Global.GardeRel.My.MyProject.Forms.mainForm
+        Dim panel As New PanelCore("VXE", False, "")
+        Dim session = StartSession(form, panel)
+        Dim voice = Enumerable.Range(0, 2048).Select(Function(i) CByte((i * 13) Mod 256)).ToList()
+        voice(0) = &HCF
+        Dim update As New FirmwareUpdate(form.fVXSettings, "ISD")
+        ' Should the blocks never go through: Cancel, as a user would, and a word for the answerer.
+        Dim giveUp As New System.Windows.Forms.Timer With {.Interval = 30000, .Enabled = True}
+        AddHandler giveUp.Tick, Sub()
+                                    giveUp.Stop()
+                                    update.GetType().GetMethod("Cancel_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(update, {Nothing, EventArgs.Empty})
+                                    MessageBox.Show("Cancelled")
+                                End Sub
+        ' The update ends on its message, answered here: Update Complete while its wait time is left.
+        AnswerNext("OK")
+        update.GetType().GetMethod("Server_ISDUpload", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(update, {voice})
+        giveUp.Dispose()
+        Assert.Equal(voice.ToArray(), panel.Extras.Loader.Voice)
+        Assert.NotEqual(0, form.FirmwareWaitTime)
+        EndSession(form, session)
+        Global.GardeRel.My.MyProject.Forms.mainForm = Nothing
     End Sub
 
     Private Shared Function RM_Connected(form As mainForm) As String
