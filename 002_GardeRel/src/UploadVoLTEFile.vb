@@ -323,9 +323,8 @@ Public Class UploadVoLTEFile
         Dim row As Integer
         Dim ByteRead, lastByte As Byte
         Dim timecheck As Integer
-        ' Every port that opens is probed and ports that fail to open are skipped. The first port
-        ' that opens but gives no OK is closed and ends the search with Exit For, so later ports
-        ' are not probed.
+        ' Every port that opens is probed and ports that fail to open are skipped. A port that
+        ' opens but gives no OK is closed and the search goes on to the next port.
         For i = 0 To PortsComboBox.Items.Count - 1
             PortsComboBox.Text = PortsComboBox.Items(i)
             'attempt to open the serial ports
@@ -715,13 +714,12 @@ Public Class UploadVoLTEFile
                         mainForm.VXSerialPort.DiscardNull = False
                     Catch
                     End Try
-                    Exit For
                 End If
             End If
 
 
         Next
-        ' Reached when no port opened, or when the first port that opened gave no OK.
+        ' Reached when no port that opened gave OK.
         LaWizardProgress.Text = vbCrLf
         LaWizardProgress.Text = LaWizardProgress.Text & vbCrLf
         LaWizardProgress.Text = LaWizardProgress.Text & mainForm.RM.GetString("UnableToFindModule", mainForm.culture)

@@ -176,4 +176,40 @@ Public Class FirmwareTestModeVoLTETests
         Assert.Equal(content.ToArray(), Line.Core.Extras.Modem.ConfigData("VF_UK_VoLTE"))
         Assert.False(Form.fVXSerial.OnlineStatus)
     End Sub
+
+    <Fact>
+    Public Sub VoLTEWizardGoesOnPastAPortThatGivesNoOKAndLoadsTheFileOnTheModule()
+        ' Two more serial devices for the wizard's list: a silent line and the panel's line, the
+        ' silent one where the wizard tries it first (it tries the ports last listed first).
+        Dim mute = Path.Combine(Line.Folder, "mute")
+        Dim socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & mute & " pty,raw,echo=0") With {.UseShellExecute = False})
+        WaitFor(Function() File.Exists(mute), 5)
+        Dim links = {"/dev/ttyACM" & Process.GetCurrentProcess().Id & "a", "/dev/ttyACM" & Process.GetCurrentProcess().Id & "b"}
+        For Each l In links
+            Process.Start("ln", "-sfn " & Line.Port & " " & l).WaitForExit()
+        Next
+        Dim listed = IO.Ports.SerialPort.GetPortNames().ToList()
+        Process.Start("ln", "-sfn " & mute & " " & links(If(listed.IndexOf(links(0)) > listed.IndexOf(links(1)), 0, 1))).WaitForExit()
+        Dim content = Text.Encoding.ASCII.GetBytes(vbNullChar & "WIZ_VoLTE" & vbNullChar)
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "VoLTE"))
+        IO.File.WriteAllBytes(Path.Combine(Application.StartupPath, "VoLTE", "mcfg_sw.mbn"), content)
+        Dim volte As New UploadVoLTEFile
+        Dim pressNext As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler pressNext.Tick, Sub()
+                                       pressNext.Stop()
+                                       Run(volte, "BuWizNext_Click", Nothing, EventArgs.Empty)
+                                   End Sub
+        CloseMessageBoxes()
+        pressNext.Start()
+        Try
+            Run(volte, "BuVoLTEWizard_Click", Nothing, EventArgs.Empty)
+        Finally
+            For Each l In links : IO.File.Delete(l) : Next
+            socat.Kill()
+            Directory.Delete(Path.Combine(Application.StartupPath, "VoLTE"), True)
+            volte.Dispose()
+        End Try
+        Assert.Equal({Form.RM.GetString("VoLTESuccess", Form.culture) & vbCrLf & Form.RM.GetString("FollowInstructions", Form.culture)}, Shown.ToArray())
+        Assert.Equal(content, Line.Core.Extras.Modem.ConfigData("WIZ_VoLTE"))
+    End Sub
 End Class
