@@ -329,7 +329,9 @@ Partial Public Class mainForm
         Call updateView()
         OpenWindow = New VXPrint(fVXSettings, fVXDatFiles, fVXSerial.DeviceType)
 
-        OpenWindow.ShowDialog()
+        Using OpenWindow
+            OpenWindow.ShowDialog()
+        End Using
 
     End Sub
 

@@ -142,7 +142,9 @@ Partial Public Class mainForm
         Dim frmUpdateFW As FirmwareUpdate
         Dim menuitemText As String = "FW"
         frmUpdateFW = New FirmwareUpdate(fVXSettings, menuitemText)
-        frmUpdateFW.ShowDialog()
+        Using frmUpdateFW
+            frmUpdateFW.ShowDialog()
+        End Using
     End Sub
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.SelectedIndexChanged
         Dim CurrentMenu As String = ""

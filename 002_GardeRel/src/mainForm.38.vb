@@ -771,7 +771,9 @@ Partial Public Class mainForm
         If File.Exists(TempXMLFileName) = False Then Exit Sub
         Dim Events As List(Of Integer), tempform As EventSearch, I As Integer
         tempform = New EventSearch(EventDateFrom, EventDateTo, TempCheckedEvents)
-        tempform.ShowDialog()
+        Using tempform
+            tempform.ShowDialog()
+        End Using
         Events = tempform.EventsToShow
         ' A first entry of 999 from the dialog leaves the current dates, selections and view
         ' unchanged.
@@ -800,7 +802,9 @@ Partial Public Class mainForm
         If File.Exists(TempXMLFileName) = False Then Exit Sub
         Dim PrintBox As VXPrint
         PrintBox = New VXPrint(fVXSettings, EventList, fVXSerial.DeviceType)
-        PrintBox.ShowDialog()
+        Using PrintBox
+            PrintBox.ShowDialog()
+        End Using
     End Sub
 
     Private Sub BuClearSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuClearSearch.Click

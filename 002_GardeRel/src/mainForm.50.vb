@@ -229,7 +229,9 @@ Partial Public Class mainForm
         updateView()
 
         datCloudInst = New datToCloud(fVXDatFiles)
-        datCloudInst.ShowDialog()
+        Using datCloudInst
+            datCloudInst.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>

@@ -532,8 +532,9 @@ Partial Public Class mainForm
 
             End Try
         End If
-        Dim UpVf As New UploadVoLTEFile
-        UpVf.ShowDialog()
+        Using UpVf As New UploadVoLTEFile
+            UpVf.ShowDialog()
+        End Using
 
     End Sub
     ''' <summary>

@@ -505,7 +505,9 @@ Partial Public Class mainForm
 
         vxd = "ISD"
         fup = New FirmwareUpdate(fVXSettings, vxd)
-        fup.ShowDialog()
+        Using fup
+            fup.ShowDialog()
+        End Using
 
     End Sub
 

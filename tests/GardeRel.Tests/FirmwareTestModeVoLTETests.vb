@@ -212,4 +212,22 @@ Public Class FirmwareTestModeVoLTETests
         Assert.Equal({Form.RM.GetString("VoLTESuccess", Form.culture) & vbCrLf & Form.RM.GetString("FollowInstructions", Form.culture)}, Shown.ToArray())
         Assert.Equal(content, Line.Core.Extras.Modem.ConfigData("WIZ_VoLTE"))
     End Sub
+
+    <Fact>
+    Public Sub VoLTEFormClosedFromTheMenuIsDisposedAndACollectionAfterItLeavesTheProgramRunning()
+        Dim disposed = False
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    Dim volte = Application.OpenForms.OfType(Of UploadVoLTEFile)().FirstOrDefault()
+                                    If volte Is Nothing Then Exit Sub
+                                    closer.Stop()
+                                    AddHandler volte.Disposed, Sub() disposed = True
+                                    volte.Close()
+                                End Sub
+        closer.Start()
+        Run(Form, "LoadVoLTEFile_Click", Nothing, EventArgs.Empty)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Assert.True(disposed)
+    End Sub
 End Class
