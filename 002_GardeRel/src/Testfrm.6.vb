@@ -173,7 +173,7 @@ Partial Public Class Testfrm
                         End If
                         With RTBDIAGNOSTIC
                             .SelectionColor = Color.Blue
-                            .AppendText("<CR>" & Chr(13))
+                            .AppendText("<CR>" & vbCrLf)
                         End With
                         TBATCOMMAND.Focus()
                         RTBDIAGNOSTIC.ScrollToCaret()
@@ -238,7 +238,7 @@ Partial Public Class Testfrm
         End With
         With RTBDIAGNOSTIC
             .SelectionColor = Color.Red
-            .AppendText(ATString & Chr(13))
+            .AppendText(ATString & vbCrLf)
         End With
 
         msg(0) = Asc("t") 'message type
@@ -269,7 +269,7 @@ Partial Public Class Testfrm
         End With
         With RTBDIAGNOSTIC
             .SelectionColor = Color.Red
-            .AppendText(ATString & Chr(13))
+            .AppendText(ATString & vbCrLf)
         End With
 
         msg(0) = Asc("t") 'message type
@@ -314,7 +314,7 @@ Partial Public Class Testfrm
         End With
         With RTBDIAGNOSTIC
             .SelectionColor = Color.Red
-            .AppendText(TBATCOMMAND.Text & Chr(13))
+            .AppendText(TBATCOMMAND.Text & vbCrLf)
         End With
 
 
@@ -371,7 +371,7 @@ Partial Public Class Testfrm
         End With
         With RTBDIAGNOSTIC
             .SelectionColor = Color.Red
-            .AppendText(ATString & Chr(13))
+            .AppendText(ATString & vbCrLf)
         End With
 
         msg(0) = Asc("t") 'message type

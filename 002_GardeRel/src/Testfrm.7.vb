@@ -36,17 +36,17 @@ Partial Public Class Testfrm
         If s = "0" Then
             With RTBDIAGNOSTIC                                          'report result
                 .SelectionColor = Color.Blue
-                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " OK" + vbCr)
+                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " OK" + vbCrLf)
             End With
         ElseIf s = "OK" Then
             With RTBDIAGNOSTIC                                          'report result
                 .SelectionColor = Color.Blue
-                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " OK" + vbCr)
+                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " OK" + vbCrLf)
             End With
         Else
             With RTBDIAGNOSTIC                                          'report result
                 .SelectionColor = Color.Blue
-                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " ERROR" + vbCr)
+                .AppendText(mainForm.RM.GetString("UARTCON", mainForm.culture) + " ERROR" + vbCrLf)
             End With
         End If
         s = ""                                                          'clear string contents
@@ -86,7 +86,7 @@ Partial Public Class Testfrm
                     ' times out without one, nothing is printed.
                     With RTBDIAGNOSTIC                                  'report result
                         .SelectionColor = Color.Blue
-                        .AppendText(mainForm.RM.GetString("FIRMWAREVERSION", mainForm.culture) + " " + s + vbCr)
+                        .AppendText(mainForm.RM.GetString("FIRMWAREVERSION", mainForm.culture) + " " + s + vbCrLf)
                     End With
                     i = 0
                 End If
@@ -120,7 +120,7 @@ Partial Public Class Testfrm
                     Else
                         With RTBDIAGNOSTIC                                  'report result
                             .SelectionColor = Color.Blue
-                            .AppendText(mainForm.RM.GetString("IMEINUMBER", mainForm.culture) + " " + s + vbCr)
+                            .AppendText(mainForm.RM.GetString("IMEINUMBER", mainForm.culture) + " " + s + vbCrLf)
                         End With
                         i = 0
                     End If
@@ -160,12 +160,12 @@ Partial Public Class Testfrm
                                 If Mid(s, a + 1, 1) = "0" Then
                                     With RTBDIAGNOSTIC              'report result
                                         .SelectionColor = Color.Blue
-                                        .AppendText(mainForm.RM.GetString("SIMDETECT", mainForm.culture) + " ERROR" + vbCr)
+                                        .AppendText(mainForm.RM.GetString("SIMDETECT", mainForm.culture) + " ERROR" + vbCrLf)
                                     End With
                                 Else
                                     With RTBDIAGNOSTIC              'report result
                                         .SelectionColor = Color.Blue
-                                        .AppendText(mainForm.RM.GetString("SIMDETECT", mainForm.culture) + " OK" + vbCr)
+                                        .AppendText(mainForm.RM.GetString("SIMDETECT", mainForm.culture) + " OK" + vbCrLf)
                                     End With
                                     i = 0
                                 End If
@@ -234,7 +234,7 @@ Partial Public Class Testfrm
                         End If
                         With RTBDIAGNOSTIC
                             .SelectionColor = Color.Blue
-                            .AppendText("<CR>" + vbCr)               'print ASCII character to screen
+                            .AppendText("<CR>" + vbCrLf)               'print ASCII character to screen
                         End With
                         TBATCOMMAND.Focus()
                         RTBDIAGNOSTIC.ScrollToCaret()
@@ -319,7 +319,7 @@ Partial Public Class Testfrm
             c = "AT#SSLSECDATA=1,1,1," & Bytes.ToString
             With RTBDIAGNOSTIC                             'report to screen
                 .SelectionColor = Color.Red
-                .AppendText(c + vbCr)
+                .AppendText(c + vbCrLf)
                 .Update()
             End With
             ' A VB upper bound of c.Length gives c.Length + 1 elements, which leaves the last slot
@@ -381,7 +381,7 @@ Partial Public Class Testfrm
                 'write every line of the list to the serial port
                 With RTBDIAGNOSTIC                                      'output to user screen
                     .SelectionColor = Color.Blue
-                    .AppendText(fSSLFile(Bytes) + vbCr)
+                    .AppendText(fSSLFile(Bytes) + vbCrLf)
                     RTBDIAGNOSTIC.ScrollToCaret()
                     .Update()
                 End With

@@ -230,4 +230,48 @@ Public Class FirmwareTestModeVoLTETests
         GC.WaitForPendingFinalizers()
         Assert.True(disposed)
     End Sub
+
+    <Fact>
+    Public Sub DiagnosticsShowEachCommandAndReplyOnALineOfItsOwn()
+        Dim test As New Testfrm
+        Form.frmTest = test
+        Form.InTest = True
+        Dim stepper As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim during As New System.Windows.Forms.Timer With {.Interval = 700}
+        Dim commands As New Queue(Of String)({"AT", "AT+CSQ", "ATI"})
+        Dim selfTested = False
+        ' Start Diag reads the line until Exit Diag, so the second timer types the three
+        ' commands, runs the self test, then leaves.
+        AddHandler stepper.Tick, Sub()
+                                     stepper.Stop()
+                                     during.Start()
+                                     Run(test, "BuDiagnostics_Click", Nothing, EventArgs.Empty)
+                                 End Sub
+        AddHandler during.Tick, Sub()
+                                    If commands.Count > 0 Then
+                                        test.TBATCOMMAND.Text = commands.Dequeue()
+                                        Run(test, "BuCR_Click", Nothing, EventArgs.Empty)
+                                    ElseIf Not selfTested Then
+                                        selfTested = True
+                                        Run(test, "BuSelfDiag_Click", Nothing, EventArgs.Empty)
+                                    Else
+                                        during.Stop()
+                                        Run(test, "BuExitDiag_Click", Nothing, EventArgs.Empty)
+                                    End If
+                                End Sub
+        Try
+            test.testPortsComboBox.Text = Line.Port
+            Run(test, "GetConnected_Test")
+            stepper.Start()
+            WaitFor(Function() Not stepper.Enabled AndAlso Not during.Enabled, 30)
+            Dim lines = test.RTBDIAGNOSTIC.Lines
+            Assert.All(lines, Sub(l) Assert.True(Text.RegularExpressions.Regex.Matches(l, "\d\d:\d\d:\d\d:\d{3}").Count <= 1, l))
+            Assert.Contains(lines, Function(l) l.EndsWith(": AT+CSQ"))
+            Assert.Contains(lines, Function(l) l.EndsWith(": +CSQ: " & Line.Core.Signal & ",99<CR>"))
+            Assert.Contains(Form.RM.GetString("UARTCON", Form.culture) & " OK", lines)
+        Finally
+            Form.InTest = False
+            test.Dispose()
+        End Try
+    End Sub
 End Class
