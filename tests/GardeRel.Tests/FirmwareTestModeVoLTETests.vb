@@ -176,4 +176,102 @@ Public Class FirmwareTestModeVoLTETests
         Assert.Equal(content.ToArray(), Line.Core.Extras.Modem.ConfigData("VF_UK_VoLTE"))
         Assert.False(Form.fVXSerial.OnlineStatus)
     End Sub
+
+    <Fact>
+    Public Sub VoLTEWizardGoesOnPastAPortThatGivesNoOKAndLoadsTheFileOnTheModule()
+        ' Two more serial devices for the wizard's list: a silent line and the panel's line, the
+        ' silent one where the wizard tries it first (it tries the ports last listed first).
+        Dim mute = Path.Combine(Line.Folder, "mute")
+        Dim socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & mute & " pty,raw,echo=0") With {.UseShellExecute = False})
+        WaitFor(Function() File.Exists(mute), 5)
+        Dim links = {"/dev/ttyACM" & Process.GetCurrentProcess().Id & "a", "/dev/ttyACM" & Process.GetCurrentProcess().Id & "b"}
+        For Each l In links
+            Process.Start("ln", "-sfn " & Line.Port & " " & l).WaitForExit()
+        Next
+        Dim listed = IO.Ports.SerialPort.GetPortNames().ToList()
+        Process.Start("ln", "-sfn " & mute & " " & links(If(listed.IndexOf(links(0)) > listed.IndexOf(links(1)), 0, 1))).WaitForExit()
+        Dim content = Text.Encoding.ASCII.GetBytes(vbNullChar & "WIZ_VoLTE" & vbNullChar)
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "VoLTE"))
+        IO.File.WriteAllBytes(Path.Combine(Application.StartupPath, "VoLTE", "mcfg_sw.mbn"), content)
+        Dim volte As New UploadVoLTEFile
+        Dim pressNext As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler pressNext.Tick, Sub()
+                                       pressNext.Stop()
+                                       Run(volte, "BuWizNext_Click", Nothing, EventArgs.Empty)
+                                   End Sub
+        CloseMessageBoxes()
+        pressNext.Start()
+        Try
+            Run(volte, "BuVoLTEWizard_Click", Nothing, EventArgs.Empty)
+        Finally
+            For Each l In links : IO.File.Delete(l) : Next
+            socat.Kill()
+            Directory.Delete(Path.Combine(Application.StartupPath, "VoLTE"), True)
+            volte.Dispose()
+        End Try
+        Assert.Equal({Form.RM.GetString("VoLTESuccess", Form.culture) & vbCrLf & Form.RM.GetString("FollowInstructions", Form.culture)}, Shown.ToArray())
+        Assert.Equal(content, Line.Core.Extras.Modem.ConfigData("WIZ_VoLTE"))
+    End Sub
+
+    <Fact>
+    Public Sub VoLTEFormClosedFromTheMenuIsDisposedAndACollectionAfterItLeavesTheProgramRunning()
+        Dim disposed = False
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    Dim volte = Application.OpenForms.OfType(Of UploadVoLTEFile)().FirstOrDefault()
+                                    If volte Is Nothing Then Exit Sub
+                                    closer.Stop()
+                                    AddHandler volte.Disposed, Sub() disposed = True
+                                    volte.Close()
+                                End Sub
+        closer.Start()
+        Run(Form, "LoadVoLTEFile_Click", Nothing, EventArgs.Empty)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Assert.True(disposed)
+    End Sub
+
+    <Fact>
+    Public Sub DiagnosticsShowEachCommandAndReplyOnALineOfItsOwn()
+        Dim test As New Testfrm
+        Form.frmTest = test
+        Form.InTest = True
+        Dim stepper As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim during As New System.Windows.Forms.Timer With {.Interval = 700}
+        Dim commands As New Queue(Of String)({"AT", "AT+CSQ", "ATI"})
+        Dim selfTested = False
+        ' Start Diag reads the line until Exit Diag, so the second timer types the three
+        ' commands, runs the self test, then leaves.
+        AddHandler stepper.Tick, Sub()
+                                     stepper.Stop()
+                                     during.Start()
+                                     Run(test, "BuDiagnostics_Click", Nothing, EventArgs.Empty)
+                                 End Sub
+        AddHandler during.Tick, Sub()
+                                    If commands.Count > 0 Then
+                                        test.TBATCOMMAND.Text = commands.Dequeue()
+                                        Run(test, "BuCR_Click", Nothing, EventArgs.Empty)
+                                    ElseIf Not selfTested Then
+                                        selfTested = True
+                                        Run(test, "BuSelfDiag_Click", Nothing, EventArgs.Empty)
+                                    Else
+                                        during.Stop()
+                                        Run(test, "BuExitDiag_Click", Nothing, EventArgs.Empty)
+                                    End If
+                                End Sub
+        Try
+            test.testPortsComboBox.Text = Line.Port
+            Run(test, "GetConnected_Test")
+            stepper.Start()
+            WaitFor(Function() Not stepper.Enabled AndAlso Not during.Enabled, 30)
+            Dim lines = test.RTBDIAGNOSTIC.Lines
+            Assert.All(lines, Sub(l) Assert.True(Text.RegularExpressions.Regex.Matches(l, "\d\d:\d\d:\d\d:\d{3}").Count <= 1, l))
+            Assert.Contains(lines, Function(l) l.EndsWith(": AT+CSQ"))
+            Assert.Contains(lines, Function(l) l.EndsWith(": +CSQ: " & Line.Core.Signal & ",99<CR>"))
+            Assert.Contains(Form.RM.GetString("UARTCON", Form.culture) & " OK", lines)
+        Finally
+            Form.InTest = False
+            test.Dispose()
+        End Try
+    End Sub
 End Class
