@@ -86,10 +86,7 @@ Public Class PanelExtras
             Case "4"c : Diagnostics = False
             Case "5"c
                 SyncLock Core.Memory
-                    For i = 0 To PanelCore.EventBase - 1
-                        Core.Memory(i) = 255
-                    Next
-                    Core.Save(0, PanelCore.EventBase)
+                    Core.Blank()
                 End SyncLock
                 out.AddRange(Pause(4))
                 out.Add(Ack)

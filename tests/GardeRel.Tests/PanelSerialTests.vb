@@ -84,6 +84,26 @@ Public Class PanelSerialTests
     End Sub
 
     <Fact>
+    Public Sub ApartmentsOfANewPanelDownloadEmpty()
+        ' The apartment download of the digital models; this panel's bulk read sends the 1000 x 4
+        ' records its last branch takes. Row 10 (records 40-43) is one no test writes.
+        Dim shown As New List(Of String)
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each box In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                        shown.Add(box.Text) : box.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Form.SetSerialPort("LocalReceive")
+        Run("DownloadCallSettingsDigitalALL")
+        Form.SetSerialPort("ResetReceive")
+        closer.Dispose()
+        Assert.Equal("", Form.fVXDatFiles.GetSubString(60, 68, 28).Trim())
+        Assert.Empty(shown)
+    End Sub
+
+    <Fact>
     Public Sub WriteRefusedForLineNoiseIsSentAgain()
         ' A stray byte ahead of the frame spoils its checksum; the panel answers "F" and the
         ' program sends the frame again after its pause.
