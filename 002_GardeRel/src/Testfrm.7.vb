@@ -55,6 +55,9 @@ Partial Public Class Testfrm
         Me.Refresh()
         Thread.Sleep(1000)
         'FIRMWARE VERSION **************************************************************************
+        ' What is left of the previous answer (the LF after OK) is emptied before each next command,
+        ' so each step reads its own answer.
+        mainForm.VXSerialPort.DiscardInBuffer()
         If tVXSerial.DeviceType = "VXI" Or tVXSerial.DeviceType = "VXJ" Or tVXSerial.DeviceType = "VXF" Or _
             tVXSerial.DeviceType = "VXE" Or tVXSerial.DeviceType = "VXG" Or tVXSerial.DeviceType = "VXH" Or _
             tVXSerial.DeviceType = "VXK" Or tVXSerial.DeviceType = "VXM" Or tVXSerial.DeviceType = "VXL" Or _
@@ -101,6 +104,7 @@ Partial Public Class Testfrm
             tVXSerial.DeviceType = "VXK" Or tVXSerial.DeviceType = "VXM" Or tVXSerial.DeviceType = "VXL" Or _
             tVXSerial.DeviceType = "VXN" Or tVXSerial.DeviceType = "VXO" Or tVXSerial.DeviceType = "VXR" Then
         Else
+            mainForm.VXSerialPort.DiscardInBuffer()
             SendATcommand("AT+CGSN")                                     'send command
             i = 200                                                     'wait 2s for reply
             While (i > 0)
@@ -136,6 +140,7 @@ Partial Public Class Testfrm
             tVXSerial.DeviceType = "VXK" Or tVXSerial.DeviceType = "VXM" Or tVXSerial.DeviceType = "VXL" Or _
             tVXSerial.DeviceType = "VXN" Or tVXSerial.DeviceType = "VXO" Or tVXSerial.DeviceType = "VXR" Then
         Else
+            mainForm.VXSerialPort.DiscardInBuffer()
             SendATcommand("AT#QSS?")                                     'send command
             i = 200                                                 'wait 2s for reply
             While (i > 0)

@@ -331,12 +331,14 @@ Public Class UploadVoLTEFile
             If ComOpen() = True Then
                 SetSerialPort("LocalReceive") 'set the serial port threshold
                 ' ATE0 turns echo off and ATV1 asks for word replies. Each gets 500 ms, then the
-                ' input buffer is discarded so their replies are not taken as the answer to AT.
+                ' input buffer is discarded and RecReply cleared, so neither their replies nor an
+                ' earlier port's or run's are taken as the answer to AT.
                 Me.sendBytes("ATE0") '01
                 Threading.Thread.Sleep(500)
                 Me.sendBytes("ATV1") '02
                 Threading.Thread.Sleep(500)
                 mainForm.VXSerialPort.DiscardInBuffer()
+                RecReply = ""
                 Me.sendBytes("AT")
                 WaitForAck()
                 ' "0" is the numeric form of OK. It is accepted in case the module still gives

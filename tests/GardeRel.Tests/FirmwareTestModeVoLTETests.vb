@@ -179,17 +179,23 @@ Public Class FirmwareTestModeVoLTETests
 
     <Fact>
     Public Sub VoLTEWizardGoesOnPastAPortThatGivesNoOKAndLoadsTheFileOnTheModule()
-        ' Two more serial devices for the wizard's list: a silent line and the panel's line, the
-        ' silent one where the wizard tries it first (it tries the ports last listed first).
-        Dim mute = Path.Combine(Line.Folder, "mute")
-        Dim socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & mute & " pty,raw,echo=0") With {.UseShellExecute = False})
-        WaitFor(Function() File.Exists(mute), 5)
+        ' Two more serial devices for the wizard's list: a line that echoes what it is sent (so it
+        ' answers AT with "AT", not OK) and the panel's line, the echoing one where the wizard
+        ' tries it first (it tries the ports last listed first).
+        Dim echoLine = Path.Combine(Line.Folder, "echo")
+        Dim socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & echoLine & " EXEC:cat") With {.UseShellExecute = False})
+        WaitFor(Function() File.Exists(echoLine), 5)
+        ' The list is in the folder's order, which the order the links are made in sets: the echoing
+        ' link (a) is made first, then last if that lists it first.
         Dim links = {"/dev/ttyACM" & Process.GetCurrentProcess().Id & "a", "/dev/ttyACM" & Process.GetCurrentProcess().Id & "b"}
-        For Each l In links
-            Process.Start("ln", "-sfn " & Line.Port & " " & l).WaitForExit()
+        For Each first In {0, 1}
+            For Each l In {first, 1 - first}
+                Process.Start("ln", "-sfn " & {echoLine, Line.Port}(l) & " " & links(l)).WaitForExit()
+            Next
+            Dim listed = IO.Ports.SerialPort.GetPortNames().ToList()
+            If listed.IndexOf(links(0)) > listed.IndexOf(links(1)) Then Exit For
+            For Each l In links : IO.File.Delete(l) : Next
         Next
-        Dim listed = IO.Ports.SerialPort.GetPortNames().ToList()
-        Process.Start("ln", "-sfn " & mute & " " & links(If(listed.IndexOf(links(0)) > listed.IndexOf(links(1)), 0, 1))).WaitForExit()
         Dim content = Text.Encoding.ASCII.GetBytes(vbNullChar & "WIZ_VoLTE" & vbNullChar)
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "VoLTE"))
         IO.File.WriteAllBytes(Path.Combine(Application.StartupPath, "VoLTE", "mcfg_sw.mbn"), content)
@@ -269,6 +275,7 @@ Public Class FirmwareTestModeVoLTETests
             Assert.Contains(lines, Function(l) l.EndsWith(": AT+CSQ"))
             Assert.Contains(lines, Function(l) l.EndsWith(": +CSQ: " & Line.Core.Signal & ",99<CR>"))
             Assert.Contains(Form.RM.GetString("UARTCON", Form.culture) & " OK", lines)
+            Assert.Contains(Form.RM.GetString("FIRMWAREVERSION", Form.culture) & " Manufacturer: stand-in LTE module", lines)
         Finally
             Form.InTest = False
             test.Dispose()
