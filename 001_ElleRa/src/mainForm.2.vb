@@ -310,14 +310,12 @@ Partial Public Class mainForm
                 ' leave the constructor.
                 result = False
             Finally
-                ' Finally runs on both success and failure, so this single test decides between
-                ' the error message and applying the culture.
+                ' Finally runs on both success and failure. The culture, and with it RM, is
+                ' applied first, so the NoCreate message and the rest of the start can read their
+                ' texts even when the default file could not be written.
+                adjustCulture()
                 If (result = False) Then
                     MsgBox(RM.GetString("NoCreate", culture))
-                Else
-                    ' In the create branch, the culture is applied only after the default file has
-                    ' been written. If the write fails, the culture is left unchanged.
-                    adjustCulture()
                 End If
 
             End Try
