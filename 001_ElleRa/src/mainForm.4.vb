@@ -431,9 +431,20 @@ Partial Public Class mainForm
                 End If
             Loop
 
+            ' The full 20-byte reply is awaited for up to SerialTimeout ticks, and a reply that
+            ' does not arrive in time stops the download.
             If CorectAnswerReceived = True Then
-                ' The 50 ms pause is the only wait for the reply here. Bytes arriving later are
-                ' not read for this address.
+                fVXSerial.SerialTimeout = 5
+                serialTimer.Enabled = True
+                Do While fVXSerial.SerialTimeout > 0 And VXSerialPort.BytesToRead < 20
+                    My.Application.DoEvents()
+                Loop
+                serialTimer.Enabled = False
+                CorectAnswerReceived = (VXSerialPort.BytesToRead >= 20)
+            End If
+
+            If CorectAnswerReceived = True Then
+                ' A 50 ms pause follows the wait for the reply.
                 Thread.Sleep(50)
                 fVXSerial.ClearSerialRec()
 
@@ -454,7 +465,7 @@ Partial Public Class mainForm
                 ' odd address fills the field after the first 36. The rest of the line is copied
                 ' from its current text.
                 If HiByte = False Then
-                    PhoneNumber = fVXDatFiles.GetSubString(CurrentLine, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine, 35)
+                    PhoneNumber = fVXDatFiles.GetSubString(CurrentLine, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine, 36)
                 Else
                     PhoneNumber = fVXDatFiles.GetSubString(CurrentLine, 0, 36) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine, 68)
                 End If
@@ -582,7 +593,7 @@ Partial Public Class mainForm
                 ' the download continues.
                 Try
                     If j = 0 Then
-                        PhoneNumber = fVXDatFiles.GetSubString(CurrentLine + i, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine + i, 35)
+                        PhoneNumber = fVXDatFiles.GetSubString(CurrentLine + i, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine + i, 36)
                     ElseIf j = 1 Then
                         PhoneNumber = fVXDatFiles.GetSubString(CurrentLine + i, 0, 36) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine + i, 68)
                     ElseIf j = 2 Then
@@ -606,7 +617,7 @@ Partial Public Class mainForm
                         Else
                             PhoneNumber = PhoneNumber & "2"
                         End If
-                        If (FirstBytePerCall.Item(14) - 48) <= 9 Then
+                        If FirstBytePerCall.Item(14) >= 48 AndAlso (FirstBytePerCall.Item(14) - 48) <= 9 Then
                             PhoneNumber = PhoneNumber & ChrW(FirstBytePerCall.Item(14))
                         Else
                             PhoneNumber = PhoneNumber & "0"
