@@ -426,7 +426,7 @@ Partial Public Class mainForm
         ' uses addresses 12 to 15 and row 53.
         For arrayStartPoint = start_number To end_number Step 4
             ToolStripProgressBar1.Value += 1
-            ToolStripStatusLabel1.Text = " " & (percent / ki).ToString("F0", CultureInfo.InvariantCulture) & "%"
+            ToolStripStatusLabel1.Text = " " & (If(ki = 0, 100, percent / ki)).ToString("F0", CultureInfo.InvariantCulture) & "%"
             percent += 1
             StatusStrip1.Refresh()
             ' Blocks 0 and 1 hold the two phone numbers. Block 2 holds 6 bytes from column 68, 6
@@ -473,7 +473,7 @@ Partial Public Class mainForm
                 Receivedack = False
                 SendTries(sendack, receivedAck, message)
                 If Not sendack Or Not Receivedack Then
-                    CheckString = RM.GetString("UploadingSettings", culture)
+                    CheckString = RM.GetString("UploadingCallFailed", culture)
                     ' Reports the apartment number, e.g. address 12 / 4 = 3.
                     CheckString = CheckString.Replace("xxxx", (arrayStartPoint / 4).ToString)
                     MessageBox.Show(CheckString)
@@ -595,7 +595,7 @@ Partial Public Class mainForm
                 PhoneDisabled = False
             Case "D"
                 CheckString = Trim(mobileDisplayTextBox.Text)
-                If CheckString.Length = 0 Or PhoneDisabled Then
+                If CheckString.Length = 0 Or CheckString.Length > 17 Or PhoneDisabled Then
                     Exit Sub
                 End If
                 Message(0) = Asc("D")
