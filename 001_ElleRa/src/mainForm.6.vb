@@ -179,6 +179,13 @@ Partial Public Class mainForm
 
             Catch ex As Exception
                 IsError = True
+                Try
+                    If m_objExcel IsNot Nothing Then
+                        m_objExcel.Quit()
+                        releaseObject(m_objExcel)
+                    End If
+                Catch ex1 As Exception
+                End Try
             End Try
             If IsError Then
 
@@ -267,7 +274,7 @@ Partial Public Class mainForm
                             ' 5-36 telephone, 37-68 diversion, 69-74 apartment number, 75-90 name,
                             ' 91-96 access code, 97 and 98 the two flags; characters 1-4 are not
                             ' exported.
-                            m_strline = Trim(Mid(m_ss, 5, 32)) & "," & Trim(Mid(m_ss, 37, 32)) & "," & Trim(Mid(m_ss, 69, 6)) & "," & Trim(Mid(m_ss, 75, 16)) & "," & Trim(Mid(m_ss, 91, 6)) & "," & Trim(Mid(m_ss, 97, 1)) & "," & Trim(Mid(m_ss, 98, 1))
+                            m_strline = Trim(Mid(m_ss, 5, 32)) & "," & Trim(Mid(m_ss, 37, 32)) & "," & CsvField(Trim(Mid(m_ss, 69, 6))) & "," & CsvField(Trim(Mid(m_ss, 75, 16))) & "," & Trim(Mid(m_ss, 91, 6)) & "," & Trim(Mid(m_ss, 97, 1)) & "," & Trim(Mid(m_ss, 98, 1))
                             newdatfile.AddToListFordatFile(m_strline)
 
                         Catch ex As Exception
@@ -303,6 +310,8 @@ Partial Public Class mainForm
                                 releaseObject(m_objSheet)
                             Catch ex1 As Exception
                             End Try
+                            MsgBox(RM.GetString("DatabaseError", culture))
+                            Me.Cursor = Cursors.Default
                             Me.ToolStripProgressBar1.Value = 0
                             Exit Sub
                             ' Some index wasn't found
@@ -320,6 +329,7 @@ Partial Public Class mainForm
                     releaseObject(m_objSheet)
                 Catch ex1 As Exception
                 End Try
+                Me.Cursor = Cursors.Default
                 Me.ToolStripProgressBar1.Value = 0
                 Exit Sub
                 ' Some index wasn't found
@@ -365,6 +375,15 @@ Partial Public Class mainForm
             GC.Collect()
         End Try
     End Sub
+
+    ' Only a field holding a comma is quoted: the import (ImportExcel) splits at every comma
+    ' and keeps quotes as text, so any other field must stay exactly as typed.
+    Private Function CsvField(ByVal s As String) As String
+        If s IsNot Nothing AndAlso s.IndexOf(","c) >= 0 Then
+            Return """" & s.Replace("""", """""") & """"
+        End If
+        Return s
+    End Function
 
     Private Sub ExportExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportExcelToolStripMenuItem.Click
 
