@@ -92,9 +92,9 @@ Partial Public Class mainForm
             ToolStripProgressBar1.Maximum = 1000
             ToolStripProgressBar1.Value = 0
 
-            ' A field is added only when its closing comma is found. Each of the 1000 lines needs
-            ' at least six commas to keep the seven lists in step, since they are read by the same
-            ' index later.
+            ' A field is added only when its closing comma is found. Lists left without an entry for
+            ' a line are given a blank one, which keeps the seven lists in step, since they are read
+            ' by the same index later.
             For i = 1 To 1000
                 s1 = vxDat(i)
                 ' This is reset per line, so each line is split from its first character.
@@ -226,6 +226,13 @@ Partial Public Class mainForm
                 Else
                     arrOperator.Add(sTmp)
                 End If
+
+                PadList(arrAdCardName, i)
+                PadList(arrAdPhoneNum, i)
+                PadList(arrAdCardTel, i)
+                PadList(arrAdCardID, i)
+                PadList(arrAdRPTel, i)
+                PadList(arrLevel, i)
 
                 ToolStripProgressBar1.Value += 1
             Next i
@@ -391,14 +398,14 @@ Partial Public Class mainForm
             helper = helper & s1 & Space(l)
 
             s1 = arrLevel.Item(i)
-            helper = helper & s1
+            helper = helper & s1 & Space(1 - s1.Length)
 
             s1 = arrOperator.Item(i)
-            helper = helper & s1
+            helper = helper & s1 & Space(1 - s1.Length)
 
-            ' The fixed part is 4+32+32+6+16+6+1+1 = 98 characters when level and operator are
-            ' both present. The old row's tail from character 99 on is appended after it.
-            If sr.Length > 99 Then
+            ' The fixed part is 4+32+32+6+16+6+1+1 = 98 characters. The old row's tail from
+            ' character 99 on is appended after it.
+            If sr.Length >= 99 Then
                 helper = helper & Mid(sr, 99, sr.Length)
             End If
 
@@ -424,6 +431,11 @@ Partial Public Class mainForm
 
 #End Region
 
+    Private Sub PadList(ByVal lst As List(Of String), ByVal count As Integer)
+        While lst.Count < count
+            lst.Add("")
+        End While
+    End Sub
 
     Private Sub ImportExcelToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImportExcelToolStripMenuItem.Click
 
