@@ -55,7 +55,7 @@ Public Class VXdatFiles
 
     Public Function GetSubString(ByVal FromLine As Integer, ByVal FromPosition As Integer, ByVal LineLength As Integer) As String
         Try
-            Return fDatFile.Item(FromLine).Substring(FromPosition, LineLength)
+            Return fDatFile.Item(FromLine).PadRight(FromPosition + LineLength).Substring(FromPosition, LineLength)
         Catch ex As Exception
             ' An out-of-range line or position gives LineLength spaces instead, so a LineLength of
             ' 5 gives "     ".
