@@ -556,9 +556,10 @@ Partial Public Class DataRdWr
                 For X = 1 To 6
                     Sernum = fVXSerial.GetSerialRec(X)
                     If Sernum <> 9999 Then
-                        ' Only ASCII digits "0" to "9" are kept, and other values are dropped
-                        ' without a placeholder. A missing record (9999) becomes "0".
-                        If Sernum >= &H30 And Sernum <= &H39 Then SerString = SerString & ChrW(Sernum) 'only add to TeleNo string if entries & ascii numerals
+                        ' Only ASCII digits "0" to "9" are kept, and other values become a space,
+                        ' which the upload sends back as &HFF, so the field stays six chars. A
+                        ' missing record (9999) becomes "0".
+                        If Sernum >= &H30 And Sernum <= &H39 Then SerString = SerString & ChrW(Sernum) Else SerString = SerString & " " 'only add to TeleNo string if entries & ascii numerals
                     Else : SerString = SerString & "0"
                     End If
                 Next
