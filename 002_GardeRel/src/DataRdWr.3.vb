@@ -407,7 +407,7 @@ Partial Public Class DataRdWr
             Else
                 templine += "0"
             End If
-            templine += fVXDatfiles.GetSubStringtoEnd(DatFileLocation + EEAddr, 97)
+            templine += fVXDatfiles.GetSubStringtoEnd(DatFileLocation + EEAddr, 98)
         ElseIf WordPart = 1 Then
             Dim tempByteList2 As List(Of Byte) = fVXSerial.ReceivedBytes
             templine = fVXDatfiles.GetSubString(DatFileLocation + EEAddr, 0, 74) & fVXSerial.BytesToString(tempByteList2, 16) &
@@ -538,7 +538,7 @@ Partial Public Class DataRdWr
     Public Sub Update_received_DTO_Locations(ByRef fVXSerial As VXSerial, ByRef fVXDatfiles As VXdatFiles, ByVal DatFileLocation As Integer)
         Dim tempInteger As Integer = fVXSerial.GetTeleAsString.Count
         Dim templine As String = fVXDatfiles.GetSubString(DatFileLocation, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - tempInteger) &
-            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 35)
+            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 36)
         fVXDatfiles.UpdateListLine(templine, DatFileLocation)
     End Sub
 
@@ -687,7 +687,7 @@ Partial Public Class DataRdWr
     Public Sub Update_received_TempDTO_Locations(ByRef fVXSerial As VXSerial, ByRef fVXDatfiles As VXdatFiles, ByVal DatFileLocation As Integer)
         Dim tempInteger As Integer = fVXSerial.GetTeleAsString.Count
         Dim templine As String = fVXDatfiles.GetSubString(DatFileLocation, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - tempInteger) &
-            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 35)
+            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 36)
         fVXDatfiles.UpdateListLine(templine, DatFileLocation)
     End Sub
 
