@@ -277,7 +277,7 @@ Partial Public Class DataRdWr
             If Trim(Mid(localString, 4, 2)) = "" Or Not IsNumeric(Mid(localString, 4, 2)) Then
                 arrayToSend(x * 4 + 4) = 0
             Else
-                If IsNumeric(Trim(Mid(localString, 1, 2))) Then
+                If IsNumeric(Trim(Mid(localString, 4, 2))) Then
                     arrayToSend(x * 4 + 4) = CInt(Trim(Mid(localString, 4, 2)))
                 Else
                     arrayToSend(x * 4 + 4) = 0
@@ -287,7 +287,7 @@ Partial Public Class DataRdWr
             If Trim(Mid(localString, 7, 2)) = "" Or Not IsNumeric(Mid(localString, 7, 2)) Then
                 arrayToSend(x * 4 + 5) = 0
             Else
-                If IsNumeric(Trim(Mid(localString, 1, 2))) Then
+                If IsNumeric(Trim(Mid(localString, 7, 2))) Then
                     arrayToSend(x * 4 + 5) = CInt(Trim(Mid(localString, 7, 2)))
                 Else
                     arrayToSend(x * 4 + 5) = 0
