@@ -187,9 +187,9 @@ Partial Public Class DataRdWr
             Dim temp4 As String
             ' Word 4 data is built only for VXK and VXM. temp is cleared first because it still
             ' holds the two address bytes.
+            temp.Clear()
             If fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                 'Special case for an *RFKEY set (index 0 of word 4)
-                temp.Clear()
                 temp4 = (fVXDatfiles.GetSubString(datFileLocation, 162, 1))
                 If Trim(temp4) = "" Then
                     localVar = 0
@@ -199,8 +199,8 @@ Partial Public Class DataRdWr
                 End If
                 ' The value is the character minus '0': "5" (&H35) gives 5 and "A" (&H41) gives
                 ' &H11. Results of &H20 or more are sent as 0. A character below '0' gives a
-                ' negative number, on which CByte throws OverflowException.
-                If localVar < &H20 Then
+                ' negative number, which is also sent as 0.
+                If localVar >= 0 And localVar < &H20 Then
                     temp.Add(CByte(localVar))
                 Else
                     temp.Add(0)
