@@ -133,7 +133,7 @@ Public Class FirmwareUpdate
                     ' segment reaches ListOfBytes.
                     If ExtendedBlockLoc = 0 Then
                         ListOfBytes(BLocation + DLc) = CByte((System.Convert.ToInt32(Mid(HexBytes, 1, 2), 16)))
-                        ListOfBytes(BLocation + DLc + 1) = CByte((System.Convert.ToInt32(Mid(HexBytes, 3, 2), 16)))
+                        If DLc + 1 < dataLength Then ListOfBytes(BLocation + DLc + 1) = CByte((System.Convert.ToInt32(Mid(HexBytes, 3, 2), 16)))
                     End If
                     DLc += 1
                 Next
@@ -192,9 +192,9 @@ Done:
             saveFile = FirmwareSaveFileDialog.FileName + ".vxd"
         End If
         Try
-            ' Append mode, so saving to an existing name adds to that file. A cancelled dialog
+            ' Overwrite mode, so saving to an existing name replaces that file. A cancelled dialog
             ' leaves saveFile empty, and the write then ends in the catch.
-            My.Computer.FileSystem.WriteAllBytes(saveFile, SaveBytes, True)
+            My.Computer.FileSystem.WriteAllBytes(saveFile, SaveBytes, False)
         Catch ex As Exception
             MsgBox("Firmware file could not be created")
         End Try
@@ -1032,6 +1032,7 @@ Done:
             While TmrPending.Enabled = True
                 My.Application.DoEvents()
                 If CancelPressed = True Then
+                    mainForm.server_ISDUpdate = False
                     Exit Sub
                 End If
             End While
@@ -1157,6 +1158,8 @@ Done:
                 sendBuffer(3) = CByte(&H8)
                 sendBuffer(4) = CByte(&H2)
                 sendBuffer(5) = CByte(&H5)
+                sendBuffer(6) = CByte(0)
+                sendBuffer(7) = CByte(0)
                 calcedCRC = CType(getCRC(sendBuffer, crcInit), Byte())
                 sendBuffer(6) = calcedCRC(1)
                 sendBuffer(7) = calcedCRC(0)
@@ -1175,6 +1178,8 @@ Done:
                     mainForm.FirmwareWaitTime = 0
                 End If
             Next
+            My.Application.DoEvents()
+            If CancelPressed = True Then mainForm.FirmwareWaitTime = 0
         End While
         If ACFound = False Then Exit Sub
         ' Frame of 134 bytes: 'f', two location bytes, count 128, 128 data bytes, then the two CRC
@@ -1202,6 +1207,8 @@ Done:
             For j = 0 To 127
                 tempByte(j + 4) = FirmwareBytes(i * 128 + j)
             Next
+            tempByte(132) = CByte(0)
+            tempByte(133) = CByte(0)
             calcedCRC = CType(getCRC(tempByte, crcInit), Byte())
             tempByte(132) = calcedCRC(1)
             tempByte(133) = calcedCRC(0)
