@@ -240,7 +240,7 @@ Partial Public Class mainForm
                         ' The workbook is closed without saving and the COM objects are released,
                         ' so the spreadsheet process does not stay running.
                         Try
-                            xlBook.Close()
+                            xlBook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlBook)
@@ -249,6 +249,8 @@ Partial Public Class mainForm
 
                         End Try
 
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -281,12 +283,31 @@ Partial Public Class mainForm
 
             If Not createdFile Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
             ' The workbook is saved only after every row has been written. The objects are then
             ' released after Quit.
-            xlSheet.SaveAs(strPathFile)
+            Try
+                xlSheet.SaveAs(strPathFile)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlBook)
+                    releaseObject(xlSheet)
+                Catch ex2 As Exception
+
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             xlBook.Close()
             xlApp.Quit()
 
@@ -521,7 +542,23 @@ Partial Public Class mainForm
 
         Else
             ' The workbook is saved only once all 1000 rows are written.
-            xlSheet.SaveAs(strPathFile)
+            Try
+                xlSheet.SaveAs(strPathFile)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlBook)
+                    releaseObject(xlSheet)
+                Catch ex2 As Exception
+
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             xlBook.Close()
             xlApp.Quit()
 
