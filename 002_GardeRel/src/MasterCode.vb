@@ -56,7 +56,7 @@ Public Class MasterCode
     Private Sub TBMastercode4_TextChanged(sender As Object, e As EventArgs) Handles TBMastercode4.TextChanged
         ' Only a change in the last box can finish entry, and only when all four boxes hold a
         ' digit.
-        If TBMastercode1.TextLength = 1 And TBMastercode2.TextLength = 1 And TBMastercode3.TextLength = 1 And TBMastercode4.TextLength = 1 Then
+        If TBMastercode1.Text Like "[0-9]" And TBMastercode2.Text Like "[0-9]" And TBMastercode3.Text Like "[0-9]" And TBMastercode4.Text Like "[0-9]" Then
             ' Each digit is converted on its own, so leading zeros survive: 0, 4, 0, 7 gives
             ' "0407".
             returnResult = CStr(CType(TBMastercode1.Text, Long)) & CStr(CType(TBMastercode2.Text, Long)) & CStr(CType(TBMastercode3.Text, Long)) & CStr(CType(TBMastercode4.Text, Long))
