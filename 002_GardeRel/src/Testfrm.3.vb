@@ -152,10 +152,26 @@ Partial Public Class Testfrm
         'updates the signal lvl graphic in test view
         If (SignalLev <> 99) Then
             ' Bars are redrawn only when the level differs from the last one drawn. This block
-            ' only colours bars; they go back to gray only in updateTestView when the unit is
-            ' offline. For example, 15 lights bars 1 to 5 red and bars 6 and 7 green (bar n lights
-            ' when the level is above 2n) and leaves bars 8 to 16 as they were.
+            ' first sets all bars gray, then colours the lit ones; updateTestView also sets them
+            ' gray when the unit is offline. For example, 15 lights bars 1 to 5 red and bars 6 and
+            ' 7 green (bar n lights when the level is above 2n) and leaves bars 8 to 16 gray.
             If (SignalLev <> GotSignalLevel) = True Then
+                SigRec1.BackColor = Color.Gray
+                SigRec2.BackColor = Color.Gray
+                SigRec3.BackColor = Color.Gray
+                SigRec4.BackColor = Color.Gray
+                SigRec5.BackColor = Color.Gray
+                SigRec6.BackColor = Color.Gray
+                SigRec7.BackColor = Color.Gray
+                SigRec8.BackColor = Color.Gray
+                SigRec9.BackColor = Color.Gray
+                SigRec10.BackColor = Color.Gray
+                SigRec11.BackColor = Color.Gray
+                SigRec12.BackColor = Color.Gray
+                SigRec13.BackColor = Color.Gray
+                SigRec14.BackColor = Color.Gray
+                SigRec15.BackColor = Color.Gray
+                SigRec16.BackColor = Color.Gray
 
                 If (SignalLev > 2) Then
                     SigRec1.BackColor = Color.Red
@@ -232,6 +248,8 @@ Partial Public Class Testfrm
             If (RB4K.Checked = True) Or (RBDIG.Checked = True) Then
                 ' Audio programming mode is offered only under the 4K or DIG protocol.
                 ISDProgCB.Enabled = True
+            Else
+                ISDProgCB.Enabled = False
             End If
             BuDisconnect.Enabled = True
             BuSignal.Enabled = True
