@@ -87,6 +87,9 @@ Partial Public Class Testfrm
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            BuTEST.Checked = False
+            BuTEST.BackColor = Color.LightGray
+            MessageBox.Show(ex.Message)
         End Try
         ' Runs even after an exception, so receive handling is always handed back.
         SetSerialPort("ResetReceive")
@@ -142,7 +145,7 @@ Partial Public Class Testfrm
                     End While
                     tryCount -= 1
                 Catch ex As Exception
-
+                    tryCount -= 1
                 End Try
             End While
             Timer2.Enabled = False
@@ -216,6 +219,7 @@ Partial Public Class Testfrm
         mainForm.fVXSerial.ClearSerialRec()
         mainForm.fVXSerial.ClearSerialRec()
         'load telephone numbers
+        Try
         tPass = Trim(TBTestTeleNo.Text)
         If Trim(tPass) <> "" Then
             ' Frame: 68, the number's characters from byte 1, 34 after the last digit, 254 padding
@@ -235,6 +239,9 @@ Partial Public Class Testfrm
             tss = mainForm.fVXSerial.SendString(data)
             If tss Then RTBDIAGNOSTIC.AppendText(mainForm.RM.GetString("Callingtestnumber", mainForm.culture) + vbNewLine)
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         Me.Cursor = Cursors.Default
         BuNetworkTest.Enabled = True
     End Sub
@@ -269,6 +276,8 @@ Partial Public Class Testfrm
             mainForm.fVXSerial.ClearSerialRec()
             mainForm.fVXSerial.SerialTimeout = 0
         Catch ex As Exception
+            mainForm.VXSerialPort.ReceivedBytesThreshold = 1
+            Me.Cursor = Cursors.Default
             MsgBox(mainForm.RM.GetString("USBCABLEDISCONNECTED", mainForm.culture) + " (" & ex.Message & ")")
             Exit Sub
         End Try
