@@ -529,7 +529,7 @@ Partial Public Class Testfrm
 
 #Region "Control: RB4K Checked Changed"
     'Will change the labels depending on which type of hand held is selected
-    Private Sub RB4K_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB4K.CheckedChanged, RBDIG.CheckedChanged, RBVR.CheckedChanged, RB2200.CheckedChanged
+    Private Sub RB4K_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB4K.CheckedChanged, RBDIG.CheckedChanged, RBVR.CheckedChanged, RB2200.CheckedChanged, RB2870.CheckedChanged, RBResolute.CheckedChanged
 
         If RBDIG.Checked Then
 
