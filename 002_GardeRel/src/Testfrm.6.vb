@@ -304,6 +304,7 @@ Partial Public Class Testfrm
             End If
         Catch ex As Exception
             MsgBox(mainForm.RM.GetString("Unabletoopenport", mainForm.culture))
+            Exit Sub
         End Try
 
         If Trim(TBATCOMMAND.Text) = "" Then Exit Sub
@@ -320,7 +321,7 @@ Partial Public Class Testfrm
 
         ReDim msg(Trim(TBATCOMMAND.Text).Length) 'for CR
         For i = 0 To Trim(TBATCOMMAND.Text).Length - 1
-            msg(i) = Asc(Mid(TBATCOMMAND.Text, i + 1, 1))
+            msg(i) = Asc(Mid(Trim(TBATCOMMAND.Text), i + 1, 1))
         Next
         msg(Trim(TBATCOMMAND.Text).Length) = &HD
         ' One byte every 100 ms. Example: "AT" plus CR is 3 writes, about 300 ms.
