@@ -25,8 +25,10 @@ Partial Public Class Testfrm
                 b = CByte(mainForm.VXSerialPort.ReadByte())
                 If b >= 32 And b <= 126 Then
                     s = s + ChrW(b)                                   'add byte to string
-                Else
-                    ' Any non-printable byte, including a CR before the reply text, ends the wait
+                ElseIf s = "AT" Then
+                    s = ""                                            'drop command echo
+                ElseIf s.Length > 0 Then
+                    ' A non-printable byte after reply text ends the wait
                     ' with whatever has been collected.
                     i = 0
                 End If
@@ -84,7 +86,9 @@ Partial Public Class Testfrm
                     Else
                         s = s + ChrW(b)                                  'add byte to string
                     End If
-                Else
+                ElseIf s = "AT+SIMCOMATI" Or s = "AT+CGMR" Then
+                    s = ""                                              'drop command echo
+                ElseIf s.Length > 0 Then
                     ' The version is reported only when a terminator byte arrives. If the reply
                     ' times out without one, nothing is printed.
                     With RTBDIAGNOSTIC                                  'report result
@@ -156,8 +160,8 @@ Partial Public Class Testfrm
                     Else
                         Dim a As Integer
                         For a = 1 To s.Length
-                            ' s is not cleared between received lines, so the search finds the
-                            ' first comma in all text collected so far.
+                            ' s is cleared after each received line, so the search finds the
+                            ' first comma in the current line only.
                             If Mid(s, a, 1) = "," Then              'reply is +QSS=,1 or +QSS=,0 last numerical digit is detection status
                                 ' A "0" status prints ERROR but leaves i running, so the loop
                                 ' keeps reading until a non-zero status or the 2 s limit. A
@@ -177,6 +181,7 @@ Partial Public Class Testfrm
                                 Exit For
                             End If
                         Next
+                        s = ""                                      'start next line
                     End If
                 End If
             End While
@@ -347,6 +352,7 @@ Partial Public Class Testfrm
                 ' gap.
                 While stopWatch.ElapsedTicks < t
                     Application.DoEvents()
+                    If CBg3Mode.Checked = False Then Exit Sub
                 End While
                 stopWatch.Stop()
             Next Bytes
@@ -397,9 +403,9 @@ Partial Public Class Testfrm
                     bufferComm(w) = Asc(Mid$(fSSLFile(Bytes), w + 1, 1))
                 Next
                 bufferComm(fSSLFile(Bytes).Length) = &HA                    'add line termination
-                ' The loop sends the trimmed length plus one byte. For a line with no leading or
-                ' trailing spaces, that is the text plus the LF counted in the header.
-                For w = 0 To Trim(fSSLFile(Bytes)).Length                   'send line
+                ' The loop sends the line length plus one byte, that is the text plus the LF
+                ' counted in the header.
+                For w = 0 To fSSLFile(Bytes).Length                         'send line
                     mainForm.VXSerialPort.Write(bufferComm, w, 1)
                     t = Stopwatch.Frequency * 0.001 * 50                    'delay to give the GPRS time to recover
                     stopWatch.Restart()
