@@ -82,17 +82,21 @@ Partial Public Class VXPrint
             Try
                 aPrintDocument.Print()
             Catch Ex As System.Exception
+                MessageBox.Show(Ex.Message)
             End Try
 
         End If
 
 
-        ' Runs whether the dialog was confirmed or cancelled, leaving the preview on page 1, where
-        ' paging down is not possible.
+        ' Runs whether the dialog was confirmed or cancelled, returning to the preview page shown
+        ' before printing.
         APrintRangeFrom = 0
         APrintRangeTo = 0
-        fPageNumber = 1
-        BuPageDown.Enabled = False
+        fPageNumber = fPageNumberTemp
+        BuPageDown.Enabled = (fPageNumber > 1)
+        ' PrintPage left the label on "1 of" and page up on; both follow the restored page.
+        BuPageUp.Enabled = (fPageNumber < TotalPrintPages)
+        LaPageNo.Text = PageLabel()
 
     End Sub
 
