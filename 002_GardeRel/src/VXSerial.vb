@@ -662,7 +662,7 @@ Public Class VXSerial
                         Next
                         startCounter = 100
                         ' Waits up to 100 x 50 ms for a 3-character reply.
-                        Do While mainForm.VXSerialPort.BytesToRead < 3 And startCounter > 0
+                        Do While startCounter > 0 AndAlso mainForm.VXSerialPort.BytesToRead < 3
                             System.Threading.Thread.Sleep(50)
                             Application.DoEvents()
                             startCounter -= 1
@@ -678,7 +678,7 @@ Public Class VXSerial
                         End If
                         System.Threading.Thread.Sleep(100)
 
-                        If (mainForm.VXSerialPort.BytesToRead > 0) And mainForm.VXSerialPort.IsOpen = True Then
+                        If mainForm.VXSerialPort.IsOpen = True AndAlso (mainForm.VXSerialPort.BytesToRead > 0) Then
                             analyzeCString = ""
                             analyzeCString = analyzeCString & Chr(mainForm.VXSerialPort.ReadChar)
                             analyzeCString = analyzeCString & Chr(mainForm.VXSerialPort.ReadChar)
@@ -1067,12 +1067,12 @@ Public Class VXSerial
         Dim I As Integer = 0
         Try
             'Disabling the 100 bit per char
-            If fDeviceType = "VX4" Or fDeviceType = "VX5" Or fDeviceType = "VX6" Or fDeviceType = "VX7" Or _
+            If (fDeviceType = "VX4" Or fDeviceType = "VX5" Or fDeviceType = "VX6" Or fDeviceType = "VX7" Or _
                 fDeviceType = "VXA" Or fDeviceType = "VXB" Or fDeviceType = "VXC" Or fDeviceType = "VXD" Or _
                 fDeviceType = "VXE" Or fDeviceType = "VXF" Or fDeviceType = "VXG" Or fDeviceType = "VXH" Or _
                 fDeviceType = "VXI" Or fDeviceType = "VXJ" Or fDeviceType = "VXL" Or _
                 fDeviceType = "VXK" Or fDeviceType = "VXM" Or fDeviceType = "VXN" Or fDeviceType = "VXO" Or _
-                fDeviceType = "VXR" And mainForm.ULSpeedNormal.Checked = True Then
+                fDeviceType = "VXR") And mainForm.ULSpeedNormal.Checked = True Then
                 mainForm.VXSerialPort.Write(buffer, 0, 20)
             Else
                 For I = 0 To 19
