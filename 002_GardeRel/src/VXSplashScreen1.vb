@@ -40,7 +40,7 @@ Partial Public NotInheritable Class VXSplashScreen1
             If LaStringQty >= 6 Then
                 ' From the sixth change on, text up to the first line break is dropped before
                 ' appending, so old messages scroll off.
-                LaStatusString = LaStatusString.Substring(LaStatusString.IndexOf(vbCrLf) + 1, LaStatusString.Length - LaStatusString.IndexOf(vbCrLf) - 1)
+                LaStatusString = LaStatusString.Substring(LaStatusString.IndexOf(vbCrLf) + vbCrLf.Length, LaStatusString.Length - LaStatusString.IndexOf(vbCrLf) - vbCrLf.Length)
             End If
             Me.LaStatus.Text = LaStatusString & vbCrLf & mainForm.fVXSerial.InfoStatus
             LaStatusString1 = mainForm.fVXSerial.InfoStatus
