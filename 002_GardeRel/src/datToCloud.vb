@@ -49,7 +49,7 @@ Public Class datToCloud
                 getGSMs()
                 ' Next stays disabled until an intercom is picked, and CoGSMs_SelectedIndexChanged
                 ' enables it.
-                BuNext.Enabled = False
+                If NextScreen = 2 Then BuNext.Enabled = False
             Case 2
                 BuNext.Enabled = False
                 uploadData()
@@ -122,6 +122,10 @@ Public Class datToCloud
         Dim uri2nd As New Uri(My.Settings.CloudSitesUrl)
 
         response = SendRequest(uri2nd, dataBytes, "application/json", "GET", token)
+        If response = Nothing Then
+            token = ""
+            Exit Sub
+        End If
 
         siteObjects = JsonConvert.DeserializeObject(Of List(Of cloudSites))(response)
 
@@ -163,6 +167,9 @@ Public Class datToCloud
 
         Dim gsmUri As New Uri(My.Settings.CloudGsmsUrl + siteIdString)
         gsmResponse = SendRequest(gsmUri, dataBytes, "application/json", "GET", token)
+        If gsmResponse = Nothing Then
+            Exit Sub
+        End If
 
         gsmObjects = JsonConvert.DeserializeObject(Of List(Of cloudGSMs))(gsmResponse)
 
@@ -364,6 +371,7 @@ Public Class datToCloud
         request.Headers.Add(HttpRequestHeader.Authorization, "Bearer " + token)
         request.Credentials = System.Net.CredentialCache.DefaultCredentials
         request.Timeout = 30000
+        Try
         Using requestStream As System.IO.Stream = request.GetRequestStream()
             Dim formDataTemplate As String = "Content-Disposition: form-data; name=""{0}""{1}{1}{2}"
             For Each key As String In otherParameters.Keys
@@ -394,6 +402,10 @@ Public Class datToCloud
             Dim trailer As Byte() = System.Text.Encoding.ASCII.GetBytes(newLine & "--" & boundary & "--" & newLine)
             requestStream.Write(trailer, 0, trailer.Length)
         End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return result
+        End Try
         Dim rawResponse As System.Net.WebResponse = Nothing
         Dim response As HttpWebResponse
 
@@ -419,7 +431,7 @@ Public Class datToCloud
                 Using errorReader As New System.IO.StreamReader(rawResponse.GetResponseStream())
                     Try
                         Dim responseText As String = errorReader.ReadToEnd()
-                        response = request.GetResponse
+                        response = TryCast(rawResponse, HttpWebResponse)
                         MsgBox(response.StatusCode & " " & response.StatusDescription)
                     Catch ex As Exception
                         MsgBox(webEx.Message.ToString + "    " + "Unable to upload file, please check with Fenmenex technical support", MsgBoxStyle.OkCancel, "Error")
