@@ -649,7 +649,7 @@ Partial Public Class mainForm
         ' Fixed layout: flag 1, APN 32, APN user 16, APN password 16, events user 16, events
         ' password 16, then two spaces. That gives 1 + 32 + 4 × 16 + 2 = 99 characters. Each box
         ' must fit its width, since Space throws on a negative count.
-        linestring = templinestring & Trim(TBAPN.Text) & Space(32 - TBAPN.Text.Length) & Trim(TBAPNUser.Text) & Space(16 - TBAPNUser.Text.Length) & Trim(TBAPNPW.Text) & Space(16 - TBAPNPW.Text.Length) & Trim(TBEventsUser.Text) & Space(16 - TBEventsUser.Text.Length) & Trim(TBEventsPW.Text) & Space(16 - TBEventsPW.Text.Length) & "  "
+        linestring = templinestring & Trim(TBAPN.Text) & Space(32 - Trim(TBAPN.Text).Length) & Trim(TBAPNUser.Text) & Space(16 - Trim(TBAPNUser.Text).Length) & Trim(TBAPNPW.Text) & Space(16 - Trim(TBAPNPW.Text).Length) & Trim(TBEventsUser.Text) & Space(16 - Trim(TBEventsUser.Text).Length) & Trim(TBEventsPW.Text) & Space(16 - Trim(TBEventsPW.Text).Length) & "  "
         j = 49
         fVXDatFiles.UpdateListLine(linestring, j)
 
@@ -1538,8 +1538,8 @@ Partial Public Class mainForm
                                 Try
                                     ' IsNumeric also accepts text such as "1.5", a negative number
                                     ' or a value above 4294967295, and ToUInt32 throws on those.
-                                    ' The empty Catch then leaves ProxCodeL and ProxCodeU as they
-                                    ' were, and those values are written below.
+                                    ' The Catch then shows the error and clears ProxCodeL and
+                                    ' ProxCodeU, so the entry is written with blank code fields.
                                     If IsNumeric(ProxCardNo(i).Text) Then
                                         Dim tempCardNo As UInteger = 0
                                         Dim barray() As Byte
@@ -1569,6 +1569,9 @@ Partial Public Class mainForm
                                         ProxCodeU(i).Text = ""
                                     End If
                                 Catch ex As Exception
+                                    MessageBox.Show(RM.GetString("CodeError", culture) & ": " & ProxCardNo(i).Text)
+                                    ProxCodeL(i).Text = ""
+                                    ProxCodeU(i).Text = ""
                                 End Try
                             Else
 
@@ -2237,7 +2240,7 @@ Partial Public Class mainForm
 
         'VXI holiday dates
         For x As Integer = 0 To 99
-            linestring = HolidayDates(x).ToString("dd/MM/yy")
+            linestring = HolidayDates(x).ToString("dd/MM/yy", CultureInfo.InvariantCulture)
             linelen = linestring.Length
             linelen = 98 - linelen
             linestring = linestring & Space(linelen)
