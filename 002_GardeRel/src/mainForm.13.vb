@@ -138,7 +138,7 @@ Partial Public Class mainForm
             Try
                 auxTime2NumericUpDown.Value = Trim(fVXDatFiles(25))
             Catch ex As Exception
-                NUDDisplaySwitch.Value = 5
+                auxTime2NumericUpDown.Value = 5
             End Try
 
             Try
@@ -610,66 +610,66 @@ Partial Public Class mainForm
                 Try
                     ' The date part is a fixed constant; only hours and minutes come from the
                     ' record. Characters 1-4 give the on time as HHMM and 5-8 the off time, so
-                    ' "07301800" gives 07:30 to 18:00. The whole string is read in the current
-                    ' culture.
-                    TBTimeON0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(14), 1, 2) & ":" & Mid(fVXDatFiles(14), 3, 2)
-                    TBTimeOFF0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(14), 5, 2) & ":" & Mid(fVXDatFiles(14), 7, 2)
+                    ' "07301800" gives 07:30 to 18:00. Each band is built as a date directly, so
+                    ' the machine's date format does not matter.
+                    TBTimeON0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(14), 1, 2)), CInt(Mid(fVXDatFiles(14), 3, 2)), 0)
+                    TBTimeOFF0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(14), 5, 2)), CInt(Mid(fVXDatFiles(14), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(15), 1, 2) & ":" & Mid(fVXDatFiles(15), 3, 2)
-                    TBTimeOFF1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(15), 5, 2) & ":" & Mid(fVXDatFiles(15), 7, 2)
-
-                Catch ex As Exception
-
-                End Try
-                Try
-                    TBTimeON2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(16), 1, 2) & ":" & Mid(fVXDatFiles(16), 3, 2)
-                    TBTimeOFF2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(16), 5, 2) & ":" & Mid(fVXDatFiles(16), 7, 2)
-                Catch ex As Exception
-
-                End Try
-                Try
-                    TBTimeON3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(17), 1, 2) & ":" & Mid(fVXDatFiles(17), 3, 2)
-                    TBTimeOFF3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(17), 5, 2) & ":" & Mid(fVXDatFiles(17), 7, 2)
+                    TBTimeON1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(15), 1, 2)), CInt(Mid(fVXDatFiles(15), 3, 2)), 0)
+                    TBTimeOFF1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(15), 5, 2)), CInt(Mid(fVXDatFiles(15), 7, 2)), 0)
 
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(18), 1, 2) & ":" & Mid(fVXDatFiles(18), 3, 2)
-                    TBTimeOFF4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(18), 5, 2) & ":" & Mid(fVXDatFiles(18), 7, 2)
+                    TBTimeON2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(16), 1, 2)), CInt(Mid(fVXDatFiles(16), 3, 2)), 0)
+                    TBTimeOFF2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(16), 5, 2)), CInt(Mid(fVXDatFiles(16), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(19), 1, 2) & ":" & Mid(fVXDatFiles(19), 3, 2)
-                    TBTimeOFF5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(19), 5, 2) & ":" & Mid(fVXDatFiles(19), 7, 2)
+                    TBTimeON3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(17), 1, 2)), CInt(Mid(fVXDatFiles(17), 3, 2)), 0)
+                    TBTimeOFF3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(17), 5, 2)), CInt(Mid(fVXDatFiles(17), 7, 2)), 0)
+
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(20), 1, 2) & ":" & Mid(fVXDatFiles(20), 3, 2)
-                    TBTimeOFF6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(20), 5, 2) & ":" & Mid(fVXDatFiles(20), 7, 2)
+                    TBTimeON4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(18), 1, 2)), CInt(Mid(fVXDatFiles(18), 3, 2)), 0)
+                    TBTimeOFF4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(18), 5, 2)), CInt(Mid(fVXDatFiles(18), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(21), 1, 2) & ":" & Mid(fVXDatFiles(21), 3, 2)
-                    TBTimeOFF7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(21), 5, 2) & ":" & Mid(fVXDatFiles(21), 7, 2)
+                    TBTimeON5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(19), 1, 2)), CInt(Mid(fVXDatFiles(19), 3, 2)), 0)
+                    TBTimeOFF5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(19), 5, 2)), CInt(Mid(fVXDatFiles(19), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(22), 1, 2) & ":" & Mid(fVXDatFiles(22), 3, 2)
-                    TBTimeOFF8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(22), 5, 2) & ":" & Mid(fVXDatFiles(22), 7, 2)
+                    TBTimeON6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(20), 1, 2)), CInt(Mid(fVXDatFiles(20), 3, 2)), 0)
+                    TBTimeOFF6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(20), 5, 2)), CInt(Mid(fVXDatFiles(20), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    TBTimeON9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(23), 1, 2) & ":" & Mid(fVXDatFiles(23), 3, 2)
-                    TBTimeOFF9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(23), 5, 2) & ":" & Mid(fVXDatFiles(23), 7, 2)
+                    TBTimeON7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(21), 1, 2)), CInt(Mid(fVXDatFiles(21), 3, 2)), 0)
+                    TBTimeOFF7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(21), 5, 2)), CInt(Mid(fVXDatFiles(21), 7, 2)), 0)
+                Catch ex As Exception
+
+                End Try
+                Try
+                    TBTimeON8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(22), 1, 2)), CInt(Mid(fVXDatFiles(22), 3, 2)), 0)
+                    TBTimeOFF8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(22), 5, 2)), CInt(Mid(fVXDatFiles(22), 7, 2)), 0)
+                Catch ex As Exception
+
+                End Try
+                Try
+                    TBTimeON9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(23), 1, 2)), CInt(Mid(fVXDatFiles(23), 3, 2)), 0)
+                    TBTimeOFF9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(23), 5, 2)), CInt(Mid(fVXDatFiles(23), 7, 2)), 0)
                 Catch ex As Exception
 
                 End Try
