@@ -282,6 +282,7 @@ Partial Public Class mainForm
         ' The list is cleared and refilled so its entries change language. Position is the index:
         ' 0 = Off, 1 = Blue, … 7 = White. Keep this order, because the default below and any
         ' stored SelectedIndex depend on it.
+        Dim blIdx As Integer = CBBackLight.SelectedIndex
         CBBackLight.Items.Clear()
         CBBackLight.Items.Add(RM.GetString("Off", culture))
         CBBackLight.Items.Add(RM.GetString("Blue", culture))
@@ -291,6 +292,9 @@ Partial Public Class mainForm
         CBBackLight.Items.Add(RM.GetString("Cyan", culture))
         CBBackLight.Items.Add(RM.GetString("Yellow", culture))
         CBBackLight.Items.Add(RM.GetString("White", culture))
+        If blIdx < CBBackLight.Items.Count Then
+            CBBackLight.SelectedIndex = blIdx
+        End If
         ' With no selection, index 7 (White) is chosen so the next line has an entry to read.
         If CBBackLight.SelectedIndex = -1 Then
             CBBackLight.SelectedIndex = 7
@@ -300,11 +304,15 @@ Partial Public Class mainForm
         CBBackLight.Text = CBBackLight.Items.Item(CBBackLight.SelectedIndex)
         ' CBSPKDoorGateBarrier
         LaSpkDoorGateBarrier.Text = RM.GetString("Speak", culture)
-        ' Refilled in a fixed order, 0 = door, 1 = gate, 2 = barrier. No selection is set here.
+        ' Refilled in a fixed order, 0 = door, 1 = gate, 2 = barrier. The previous selection is kept.
+        Dim spkIdx As Integer = CBSPKDoorGateBarrier.SelectedIndex
         CBSPKDoorGateBarrier.Items.Clear()
         CBSPKDoorGateBarrier.Items.Add(RM.GetString("TheDoor", culture))
         CBSPKDoorGateBarrier.Items.Add(RM.GetString("TheGate", culture))
         CBSPKDoorGateBarrier.Items.Add(RM.GetString("TheBarrier", culture))
+        If spkIdx < CBSPKDoorGateBarrier.Items.Count Then
+            CBSPKDoorGateBarrier.SelectedIndex = spkIdx
+        End If
         Dim i As Integer
         ' Each of these label arrays must have at least ten entries, indices 0 to 9, or this loop
         ' throws IndexOutOfRangeException.
