@@ -18,14 +18,15 @@ Partial Public Class mainForm
             Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(My.Settings.UpdateVersionUrl)
             ' Timeout is in milliseconds: 10000 means the check waits at most 10 seconds.
             request.Timeout = 10000
-            Dim response1 As System.Net.HttpWebResponse = request.GetResponse()
-            Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response1.GetResponseStream())
-            LatestVer = sr.ReadToEnd
+            Using response1 As System.Net.HttpWebResponse = request.GetResponse()
+                Using sr As System.IO.StreamReader = New System.IO.StreamReader(response1.GetResponseStream())
+                    LatestVer = sr.ReadToEnd
+                End Using
+            End Using
             CurrentVer = Application.ProductVersion
 
-            ' Option Compare Text makes this a case-insensitive text comparison, character by
-            ' character, not a numeric one, so both version strings must share the same layout.
-            If LatestVer > CurrentVer Then
+            ' Both strings are parsed as versions and compared part by part as numbers.
+            If New Version(LatestVer.Trim()).CompareTo(New Version(CurrentVer.Trim())) > 0 Then
                 response = MessageBox.Show(RM.GetString("NewVersion", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If response = Windows.Forms.DialogResult.Yes Then
                     'call code to upgrade
@@ -72,8 +73,7 @@ Partial Public Class mainForm
             Me.Text = RM.GetString("FenmenexGSMIntercom", culture) & "  (" & fVXDatFiles.DataFileName & ")"
         End If
         updateView()
-        fVXDatFiles.FlagSaveRequired = False
-
+        If bResult = True Then fVXDatFiles.FlagSaveRequired = False
 
     End Sub
 
