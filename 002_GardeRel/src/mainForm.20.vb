@@ -334,12 +334,14 @@ Partial Public Class mainForm
         End Try
 
 
-        CheckIndex()
-        updateView()
+        If FileOpen = True Then
+            CheckIndex()
+            updateView()
 
-        ' The flag is cleared last because refreshing the view can raise the TextChanged handlers
-        ' above, which set it. A file that has just been opened should not be reported as unsaved.
-        Me.fVXDatFiles.FlagSaveRequired = False
+            ' The flag is cleared last because refreshing the view can raise the TextChanged handlers
+            ' above, which set it. A file that has just been opened should not be reported as unsaved.
+            Me.fVXDatFiles.FlagSaveRequired = False
+        End If
 
     End Sub
     Private Sub SaveMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveMenuItem.Click
@@ -433,13 +435,14 @@ Partial Public Class mainForm
         Dim MBanswer As DialogResult
         updatedatList()
         updateView()
-        ' This is reached for every close, including the one started from the Exit menu. Only
-        ' Cancel keeps the form open.
+        ' This is reached for every close, including the one started from the Exit menu. Cancel,
+        ' or a save after Yes that does not complete, keeps the form open.
         If Me.fVXDatFiles.FlagSaveRequired = True Then
             MBanswer = MessageBox.Show(RM.GetString("FileNotSaved", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             Select Case MBanswer
                 Case Windows.Forms.DialogResult.Yes
                     SaveProcess()
+                    If Me.fVXDatFiles.FlagSaveRequired = True Then e.Cancel = True
                 Case Windows.Forms.DialogResult.No
                 Case Windows.Forms.DialogResult.Cancel
                     e.Cancel = True
