@@ -363,8 +363,8 @@ Partial Public Class mainForm
                 fVXSerial.DeviceType = "VXN" Or fVXSerial.DeviceType = "VXO" Then
                 Server_DownloadSettings()
                 Server_DownloadCalls()
-                ' VXN and VXO share this branch but skip the normal dial-to-open list.
-                If fVXSerial.DeviceType = "VXI" Or fVXSerial.DeviceType = "VXJ" Then
+                ' VXI and VXJ share this branch but skip the normal dial-to-open list.
+                If fVXSerial.DeviceType = "VXN" Or fVXSerial.DeviceType = "VXO" Then
                     Server_DownloadDTOs()
                 End If
                 Server_DownloadTempDTOs()
