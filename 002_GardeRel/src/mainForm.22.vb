@@ -297,6 +297,7 @@ Partial Public Class mainForm
                     Loop
                 Catch ex As Exception
                     s = ex
+                    SendSucess = False
                     RepeatSend = 0
                 End Try
                 serialTimer.Enabled = False
@@ -315,7 +316,7 @@ Partial Public Class mainForm
             ' A reply counts only when exactly 20 bytes are waiting. Fewer bytes after the
             ' timeout, or extra bytes beyond one frame, fail this record and abort the whole
             ' download.
-            If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+            If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                 fVXSerial.ClearSerialRec()
                 If VXSerialPort.BytesToRead > 0 Then
                     SendSucess = False
