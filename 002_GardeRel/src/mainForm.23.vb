@@ -118,10 +118,9 @@ Partial Public Class mainForm
                     My.Application.DoEvents()
                 End While
                 serialTimer.Enabled = False
-                ' Any reply of at least one byte is accepted, even a short one left when the wait
-                ' ends, and everything buffered is drained into dl. Only a reply of zero bytes
-                ' aborts the download.
-                If Me.VXSerialPort.BytesToRead > 0 Then
+                ' Only a full 20-byte reply is accepted, and everything buffered is drained into
+                ' dl. A shorter reply left when the wait ends aborts the download.
+                If Me.VXSerialPort.BytesToRead >= 20 Then
                     cmdComplete = False
                     While (Me.VXSerialPort.BytesToRead > 0)
                         dl.Add(Me.VXSerialPort.ReadByte())
