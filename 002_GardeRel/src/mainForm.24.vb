@@ -620,8 +620,8 @@ Partial Public Class mainForm
                 ChkSumCalc = fVXSerial.CalcChecksum(SendBytes)
                 SendBytes(19) = ChkSumCalc
 
-                ' The input buffer is not emptied between tries. If both sends fail, this record
-                ' is passed over without a message and the next one is requested.
+                ' The input buffer is not emptied between tries. If both sends fail, the download
+                ' stops with UnableToDownload.
                 i = 2
                 While i > 0
                     temp_ok = fVXSerial.SendString(SendBytes)
@@ -671,6 +671,13 @@ Partial Public Class mainForm
                     Catch ex As Exception
                     End Try
 
+                Else
+                    MsgBox(RM.GetString("UnableToDownload", culture))
+                    ToolStripProgressBar1.Value = 0
+                    fVXSerial.InfoStatus = ""
+                    ToolStripStatusLabel1.Text = ""
+                    updateView()
+                    Exit Sub
                 End If
             Next
         Next
