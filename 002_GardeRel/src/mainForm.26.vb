@@ -161,6 +161,14 @@ Partial Public Class mainForm
                         Loop
                     End If
                     SerialReceivedList = fVXSerial.ReceivedBytes
+                    If SerialReceivedList.Count < 17 Then
+                        MsgBox(RM.GetString("UnableToDownload", culture))
+                        ToolStripProgressBar1.Value = 0
+                        fVXSerial.InfoStatus = ""
+                        ToolStripStatusLabel1.Text = ""
+                        updateView()
+                        Exit Sub
+                    End If
 
                     For ArrayIndex = 0 To 15
                         If contTabNo <= 3549 Then
