@@ -126,6 +126,13 @@ Partial Public Class mainForm
                 updateView()
                 Exit Sub
             End If
+        Else
+            MsgBox(RM.GetString("UnableToDownload", culture))
+            ToolStripProgressBar1.Value = 0
+            fVXSerial.InfoStatus = ""
+            ToolStripStatusLabel1.Text = ""
+            updateView()
+            Exit Sub
         End If
 
         'Check to see how many event bytes are needed for calculating the events
@@ -340,7 +347,17 @@ Partial Public Class mainForm
 
         ' The events are saved to the file before the user is asked whether to clear the log on
         ' the device.
-        StoreEventsInXML(EventsArray)
+        Try
+            StoreEventsInXML(EventsArray)
+        Catch ex As Exception
+            ExceptionMessage = ex
+            MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+            ToolStripProgressBar1.Value = 0
+            fVXSerial.InfoStatus = ""
+            ToolStripStatusLabel1.Text = ""
+            updateView()
+            Exit Sub
+        End Try
         UpdateEventView(ToDateTime, FromDateTime, TempEventList)
 
         Select Case CInt(MessageBox.Show(RM.GetString("ClearEEEvents", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question))
@@ -397,13 +414,13 @@ Partial Public Class mainForm
 
     ''' <summary>
     ''' Writes the events to TempXMLFileName in reverse of download order, one EVENT element per
-    ''' row. Any exception is caught and the method returns without notice.
+    ''' row. Any exception is passed on to the caller after the writer is closed.
     ''' </summary>
     Private Sub StoreEventsInXML(ByVal eventList As List(Of List(Of String)))
         Dim StoreSettings As New XmlWriterSettings
         StoreSettings.Indent = True
 
-        Dim xmlToWrite As XmlWriter
+        Dim xmlToWrite As XmlWriter = Nothing
 
         Dim ExceptionMessage As Exception
 
@@ -451,6 +468,11 @@ Partial Public Class mainForm
             End With
         Catch ex As Exception
             ExceptionMessage = ex
+            Throw
+        Finally
+            If xmlToWrite IsNot Nothing Then
+                xmlToWrite.Close()
+            End If
         End Try
     End Sub
 

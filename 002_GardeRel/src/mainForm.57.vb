@@ -208,7 +208,12 @@ Partial Public Class mainForm
             Next
             'Test if this is the last event and if there is still more && ask for deleting
             If pendingRequests.Count = 1 Then
-                StoreEventsInXML(EventsArray)
+                Try
+                    StoreEventsInXML(EventsArray)
+                Catch ex As Exception
+                    MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                    Exit Sub
+                End Try
                 UpdateServerEventView = True
                 Select Case MessageBox.Show(RM.GetString("ClearEEEvents", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Case Windows.Forms.DialogResult.Yes
