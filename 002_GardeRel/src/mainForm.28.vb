@@ -107,6 +107,7 @@ Partial Public Class mainForm
         If File.Exists(TempFileName) Then
             EventList.Clear()
             loggingXMLReader = New XmlTextReader(TempFileName)
+            Try
 
             DataGridView1.Rows.Clear()
             DataGridView1.MultiSelect = False
@@ -701,8 +702,8 @@ Partial Public Class mainForm
                                                 If Trim(sevData) = "" Then
                                                     sevData = RM.GetString("Location", culture) & " " & outsidetbDate
                                                 End If
-                                                If IsNumeric(sevDate) Then
-                                                    If Trim(Mid(fVXDatFiles(CInt(sevData) + FobOffset), 54, 1)) = "1" Then
+                                                If IsNumeric(outsidetbDate) Then
+                                                    If Trim(Mid(fVXDatFiles(CInt(outsidetbDate) + FobOffset), 54, 1)) = "1" Then
                                                         sevData = "(ANPR) " & sevData
                                                     End If
                                                 End If
@@ -1100,12 +1101,10 @@ Partial Public Class mainForm
                                             Else
                                                 ' DATA packs a location and one of four phone
                                                 ' numbers: location = DATA / 4, phone = DATA Mod 4 +
-                                                ' 1. CInt rounds the quotient to the nearest
-                                                ' integer, taking the even one on a tie, rather than
-                                                ' truncating. So 5 gives location 1 phone 2, 6 gives
-                                                ' location 2 phone 3, and 7 gives location 2 phone
-                                                ' 4.
-                                                TempItem = CInt(sevData / 4)
+                                                ' 1. The quotient is truncated. So 5 gives location
+                                                ' 1 phone 2, 6 gives location 1 phone 3, and 7 gives
+                                                ' location 1 phone 4.
+                                                TempItem = CInt(sevData) \ 4
                                                 TeleNo = CInt((sevData Mod 4) + 1)
                                                 outsidetbName = Trim(Mid(fVXDatFiles(TempItem + CodeNoOffset), 75, 16))
                                                 sevData = Trim(Mid(fVXDatFiles(TempItem + CodeNoOffset), 69, 6))
@@ -1169,7 +1168,7 @@ Partial Public Class mainForm
                                             sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeNoOffset), 69, 6))
 
                                             If (outsidetbName = "") And (sevData = "") Then
-                                                sevData = RM.GetString("Location", culture) & " " & sevData
+                                                sevData = RM.GetString("Location", culture) & " " & outsidetbDate
                                             ElseIf outsidetbName <> "" Then
                                                 sevData = outsidetbName
                                             Else
@@ -1193,7 +1192,7 @@ Partial Public Class mainForm
                                         Else
                                             ' Same packing as in case 11: 9 gives location 2,
                                             ' phone 2.
-                                            TempItem = CInt(sevData / 4)
+                                            TempItem = CInt(sevData) \ 4
                                             TeleNo = CInt((sevData Mod 4) + 1)
 
                                             outsidetbName = Trim(Mid(fVXDatFiles(TempItem + CodeNoOffset), 75, 16))
@@ -1213,15 +1212,14 @@ Partial Public Class mainForm
                                         sevName = RM.GetString("EntranceEvent", culture)
                                         ResultCount = 2
                                         ' When DATA is not a number, the empty Catch leaves
-                                        ' TempItem at whatever an earlier event set it to, and the
-                                        ' door name below is read with that value.
+                                        ' the door name empty, so the raw DATA text is shown.
                                         Try
                                             TempItem = CInt(sevData)
+                                            ' Doors count from 1 here: door 1 reads record 3800, door
+                                            ' 2 record 3801, with the name at characters 1 to 20.
+                                            outsidetbName = Trim(Mid(fVXDatFiles(CInt(TempItem) - 1 + 3800), 1, 20))
                                         Catch ex As Exception
                                         End Try
-                                        ' Doors count from 1 here: door 1 reads record 3800, door
-                                        ' 2 record 3801, with the name at characters 1 to 20.
-                                        outsidetbName = Trim(Mid(fVXDatFiles(CInt(TempItem) - 1 + 3800), 1, 20))
                                         If outsidetbName = "" Then
                                             sevData = RM.GetString("Door", culture) & sevData
                                         Else
@@ -1359,11 +1357,13 @@ Partial Public Class mainForm
                                         sevData = ""
                                     Case "19"
                                         If (fVXSerial.DeviceType = "VXH") Or (fVXSerial.DeviceType = "VXK") Or (fVXSerial.DeviceType = "VXM") Then
+                                            outsidetbName = Trim(Mid(fVXDatFiles(3800), 21, 20))
                                             If outsidetbName = "" Then
                                                 sevName = RM.GetString("Rly1Call", culture)
                                             Else
                                                 sevName = outsidetbName & RM.GetString("RlyCall1", culture)
                                             End If
+                                            outsidetbName = ""
                                             If IsNumeric(sevData) Then
                                                 outsidetbName = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeNoOffset), 75, 16))
                                                 sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeNoOffset), 69, 6))
@@ -1379,7 +1379,7 @@ Partial Public Class mainForm
                                             End If
                                             ResultCount = 7
                                         ElseIf fVXSerial.DeviceType = "VXR" Then
-                                            If sevDate = "1" Or sevData = "2" Then
+                                            If sevData = "1" Or sevData = "2" Then
                                                 sevName = RM.GetString("AuxIn", culture) & "(" & sevData & ")"
                                             Else
                                                 sevName = RM.GetString("AuxIn", culture)
@@ -1525,10 +1525,10 @@ Partial Public Class mainForm
                                                 ' Aux2SMS text, 53 gives "Device 3" under Aux1SMS,
                                                 ' and 49 or below gets the Aux1SMS text with an
                                                 ' empty detail.
-                                                If CInt(sevData) > 115 Then
+                                                If CInt(sevData) > 149 Then
                                                     outsidetbDate = (CInt(outsidetbDate) - 150).ToString
                                                     sevData = RM.GetString("Device", culture) & " " & outsidetbDate
-                                                    outsidetbName = Trim(Mid(fVXDatFiles(3800), 41, 20))
+                                                    outsidetbName = Trim(Mid(fVXDatFiles(3800), 61, 20))
                                                     If outsidetbName = "" Then
                                                         sevName = RM.GetString("Aux2SMS", culture)
                                                     Else
@@ -1586,11 +1586,13 @@ Partial Public Class mainForm
                                                 End If
                                             End If
                                         ElseIf (fVXSerial.DeviceType = "VXH") Then
+                                            outsidetbName = Trim(Mid(fVXDatFiles(3800), 61, 20))
                                             If outsidetbName = "" Then
                                                 sevName = RM.GetString("Rly3Call", culture)
                                             Else
                                                 sevName = outsidetbName & RM.GetString("RlyCall1", culture)
                                             End If
+                                            outsidetbName = ""
                                             If IsNumeric(sevData) Then
                                                 outsidetbName = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeNoOffset), 75, 16))
                                                 sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeNoOffset), 69, 6))
@@ -1648,7 +1650,9 @@ Partial Public Class mainForm
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
-                                        sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeDataOffset), 37, 16))
+                                        If sevData <> "" Then
+                                            sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeDataOffset), 37, 16))
+                                        End If
                                         If Trim(sevData) = "" Then
                                             sevData = RM.GetString("Location", culture) & " " & outsidetbDate
                                         End If
@@ -1668,7 +1672,9 @@ Partial Public Class mainForm
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
-                                        sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeDataOffset), 37, 16))
+                                        If sevData <> "" Then
+                                            sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + CodeDataOffset), 37, 16))
+                                        End If
                                         If Trim(sevData) = "" Then
                                             sevData = RM.GetString("Location", culture) & " " & outsidetbDate
                                         End If
@@ -1718,7 +1724,7 @@ Partial Public Class mainForm
                                                 If outsidetbName = "" Then
                                                     sevName = RM.GetString("FreeAccessButton", culture) & " " & "A2"
                                                 Else
-                                                    sevName = outsidetbName & RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
+                                                    sevName = RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
                                                 End If
                                                 sevData = "TB=" & (TempItem - 1024).ToString
                                             ElseIf TempItem >= 768 Then
@@ -1976,7 +1982,9 @@ Partial Public Class mainForm
             ' AllowUserToAddRows off and no rows, this index is -1 and throws.
             DataGridView1.Rows(DataGridView1.Rows.Count - 1).Selected = True
 
-            loggingXMLReader.Close()
+            Finally
+                loggingXMLReader.Close()
+            End Try
         Else
             MessageBox.Show("The filename you selected was not found.")
         End If
