@@ -436,8 +436,7 @@ Partial Public Class mainForm
     End Sub
 
     ''' <summary>
-    ''' Kept at class level, so a failure on the last holiday of one upload carries into the next
-    ''' call.
+    ''' Kept at class level and cleared at the start of each holiday upload.
     ''' </summary>
     Private UpdateLineFail As Boolean
     Private Sub UploadHolidays()
@@ -469,6 +468,7 @@ Partial Public Class mainForm
         ' on the last before the reset.
         ToolStripProgressBar1.Maximum = 25
         c = 0.25
+        UpdateLineFail = False
         fVXSerial.InfoStatus = RM.GetString("UploadingHolidays", culture)
         updateView()
         If (fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or _
