@@ -736,8 +736,9 @@ Partial Public Class mainForm
             Case "D"
                 digPressed = mobileDisplayTextBox.Text
                 digPressed = Trim(digPressed)
-                ' Dialling needs a non-blank number and no call already started.
-                If digPressed.Length <> 0 And PhoneDisabled = False Then
+                ' Dialling needs a non-blank number of at most 17 characters and no call already
+                ' started.
+                If digPressed.Length <> 0 And digPressed.Length <= 17 And PhoneDisabled = False Then
 
                     ' Packet layout: "D", the digits, a double quote, &HFE fill up to byte 18, and
                     ' the checksum in byte 19. For "12345", bytes 1..5 are the digits, byte 6 is
