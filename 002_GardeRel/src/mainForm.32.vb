@@ -106,6 +106,7 @@ Partial Public Class mainForm
                 Server_UploadSettings()
                 StartLine = 0
                 EndLine = 49
+                If fVXSerial.DeviceType = "VXR" Then EndLine = 8
                 Server_UploadCalls(StartLine, EndLine)
                 Server_UploadDTO()
                 Server_UploadTempDTO()
@@ -304,6 +305,7 @@ Partial Public Class mainForm
             End If
             If fVXSerial.DeviceType = "VXI" Or fVXSerial.DeviceType = "VXJ" Then
                 Server_UploadTempDTO()
+                updateprogressbar()
             Else
                 Server_UploadDTO()
                 Server_UploadTempDTO()
