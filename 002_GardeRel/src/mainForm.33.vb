@@ -83,11 +83,12 @@ Partial Public Class mainForm
         Catch exp As Exception
             EndRange = 749
         End Try
-        ' A reversed range is turned round. The new start comes from the To box's selected index,
-        ' not its parsed text.
+        ' A reversed range is turned round. The new start is the old end value parsed from the
+        ' To box's text.
         If StartRange > EndRange Then
+            Dim OldEndRange As Integer = EndRange
             EndRange = StartRange
-            StartRange = ToolStripComboBoxTooRange.SelectedIndex
+            StartRange = OldEndRange
         End If
 
         'Check connection type
