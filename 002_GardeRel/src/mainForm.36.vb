@@ -456,6 +456,7 @@ Partial Public Class mainForm
 
             End If
         Catch ex As Exception
+            MessageBox.Show("Error reading card", "Error.")
         End Try
     End Sub
 
