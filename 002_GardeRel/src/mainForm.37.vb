@@ -15,7 +15,7 @@ Partial Public Class mainForm
 
     Private Sub TBProxCodeU0_KeyDown(sender As Object, e As KeyEventArgs) Handles TBProxCodeU0.KeyDown, TBProxCodeU1.KeyDown, TBProxCodeU2.KeyDown, TBProxCodeU3.KeyDown, TBProxCodeU4.KeyDown, TBProxCodeU5.KeyDown, TBProxCodeU6.KeyDown, TBProxCodeU7.KeyDown, TBProxCodeU8.KeyDown, TBProxCodeU9.KeyDown,
             TBProxCodeL0.KeyDown, TBProxCodeL1.KeyDown, TBProxCodeL2.KeyDown, TBProxCodeL3.KeyDown, TBProxCodeL4.KeyDown, TBProxCodeL5.KeyDown, TBProxCodeL6.KeyDown, TBProxCodeL7.KeyDown, TBProxCodeL8.KeyDown, TBProxCodeL9.KeyDown,
-            TBProxName1.KeyDown, TBProxName2.KeyDown, TBProxName3.KeyDown, TBProxName4.KeyDown, TBProxName5.KeyDown, TBProxName6.KeyDown, TBProxName7.KeyDown, TBProxName8.KeyDown, TBProxName9.KeyDown
+            TBProxName0.KeyDown, TBProxName1.KeyDown, TBProxName2.KeyDown, TBProxName3.KeyDown, TBProxName4.KeyDown, TBProxName5.KeyDown, TBProxName6.KeyDown, TBProxName7.KeyDown, TBProxName8.KeyDown, TBProxName9.KeyDown
 
         Dim TBName As String
 
@@ -184,7 +184,7 @@ Partial Public Class mainForm
     ''' </summary>
     Private Sub TBProxCodeL0_LostFocus(sender As Object, e As EventArgs) Handles TBProxCodeU0.LostFocus, TBProxCodeU1.LostFocus, TBProxCodeU2.LostFocus, TBProxCodeU3.LostFocus, TBProxCodeU4.LostFocus, TBProxCodeU5.LostFocus, TBProxCodeU6.LostFocus, TBProxCodeU7.LostFocus, TBProxCodeU8.LostFocus, TBProxCodeU9.LostFocus,
             TBProxCodeL0.LostFocus, TBProxCodeL1.LostFocus, TBProxCodeL2.LostFocus, TBProxCodeL3.LostFocus, TBProxCodeL4.LostFocus, TBProxCodeL5.LostFocus, TBProxCodeL6.LostFocus, TBProxCodeL7.LostFocus, TBProxCodeL8.LostFocus, TBProxCodeL9.LostFocus,
-            TBProxName1.LostFocus, TBProxName2.LostFocus, TBProxName3.LostFocus, TBProxName4.LostFocus, TBProxName5.LostFocus, TBProxName6.LostFocus, TBProxName7.LostFocus, TBProxName8.LostFocus, TBProxName9.LostFocus
+            TBProxName0.LostFocus, TBProxName1.LostFocus, TBProxName2.LostFocus, TBProxName3.LostFocus, TBProxName4.LostFocus, TBProxName5.LostFocus, TBProxName6.LostFocus, TBProxName7.LostFocus, TBProxName8.LostFocus, TBProxName9.LostFocus
 
         Me.Cursor = Cursors.WaitCursor
 
