@@ -54,6 +54,14 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             errorFound = True
+            If objExcel IsNot Nothing Then
+                Try
+                    objExcel.Quit()
+                    releaseObject(objExcel)
+                Catch ex2 As Exception
+
+                End Try
+            End If
         End Try
 
 
@@ -222,6 +230,7 @@ Partial Public Class mainForm
                         VXDatFiles.AddToListFordatFile(s)
                     Catch ex As Exception
                         ' If any record fails, nothing is written and the export stops.
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -247,6 +256,7 @@ Partial Public Class mainForm
                             objWorkSheet.Cells(i + 2, 6) = Trim(Mid(RowStr, 75, 16))
                         End If
                     Catch ex As Exception
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         ' Errors raised during cleanup are ignored so that the method can still
                         ' return.
                         Try
@@ -258,6 +268,7 @@ Partial Public Class mainForm
                         Catch ex2 As Exception
 
                         End Try
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -276,6 +287,7 @@ Partial Public Class mainForm
             Catch ex2 As Exception
 
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -284,12 +296,31 @@ Partial Public Class mainForm
             ret_value = VXDatFiles.CreateFile
             If ret_value = False Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
             ' Save first, then close and quit, then release the COM objects. Releasing them
             ' earlier would leave Excel calls on released objects.
-            objWorkSheet.SaveAs(filename)
+            Try
+                objWorkSheet.SaveAs(filename)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    objWorkBook.Close(False, Type.Missing, Type.Missing)
+                    objExcel.Quit()
+                    releaseObject(objExcel)
+                    releaseObject(objWorkBook)
+                    releaseObject(objWorkSheet)
+                Catch ex2 As Exception
+
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
             objExcel.Quit()
 
