@@ -101,7 +101,7 @@ Partial Class mainForm
         '
         'LaBER
         '
-        Me.LaBER.Location = New System.Drawing.Point(6, 118)
+        Me.LaBER.Location = New System.Drawing.Point(6, 88)
         Me.LaBER.Name = "LaBER"
         Me.LaBER.Size = New System.Drawing.Size(112, 26)
         Me.LaBER.TabIndex = 2
