@@ -130,7 +130,7 @@ Partial Public Class mainForm
                         ' location, 5-36 the phone number (32), 37-52 the name (16) and 53 the
                         ' access level. Mid returns a shorter or empty string rather than failing
                         ' when the entry is shorter.
-                        DatString = Trim(Mid(EntryDefinition, 1, 4)) & "," & Trim(Mid(EntryDefinition, 5, 32)) & "," & Trim(Mid(EntryDefinition, 37, 16)) & "," & Trim(Mid(EntryDefinition, 53, 1))
+                        DatString = CsvField(Trim(Mid(EntryDefinition, 1, 4))) & "," & CsvField(Trim(Mid(EntryDefinition, 5, 32))) & "," & CsvField(Trim(Mid(EntryDefinition, 37, 16))) & "," & CsvField(Trim(Mid(EntryDefinition, 53, 1)))
                         fExportDatFiles.AddToListFordatFile(DatString)
                     Catch ex As Exception
                         ToolStripProgressBar1.Value = 0
@@ -149,7 +149,8 @@ Partial Public Class mainForm
                         xlSheet.Cells(i + 2, 4) = Trim(Mid(EntryDefinition, 53, 1))
                     Catch ex As Exception
                         ' Each cleanup call sits in its own Try so a failing Close or Quit still
-                        ' ends the export quietly, and the partial workbook is never saved.
+                        ' ends the export, and the partial workbook is never saved.
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         Try
                             xlBook.Close()
                             xlApp.Quit()
@@ -158,6 +159,7 @@ Partial Public Class mainForm
                             releaseObject(xlSheet)
                         Catch ex4 As Exception
                         End Try
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -175,6 +177,7 @@ Partial Public Class mainForm
                 releaseObject(xlSheet)
             Catch ex3 As Exception
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -188,7 +191,22 @@ Partial Public Class mainForm
         Else
             ' The workbook is saved only after every entry has been written. Excel is closed
             ' afterwards so no hidden instance is left running.
-            xlSheet.SaveAs(ExportFileName)
+            Try
+                xlSheet.SaveAs(ExportFileName)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlBook)
+                    releaseObject(xlSheet)
+                Catch ex5 As Exception
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             xlBook.Close()
             xlApp.Quit()
             releaseObject(xlApp)
@@ -323,7 +341,7 @@ Partial Public Class mainForm
                         ' The proximity layout is characters 1-4 location, 5-12 site code, 13-20
                         ' user code, 21-36 name and 37 access level. It ends at character 37,
                         ' while the phone layout ends at 53.
-                        DatString = Trim(Mid(EntryDefinition, 1, 4)) & "," & Trim(Mid(EntryDefinition, 5, 8)) & "," & Trim(Mid(EntryDefinition, 13, 8)) & "," & Trim(Mid(EntryDefinition, 21, 16)) & "," & Trim(Mid(EntryDefinition, 37, 1))
+                        DatString = CsvField(Trim(Mid(EntryDefinition, 1, 4))) & "," & CsvField(Trim(Mid(EntryDefinition, 5, 8))) & "," & CsvField(Trim(Mid(EntryDefinition, 13, 8))) & "," & CsvField(Trim(Mid(EntryDefinition, 21, 16))) & "," & CsvField(Trim(Mid(EntryDefinition, 37, 1)))
 
                         fExportDatFiles.AddToListFordatFile(DatString)
                     Catch ex As Exception
@@ -339,6 +357,7 @@ Partial Public Class mainForm
                         xlSheet.Cells(i + 2, 4) = Trim(Mid(EntryDefinition, 21, 16))
                         xlSheet.Cells(i + 2, 5) = Trim(Mid(EntryDefinition, 37, 1))
                     Catch ex As Exception
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         Try
                             xlBook.Close()
                             xlApp.Quit()
@@ -347,6 +366,7 @@ Partial Public Class mainForm
                             releaseObject(xlSheet)
                         Catch ex4 As Exception
                         End Try
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -362,6 +382,7 @@ Partial Public Class mainForm
                 releaseObject(xlSheet)
             Catch ex3 As Exception
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -383,5 +404,14 @@ Partial Public Class mainForm
         ToolStripProgressBar1.Value = 0
         MsgBox(RM.GetString("ExportExcel", culture) & ExportFileName, MsgBoxStyle.Information, "Fenmenex")
     End Sub
+
+    ' Quotes a CSV field that holds a comma, doubling any quote inside it, so the field stays
+    ' one column. Other fields are written as they are, as the CSV imports read them.
+    Private Function CsvField(ByVal value As String) As String
+        If value.Contains(",") Then
+            Return """" & value.Replace("""", """""") & """"
+        End If
+        Return value
+    End Function
 
 End Class
