@@ -74,6 +74,17 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             mySave = True
+            Try
+                If xlWorkbook IsNot Nothing Then
+                    xlWorkbook.Close(False)
+                    releaseObject(xlWorkbook)
+                End If
+                If xlApp IsNot Nothing Then
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                End If
+            Catch e4 As Exception
+            End Try
 
         End Try
 
@@ -223,6 +234,8 @@ Partial Public Class mainForm
                         Catch e3 As Exception
                         End Try
 
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -242,6 +255,7 @@ Partial Public Class mainForm
                 releaseObject(xlWorksheet)
             Catch e2 As Exception
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -261,7 +275,22 @@ Partial Public Class mainForm
 
         Else
 
-            xlWorksheet.SaveAs(fileName)
+            Try
+                xlWorksheet.SaveAs(fileName)
+            Catch e5 As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlWorkbook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlWorkbook)
+                    releaseObject(xlWorksheet)
+                Catch e6 As Exception
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
 
             ' The workbook is closed and Excel quit before the COM references are released.
             xlWorkbook.Close()
