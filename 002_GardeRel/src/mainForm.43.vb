@@ -315,6 +315,7 @@ Partial Public Class mainForm
                         If Not (LastExitCode = dataString.Length) Then
                             str4 = Mid(dataString, LastExitCode + 1, dataString.Length)
                         End If
+                        str4 = str4.Replace(" ", "")
                         For j = 1 To str4.Length
                             If Mid(str4, j, 1) = " " Then
                                 Mid(str4, j, 1) = ""
@@ -407,6 +408,7 @@ Partial Public Class mainForm
                         If Not (LastExitCode = dataString.Length) Then
                             str4 = Mid(dataString, LastExitCode + 1, dataString.Length)
                         End If
+                        str4 = str4.Replace(" ", "")
                         For j = 1 To str4.Length
                             If Mid(str4, j, 1) = " " Then
                                 Mid(str4, j, 1) = ""
@@ -418,6 +420,16 @@ Partial Public Class mainForm
                             MemoList.Add(str4)
                         End If
                     End If
+                    If TeleList.Count < i Then TeleList.Add("")
+                    If DivertList.Count < i Then DivertList.Add("")
+                    If ListBList.Count < i Then ListBList.Add("")
+                    If ListCList.Count < i Then ListCList.Add("")
+                    If ListDList.Count < i Then ListDList.Add("")
+                    If ListEList.Count < i Then ListEList.Add("")
+                    If ListFList.Count < i Then ListFList.Add("")
+                    If ListGList.Count < i Then ListGList.Add("")
+                    If ListHList.Count < i Then ListHList.Add("")
+                    If ListIList.Count < i Then ListIList.Add("")
                 End If
 
                 ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
