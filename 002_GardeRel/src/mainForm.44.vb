@@ -158,6 +158,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n1, 1)
                         End If
                     Next n1
+                    lLFlashTel.Add("")
 101:
                     lVL_data = ""
                     For n2 = l_Line + 1 To lVL_updata.Length
@@ -177,6 +178,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n2, 1)
                         End If
                     Next n2
+                    lLdivertAll.Add("")
 102:
                     lVL_data = ""
                     For n3 = l_Line + 1 To lVL_updata.Length
@@ -196,6 +198,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n3, 1)
                         End If
                     Next n3
+                    lLdivert.Add("")
 103:
                     lVL_data = ""
                     For n4 = l_Line + 1 To lVL_updata.Length
@@ -215,6 +218,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n4, 1)
                         End If
                     Next n4
+                    lLdivertFax.Add("")
 104:
                     lVL_data = ""
                     For n5 = l_Line + 1 To lVL_updata.Length
@@ -233,6 +237,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n5, 1)
                         End If
                     Next n5
+                    lLPW.Add("")
 105:
                     lVL_data = ""
                     For n6 = l_Line + 1 To lVL_updata.Length
@@ -252,6 +257,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n6, 1)
                         End If
                     Next n6
+                    lLRestriction.Add("")
 106:
                     lVL_data = ""
                     For n7 = l_Line + 1 To lVL_updata.Length
@@ -270,6 +276,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n7, 1)
                         End If
                     Next n7
+                    lLCFW.Add("")
 107:
                     lVL_data = ""
                     For n8 = l_Line + 1 To lVL_updata.Length
@@ -290,6 +297,7 @@ Partial Public Class mainForm
                             lVL_data = lVL_data & Mid(lVL_updata, n8, 1)
                         End If
                     Next n8
+                    lLCFWTime.Add("")
 108:
                     lVL_data = ""
 
@@ -432,6 +440,15 @@ Partial Public Class mainForm
                 Next l
 
             Catch lEX As Exception
+                ' A failing Close or Quit must not stop the message and cursor reset below.
+                Try
+                    If lwb IsNot Nothing Then lwb.Close(False)
+                    If lA IsNot Nothing Then lA.Quit()
+                    If lAS IsNot Nothing Then releaseObject(lAS)
+                    If lwb IsNot Nothing Then releaseObject(lwb)
+                    If lA IsNot Nothing Then releaseObject(lA)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Me.Cursor = Cursors.Default
                 Exit Sub
