@@ -392,6 +392,12 @@ Partial Public Class mainForm
                         End If
                     Next
 
+                    If ExcelTeleName.Count < fids Then
+                        StrPos = Trim(StrPos.Replace(" ", ""))
+                        ExcelTeleName.Add(Mid(StrPos, 1, 32))
+                        Commapos = StrPos3.Length
+                    End If
+
                     StrPos = ""
 
                     'read tele num
@@ -411,6 +417,12 @@ Partial Public Class mainForm
                             StrPos = StrPos & Mid(StrPos3, TmpCount, 1)
                         End If
                     Next
+
+                    If ExcelTeleNumber.Count < fids Then
+                        StrPos = Trim(StrPos.Replace(" ", ""))
+                        ExcelTeleNumber.Add(Mid(StrPos, 1, 16))
+                        Commapos = StrPos3.Length
+                    End If
 
                     StrPos = ""
 
