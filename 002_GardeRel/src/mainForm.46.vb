@@ -84,6 +84,9 @@ Partial Public Class mainForm
                     PagerCodeList.Add("")
                     GoTo GetNextCode
                 End If
+                ' A row with fewer than five columns is padded with commas so every list still
+                ' gets one entry for it.
+                CSVLine = CSVLine + New String(","c, Math.Max(0, 5 - CSVLine.Split(","c).Length))
                 ' Everything before the first comma is the first column, which is not imported.
                 ' Only its end position is kept.
                 CommaIdx = 0
@@ -239,6 +242,15 @@ GetNextCode:
 
                 Next
             Catch ex As Exception
+                ' A failing Close or Quit must not stop the message and cursor reset below.
+                Try
+                    If xw IsNot Nothing Then xw.Close(False)
+                    If x2 IsNot Nothing Then x2.Quit()
+                    If xs IsNot Nothing Then releaseObject(xs)
+                    If xw IsNot Nothing Then releaseObject(xw)
+                    If x2 IsNot Nothing Then releaseObject(x2)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Cursor = Cursors.Default
                 Return
@@ -372,6 +384,9 @@ GetNextCode:
                     KeyPadList3.Add("")
                     GoTo GetNextCode
                 End If
+                ' A row with fewer than seven columns is padded with commas so every list still
+                ' gets one entry for it.
+                CSVLine = CSVLine + New String(","c, Math.Max(0, 7 - CSVLine.Split(","c).Length))
                 ' The first column, up to the first comma, is skipped.
                 CommaIdx = 0
                 TempString = ""
@@ -576,6 +591,15 @@ GetNextCode:
 
                 Next
             Catch ex As Exception
+                ' A failing Close or Quit must not stop the message and cursor reset below.
+                Try
+                    If xw IsNot Nothing Then xw.Close(False)
+                    If x2 IsNot Nothing Then x2.Quit()
+                    If xs IsNot Nothing Then releaseObject(xs)
+                    If xw IsNot Nothing Then releaseObject(xw)
+                    If x2 IsNot Nothing Then releaseObject(x2)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Cursor = Cursors.Default
                 Return
