@@ -412,6 +412,7 @@ Partial Public Class mainForm
             updateprogressbar()
             updateView()
 
+            fVXSerial.PReceived = False
             i = 20
 
             ' Waits up to 20 seconds and pumps messages so the queue can drain. Success is judged
