@@ -243,7 +243,7 @@ Partial Public Class mainForm
         End If
 
         updateView()
-        SaveAsProcess()
+        If tresult = True Then SaveAsProcess()
         updateView()
     End Sub
 
