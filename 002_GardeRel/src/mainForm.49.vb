@@ -291,8 +291,8 @@ Partial Public Class mainForm
                 Try
                     If CInt(loci) >= 0 And CInt(loci) <= lim Then
                         VScrollBarTempCode.Value = CInt(loci)
-                        ' 26 is the highest top row for the temp code scrollbar.
-                        If VScrollBarTempCode.Value > 26 Then VScrollBarTempCode.Value = 26
+                        ' 27 is the highest top row for the temp code scrollbar. Five rows from 27 end at location 31.
+                        If VScrollBarTempCode.Value > 27 Then VScrollBarTempCode.Value = 27
                     End If
                 Catch ex As Exception
                 End Try
