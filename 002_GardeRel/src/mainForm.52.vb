@@ -164,8 +164,10 @@ Partial Public Class mainForm
                             End If
                             If CInt(adId) >= 0 And CInt(adId) <= maxIdFind Then
                                 callSetupVScrollBar.Value = adId
-                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                                     If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                                ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                                    If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                                 ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                                     If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                                 ElseIf fVXSerial.DeviceType = "VXG" Then
