@@ -71,20 +71,19 @@ Partial Public Class mainForm
                 aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                 aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                 aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                ' Assigning the trimmed text to an Integer throws when the count field is not
-                ' numeric. The Catch then skips the whole entry, even if its match code would have
-                ' matched.
-                countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                ' A count field that is not numeric leaves countdigit at 0 and does not skip the
+                ' entry.
+                Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                 Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                 ' This guard keeps the Mid start position at 1 or more. Mid throws on a start of 0
                 ' or less.
-                If aptcheckstr.Length >= TBAPTFind.Text.Length Then
+                If aptcheckstr.Length >= Trim(TBAPTFind.Text).Length Then
 
                     ' Compares the search text with the last characters of the match code,
                     ' ignoring case. For example, with match code "A1023" and search "023", Mid
                     ' starts at 5 - 3 + 1 = 3 and returns "023", so they match.
-                    If Trim(LCase(TBAPTFind.Text)) = Trim(Mid(LCase(aptcheckstr), aptcheckstr.Length - TBAPTFind.Text.Length + 1, aptcheckstr.Length + 1)) Then
+                    If Trim(LCase(TBAPTFind.Text)) = Trim(Mid(LCase(aptcheckstr), aptcheckstr.Length - Trim(TBAPTFind.Text).Length + 1, aptcheckstr.Length + 1)) Then
                         findaptResult = True
                         Exit For
                     End If
@@ -136,15 +135,14 @@ Partial Public Class mainForm
                     aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                     aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                     aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                    countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                    Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                     Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                     Dim tmpaptcodStr As String = LCase(aptcheckstr)
 
                     ' Matches when the search text appears anywhere in the match code, ignoring
-                    ' case. This pass does not trim the search text, so surrounding spaces must
-                    ' also appear in the field.
-                    If tmpaptcodStr.IndexOf(LCase(TBAPTFind.Text)) > -1 Then
+                    ' case. This pass trims the search text, so surrounding spaces are ignored.
+                    If tmpaptcodStr.IndexOf(LCase(Trim(TBAPTFind.Text))) > -1 Then
 
                         Try
                             If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
@@ -232,7 +230,7 @@ Partial Public Class mainForm
                 aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                 aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                 aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                 Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                 ' Keeps the Mid start position at 1 or more for the apartment number field.
@@ -286,7 +284,7 @@ Partial Public Class mainForm
                     aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                     aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                     aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                    countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                    Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                     Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                     Dim tmpaptStr As String = LCase(aptstr)
