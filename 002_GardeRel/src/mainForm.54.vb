@@ -333,6 +333,10 @@ foundEND2:
         Dim tempstring2 As String
         LaFindDTO2Info.Text = ""
 
+        If Trim(TBFindDTO2.Text) = "" Then
+            Exit Sub
+        End If
+
         Dim start As Integer = 1550
         Dim count As Integer = 999
 
@@ -480,6 +484,10 @@ foundEND3:
         Dim found = False
         Dim tempstring2 As String
         LaFindDTO3Info.Text = ""
+
+        If Trim(TBFindDTO3.Text) = "" Then
+            Exit Sub
+        End If
 
         Dim start As Integer = 2550
         Dim count As Integer = 999
