@@ -93,7 +93,12 @@ Partial Public Class mainForm
                 'In a loop ask the client, if it returns true, break the loop
 
                 While Not ClientDataStream.DataAvailable
+                    If Client.Client.Poll(100000, SelectMode.SelectRead) AndAlso Not ClientDataStream.DataAvailable Then
+                        runServer = False
+                        Exit While
+                    End If
                 End While
+                If Not runServer Then Exit While
                 ' The pause gives more of the reply time to arrive before a single Read of up to
                 ' 1025 bytes. A reply split across two reads is decoded as two separate messages.
                 System.Threading.Thread.Sleep(200)
@@ -157,6 +162,7 @@ Partial Public Class mainForm
             End Try
 
         Catch e As Exception
+            If Client IsNot Nothing Then Client.Close()
             Client = Nothing
             server.Stop()
         Finally
