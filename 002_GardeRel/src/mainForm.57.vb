@@ -25,7 +25,7 @@ Partial Public Class mainForm
                 validIp = False
             End If
             Dim n As Integer = 0
-            While n <= 3
+            While validIp And n <= 3
                 If Not IsNumeric(words(n)) Then
                     validIp = False
                     Exit While
