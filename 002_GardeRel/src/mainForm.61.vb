@@ -185,7 +185,7 @@ Partial Public Class mainForm
             address = 50 + RangeFrom
             RangeTo = RangeTo * relaysPerCard
             RangeFrom = RangeFrom * relaysPerCard
-            If (RangeTo - RangeFrom) Mod 2 > 0 Then
+            If ((RangeTo - RangeFrom) \ relaysPerCard) Mod 2 = 0 Then
                 RangeTo -= 1
                 boolTODO = True
             End If
