@@ -482,9 +482,9 @@ Partial Public Class mainForm
         Dim [cdate] As DateTime = System.DateTime.Now
 
         For ib As Integer = 0 To 99
-            ' The comparison includes the time of day. An entry for today stored with a midnight
-            ' time is earlier than Now and is cleared as well.
-            If HolidayDates(ib) < [cdate] Then
+            ' Only the date parts are compared, so an entry for today is kept whatever its stored
+            ' time.
+            If HolidayDates(ib).Date < [cdate].Date Then
                 HolidayDates(ib) = DateTime.Parse("01/01/01")
             End If
         Next
