@@ -69,12 +69,14 @@ Partial Public Class mainForm
             NBUpperMemLocation = 4095
         Else
             ' Any other device type returns here before anything is sent and without a message.
+            SetSerialPort("ResetReceive")
             Exit Sub
         End If
 
 
         ' The range always covers six locations (2040 to 2045, or 4090 to 4095), so the loop runs
         ' six times. This matches the progress bar maximum of 6 set above.
+        Try
         For l = NrBytes To NBUpperMemLocation
             ' Stale bytes from an earlier exchange are dropped so that they cannot be read as the
             ' reply to this page.
@@ -122,6 +124,10 @@ Partial Public Class mainForm
             End If
 
         Next
+        Catch
+            SetSerialPort("ResetReceive")
+            Throw
+        End Try
 
         SetSerialPort("ResetReceive")
         MessageBox.Show(RM.GetString("ATsCleared", culture))
@@ -357,8 +363,8 @@ Partial Public Class mainForm
         End Try
 
         If ExcelNotLoaded Then
-            ' ".csv" is always appended, so a name chosen as "log.csv" becomes "log.csv.csv".
-            sCsvFileName += ".csv"
+            ' ".csv" is appended unless the chosen name already ends with it.
+            If Not sCsvFileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then sCsvFileName += ".csv"
             Try
                 tmpDatFile.DataFileName() = sCsvFileName
                 ' DataError is overwritten later by the result of CreateFile, where True means the
@@ -443,6 +449,7 @@ Partial Public Class mainForm
                             tmpDatFile.AddToListFordatFile(sCsvData)
                         Catch ex As Exception
                             ToolStripProgressBar1.Value = 0
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End Try
                     Else
@@ -466,6 +473,7 @@ Partial Public Class mainForm
 
                             End Try
                             ToolStripProgressBar1.Value = 0
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End Try
                     End If
@@ -487,12 +495,13 @@ Partial Public Class mainForm
 
             End Try
             ToolStripProgressBar1.Value = 0
+            Me.Cursor = Cursors.Default
             Exit Sub
         End Try
 
         If ExcelNotLoaded Then
-            ' CreateFile writes the collected lines in one go. A False return shows NoCreate, but
-            ' the final export message still follows.
+            ' CreateFile writes the collected lines in one go. A False return shows NoCreate in
+            ' place of the final export message.
             DataError = tmpDatFile.CreateFile()
             If Not DataError Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
@@ -512,7 +521,7 @@ Partial Public Class mainForm
         End If
         Me.Cursor = Cursors.Default
         ToolStripProgressBar1.Value = 0
-        MsgBox(RM.GetString("ExportExcel", culture) & sCsvFileName, MsgBoxStyle.Information, "Fenmenex")
+        If Not ExcelNotLoaded OrElse DataError Then MsgBox(RM.GetString("ExportExcel", culture) & sCsvFileName, MsgBoxStyle.Information, "Fenmenex")
 
     End Sub
 
