@@ -400,9 +400,8 @@ Partial Public Class DataRdWr
                 templine += "2"
             End If
 
-            ' The byte minus 48 is an Integer, so bytes below 48 also pass. Any byte up to "9" is
-            ' written as received.
-            If tempByteList2(14) - 48 <= 9 Then
+            ' Only a digit "0" to "9" is written as received; any other byte gives "0".
+            If tempByteList2(14) >= 48 AndAlso tempByteList2(14) - 48 <= 9 Then
                 templine += ChrW(tempByteList2(14))
             Else
                 templine += "0"
@@ -508,8 +507,8 @@ Partial Public Class DataRdWr
                 Else
                     templine = "0"
                 End If
-                ' Same upper-only test as for the digital apartments: bytes below 48 pass too.
-                If tempByteList2(3) - 48 <= 9 Then
+                ' Same digit test as for the digital apartments: any other byte gives "0".
+                If tempByteList2(3) >= 48 AndAlso tempByteList2(3) - 48 <= 9 Then
                     templine += ChrW(tempByteList2(3))
                 Else
                     templine += "0"
