@@ -108,7 +108,7 @@ Partial Public Class mainForm
             APT_line = APT_line + 1
 
             ToolStripProgressBar1.Value += 1
-            ToolStripStatusLabel1.Text = " " & ((Count) / Temp).ToString("F0", CultureInfo.InvariantCulture) & "%"
+            ToolStripStatusLabel1.Text = " " & (If(Temp = 0, 100, Count / Temp)).ToString("F0", CultureInfo.InvariantCulture) & "%"
             Count = Count + 1
             StatusStrip1.Refresh()
         Next i
@@ -183,7 +183,7 @@ Partial Public Class mainForm
             APT_line = APT_line + 1
 
             ToolStripProgressBar1.Value += 1
-            ToolStripStatusLabel1.Text = " " & ((Count) / Temp).ToString("F0", CultureInfo.InvariantCulture) & "%"
+            ToolStripStatusLabel1.Text = " " & (If(Temp = 0, 100, Count / Temp)).ToString("F0", CultureInfo.InvariantCulture) & "%"
             Count = Count + 1
             StatusStrip1.Refresh()
         Next i
@@ -358,7 +358,7 @@ Partial Public Class mainForm
 
         For Bfrom = (RangeFrom) To (RangeTo) Step 5
             ToolStripProgressBar1.Value += 1
-            ToolStripStatusLabel1.Text = " " + ((Count) / Temp).ToString("F0", CultureInfo.InvariantCulture) + "%"
+            ToolStripStatusLabel1.Text = " " + (If(Temp = 0, 100, Count / Temp)).ToString("F0", CultureInfo.InvariantCulture) + "%"
             Count = Count + 1
             StatusStrip1.Refresh()
 
