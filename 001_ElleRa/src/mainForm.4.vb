@@ -692,6 +692,17 @@ Partial Public Class mainForm
 
             CorectAnswerReceived = fVXSerial.SendString(ByteString)
 
+            ' The full 20-byte reply is awaited for up to SerialTimeout ticks, and a reply that
+            ' does not arrive in time stops the download.
+            If CorectAnswerReceived = True Then
+                fVXSerial.SerialTimeout = 5
+                serialTimer.Enabled = True
+                Do While fVXSerial.SerialTimeout > 0 And VXSerialPort.BytesToRead < 20
+                    My.Application.DoEvents()
+                Loop
+                serialTimer.Enabled = False
+                CorectAnswerReceived = (VXSerialPort.BytesToRead >= 20)
+            End If
 
             If CorectAnswerReceived = True Then
                 Thread.Sleep(50)
@@ -706,7 +717,7 @@ Partial Public Class mainForm
 
                 BytesToStringLenght = fVXSerial.GetTeleAsString.Count
                 Try
-                    PhoneNumber = fVXDatFiles.GetSubString(CurrentLine, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine, 35)
+                    PhoneNumber = fVXDatFiles.GetSubString(CurrentLine, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - BytesToStringLenght) & fVXDatFiles.GetSubStringToEnd(CurrentLine, 36)
                     fVXDatFiles.UpdateListLine(PhoneNumber, CurrentLine)
                 Catch ex As Exception
                     ' Unlike the bulk call download, a line that cannot be built stops the whole
