@@ -1634,10 +1634,11 @@ Partial Public Class mainForm
             Catch ex As Exception
                 SettingsCreated = False
             Finally
+                ' The culture, and with it RM, is applied first, so the NoCreate message and the
+                ' defaults loaded below can read their texts when the file could not be made.
+                adjustCulture()
                 If Not SettingsCreated Then
                     MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.OkOnly)
-                Else
-                    adjustCulture()
                 End If
             End Try
         Else
