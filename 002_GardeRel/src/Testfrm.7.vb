@@ -125,7 +125,9 @@ Partial Public Class Testfrm
                         Else
                             s = s + ChrW(b)                             'add byte to string
                         End If
-                    Else
+                    ElseIf s = "AT+CGSN" Then
+                        s = ""                                          'drop command echo
+                    ElseIf s.Length > 0 Then
                         With RTBDIAGNOSTIC                                  'report result
                             .SelectionColor = Color.Blue
                             .AppendText(mainForm.RM.GetString("IMEINUMBER", mainForm.culture) + " " + s + vbCrLf)
@@ -360,10 +362,12 @@ Partial Public Class Testfrm
             stopWatch.Restart()
             While stopWatch.ElapsedTicks < t
                 Application.DoEvents()
+                If CBg3Mode.Checked = False Then Exit Sub
                 ' The wait lasts at least 100 ms and keeps reading for as long as bytes are still
                 ' arriving. It ends only after the time has passed and the input buffer is empty.
                 While stopWatch.ElapsedTicks < t Or mainForm.VXSerialPort.BytesToRead > 0
                     Application.DoEvents()
+                    If CBg3Mode.Checked = False Then Exit Sub
                     If mainForm.VXSerialPort.BytesToRead > 0 Then
                         b = CByte(mainForm.VXSerialPort.ReadByte())  'set ByteIn
                         If b = 13 Then                           'Test for CR
@@ -411,6 +415,7 @@ Partial Public Class Testfrm
                     stopWatch.Restart()
                     While stopWatch.ElapsedTicks < t
                         Application.DoEvents()
+                        If CBg3Mode.Checked = False Then Exit Sub
                     End While
                     stopWatch.Stop()
                 Next
@@ -418,8 +423,10 @@ Partial Public Class Testfrm
                 stopWatch.Restart()
                 While stopWatch.ElapsedTicks < t
                     Application.DoEvents()
+                    If CBg3Mode.Checked = False Then Exit Sub
                     While stopWatch.ElapsedTicks < t Or mainForm.VXSerialPort.BytesToRead > 0       'look for char from module reply
                         Application.DoEvents()
+                        If CBg3Mode.Checked = False Then Exit Sub
                         If mainForm.VXSerialPort.BytesToRead > 0 Then
                             b = CByte(mainForm.VXSerialPort.ReadByte())  'set ByteIn
                             If b = 13 Then                           'Test for CR
@@ -453,8 +460,10 @@ Partial Public Class Testfrm
             stopWatch.Restart()
             While stopWatch.ElapsedTicks < t
                 Application.DoEvents()
+                If CBg3Mode.Checked = False Then Exit Sub
                 While stopWatch.ElapsedTicks < t Or mainForm.VXSerialPort.BytesToRead > 0
                     Application.DoEvents()
+                    If CBg3Mode.Checked = False Then Exit Sub
                     If mainForm.VXSerialPort.BytesToRead > 0 Then
                         b = CByte(mainForm.VXSerialPort.ReadByte())  'set ByteIn
                         If b = 13 Then                           'Test for CR
