@@ -2283,6 +2283,13 @@ Partial Public Class mainForm
             ' 99 is skipped. Bars fill cumulatively from the lowest: 16 fills bars 1-4, 27 fills
             ' bars 1-6, and bar 7 fills only for 30 to 32.
             If SigStrength <> 99 Then
+                SigRec1.FillColor = Color.LightGray
+                SigRec2.FillColor = Color.LightGray
+                SigRec3.FillColor = Color.LightGray
+                SigRec4.FillColor = Color.LightGray
+                SigRec5.FillColor = Color.LightGray
+                SigRec6.FillColor = Color.LightGray
+                SigRec7.FillColor = Color.LightGray
                 If SigStrength >= 4 Then
                     SigRec1.FillColor = Color.Red
                 End If
