@@ -740,8 +740,8 @@ Partial Public Class mainForm
                 TBTimeON0.Enabled = True
                 TBTimeOFF0.Enabled = True
                 Try
-                    TBTimeON0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(14), 1, 2) & ":" & Mid(fVXDatFiles(14), 3, 2)
-                    TBTimeOFF0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(14), 5, 2) & ":" & Mid(fVXDatFiles(14), 7, 2)
+                    TBTimeON0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(14), 1, 2)), CInt(Mid(fVXDatFiles(14), 3, 2)), 0)
+                    TBTimeOFF0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(14), 5, 2)), CInt(Mid(fVXDatFiles(14), 7, 2)), 0)
 
                     ' Day flags for band 0 are shown only for these types, at the same positions
                     ' as in the multi-band layout.
@@ -1780,71 +1780,71 @@ Partial Public Class mainForm
             Try
                 ' Records 5000-5009 are the ten FA bands, with times laid out like the call bands.
                 ' These run for every type.
-                TimeFAON0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5000), 1, 2) & ":" & Mid(fVXDatFiles(5000), 3, 2)
-                TimeFAOFF0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5000), 5, 2) & ":" & Mid(fVXDatFiles(5000), 7, 2)
+                TimeFAON0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5000), 1, 2)), CInt(Mid(fVXDatFiles(5000), 3, 2)), 0)
+                TimeFAOFF0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5000), 5, 2)), CInt(Mid(fVXDatFiles(5000), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5001), 1, 2) & ":" & Mid(fVXDatFiles(5001), 3, 2)
-                TimeFAOFF1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5001), 5, 2) & ":" & Mid(fVXDatFiles(5001), 7, 2)
+                TimeFAON1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5001), 1, 2)), CInt(Mid(fVXDatFiles(5001), 3, 2)), 0)
+                TimeFAOFF1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5001), 5, 2)), CInt(Mid(fVXDatFiles(5001), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5002), 1, 2) & ":" & Mid(fVXDatFiles(5002), 3, 2)
-                TimeFAOFF2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5002), 5, 2) & ":" & Mid(fVXDatFiles(5002), 7, 2)
+                TimeFAON2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5002), 1, 2)), CInt(Mid(fVXDatFiles(5002), 3, 2)), 0)
+                TimeFAOFF2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5002), 5, 2)), CInt(Mid(fVXDatFiles(5002), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5003), 1, 2) & ":" & Mid(fVXDatFiles(5003), 3, 2)
-                TimeFAOFF3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5003), 5, 2) & ":" & Mid(fVXDatFiles(5003), 7, 2)
+                TimeFAON3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5003), 1, 2)), CInt(Mid(fVXDatFiles(5003), 3, 2)), 0)
+                TimeFAOFF3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5003), 5, 2)), CInt(Mid(fVXDatFiles(5003), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5004), 1, 2) & ":" & Mid(fVXDatFiles(5004), 3, 2)
-                TimeFAOFF4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5004), 5, 2) & ":" & Mid(fVXDatFiles(5004), 7, 2)
+                TimeFAON4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5004), 1, 2)), CInt(Mid(fVXDatFiles(5004), 3, 2)), 0)
+                TimeFAOFF4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5004), 5, 2)), CInt(Mid(fVXDatFiles(5004), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5005), 1, 2) & ":" & Mid(fVXDatFiles(5005), 3, 2)
-                TimeFAOFF5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5005), 5, 2) & ":" & Mid(fVXDatFiles(5005), 7, 2)
+                TimeFAON5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5005), 1, 2)), CInt(Mid(fVXDatFiles(5005), 3, 2)), 0)
+                TimeFAOFF5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5005), 5, 2)), CInt(Mid(fVXDatFiles(5005), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5006), 1, 2) & ":" & Mid(fVXDatFiles(5006), 3, 2)
-                TimeFAOFF6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5006), 5, 2) & ":" & Mid(fVXDatFiles(5006), 7, 2)
+                TimeFAON6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5006), 1, 2)), CInt(Mid(fVXDatFiles(5006), 3, 2)), 0)
+                TimeFAOFF6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5006), 5, 2)), CInt(Mid(fVXDatFiles(5006), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5007), 1, 2) & ":" & Mid(fVXDatFiles(5007), 3, 2)
-                TimeFAOFF7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5007), 5, 2) & ":" & Mid(fVXDatFiles(5007), 7, 2)
+                TimeFAON7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5007), 1, 2)), CInt(Mid(fVXDatFiles(5007), 3, 2)), 0)
+                TimeFAOFF7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5007), 5, 2)), CInt(Mid(fVXDatFiles(5007), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5008), 1, 2) & ":" & Mid(fVXDatFiles(5008), 3, 2)
-                TimeFAOFF8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5008), 5, 2) & ":" & Mid(fVXDatFiles(5008), 7, 2)
+                TimeFAON8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5008), 1, 2)), CInt(Mid(fVXDatFiles(5008), 3, 2)), 0)
+                TimeFAOFF8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5008), 5, 2)), CInt(Mid(fVXDatFiles(5008), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeFAON9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5009), 1, 2) & ":" & Mid(fVXDatFiles(5009), 3, 2)
-                TimeFAOFF9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5009), 5, 2) & ":" & Mid(fVXDatFiles(5009), 7, 2)
+                TimeFAON9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5009), 1, 2)), CInt(Mid(fVXDatFiles(5009), 3, 2)), 0)
+                TimeFAOFF9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5009), 5, 2)), CInt(Mid(fVXDatFiles(5009), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
@@ -1962,71 +1962,71 @@ Partial Public Class mainForm
             Try
                 ' Records 5100-5109 are the ten AC bands, laid out like the call bands with the
                 ' holiday flag at 16.
-                TimeACON0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5100), 1, 2) & ":" & Mid(fVXDatFiles(5100), 3, 2)
-                TimeACOFF0.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5100), 5, 2) & ":" & Mid(fVXDatFiles(5100), 7, 2)
+                TimeACON0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5100), 1, 2)), CInt(Mid(fVXDatFiles(5100), 3, 2)), 0)
+                TimeACOFF0.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5100), 5, 2)), CInt(Mid(fVXDatFiles(5100), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5101), 1, 2) & ":" & Mid(fVXDatFiles(5101), 3, 2)
-                TimeACOFF1.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5101), 5, 2) & ":" & Mid(fVXDatFiles(5101), 7, 2)
+                TimeACON1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5101), 1, 2)), CInt(Mid(fVXDatFiles(5101), 3, 2)), 0)
+                TimeACOFF1.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5101), 5, 2)), CInt(Mid(fVXDatFiles(5101), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5102), 1, 2) & ":" & Mid(fVXDatFiles(5102), 3, 2)
-                TimeACOFF2.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5102), 5, 2) & ":" & Mid(fVXDatFiles(5102), 7, 2)
+                TimeACON2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5102), 1, 2)), CInt(Mid(fVXDatFiles(5102), 3, 2)), 0)
+                TimeACOFF2.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5102), 5, 2)), CInt(Mid(fVXDatFiles(5102), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5103), 1, 2) & ":" & Mid(fVXDatFiles(5103), 3, 2)
-                TimeACOFF3.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5103), 5, 2) & ":" & Mid(fVXDatFiles(5103), 7, 2)
+                TimeACON3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5103), 1, 2)), CInt(Mid(fVXDatFiles(5103), 3, 2)), 0)
+                TimeACOFF3.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5103), 5, 2)), CInt(Mid(fVXDatFiles(5103), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5104), 1, 2) & ":" & Mid(fVXDatFiles(5104), 3, 2)
-                TimeACOFF4.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5104), 5, 2) & ":" & Mid(fVXDatFiles(5104), 7, 2)
+                TimeACON4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5104), 1, 2)), CInt(Mid(fVXDatFiles(5104), 3, 2)), 0)
+                TimeACOFF4.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5104), 5, 2)), CInt(Mid(fVXDatFiles(5104), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5105), 1, 2) & ":" & Mid(fVXDatFiles(5105), 3, 2)
-                TimeACOFF5.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5105), 5, 2) & ":" & Mid(fVXDatFiles(5105), 7, 2)
+                TimeACON5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5105), 1, 2)), CInt(Mid(fVXDatFiles(5105), 3, 2)), 0)
+                TimeACOFF5.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5105), 5, 2)), CInt(Mid(fVXDatFiles(5105), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5106), 1, 2) & ":" & Mid(fVXDatFiles(5106), 3, 2)
-                TimeACOFF6.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5106), 5, 2) & ":" & Mid(fVXDatFiles(5106), 7, 2)
+                TimeACON6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5106), 1, 2)), CInt(Mid(fVXDatFiles(5106), 3, 2)), 0)
+                TimeACOFF6.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5106), 5, 2)), CInt(Mid(fVXDatFiles(5106), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5107), 1, 2) & ":" & Mid(fVXDatFiles(5107), 3, 2)
-                TimeACOFF7.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5107), 5, 2) & ":" & Mid(fVXDatFiles(5107), 7, 2)
+                TimeACON7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5107), 1, 2)), CInt(Mid(fVXDatFiles(5107), 3, 2)), 0)
+                TimeACOFF7.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5107), 5, 2)), CInt(Mid(fVXDatFiles(5107), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5108), 1, 2) & ":" & Mid(fVXDatFiles(5108), 3, 2)
-                TimeACOFF8.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5108), 5, 2) & ":" & Mid(fVXDatFiles(5108), 7, 2)
+                TimeACON8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5108), 1, 2)), CInt(Mid(fVXDatFiles(5108), 3, 2)), 0)
+                TimeACOFF8.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5108), 5, 2)), CInt(Mid(fVXDatFiles(5108), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
 
             Try
-                TimeACON9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5109), 1, 2) & ":" & Mid(fVXDatFiles(5109), 3, 2)
-                TimeACOFF9.Value = "24/03/2011" & " " & Mid(fVXDatFiles(5109), 5, 2) & ":" & Mid(fVXDatFiles(5109), 7, 2)
+                TimeACON9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5109), 1, 2)), CInt(Mid(fVXDatFiles(5109), 3, 2)), 0)
+                TimeACOFF9.Value = New Date(2011, 3, 24, CInt(Mid(fVXDatFiles(5109), 5, 2)), CInt(Mid(fVXDatFiles(5109), 7, 2)), 0)
             Catch ex As Exception
 
             End Try
@@ -2196,15 +2196,15 @@ Partial Public Class mainForm
                 End If
 
                 Try
-                    ' Date.Parse follows the current culture, so the stored day and month order
-                    ' has to match the machine's date format.
-                    HolidayDates(Counter) = Date.Parse(F)
+                    ' The date is built from the fixed day, month and year positions that the
+                    ' upload sends, so the machine's date format does not matter.
+                    HolidayDates(Counter) = New Date(2000 + CInt(Mid(F, 7, 2)), CInt(Mid(F, 4, 2)), CInt(Mid(F, 1, 2)))
 
                     If F <> "01/01/01" Then
                         ItemCount = ItemCount + 1
-                        ' The string is converted to a date when added, so testList holds dates
-                        ' and is sorted as dates.
-                        testList.Add(F)
+                        ' The date read above is added, so testList holds dates and is sorted
+                        ' as dates.
+                        testList.Add(HolidayDates(Counter))
                     End If
                 Catch ex As Exception
 
