@@ -362,6 +362,7 @@ Partial Public Class mainForm
                         Loop
                     Catch ex As Exception
                         s = ex
+                        SendSucess = False
                         RepeatSend = 0
                     End Try
                     serialTimer.Enabled = False
@@ -377,7 +378,7 @@ Partial Public Class mainForm
                     End If
                 Loop
 
-                If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+                If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                     fVXSerial.ClearSerialRec()
                     If VXSerialPort.BytesToRead > 0 Then
                         SendSucess = False
@@ -418,6 +419,7 @@ Partial Public Class mainForm
                         Loop
                     Catch ex As Exception
                         s = ex
+                        SendSucess = False
                         RepeatSend = 0
                     End Try
                     serialTimer.Enabled = False
@@ -433,7 +435,7 @@ Partial Public Class mainForm
                     End If
                 Loop
 
-                If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+                If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                     fVXSerial.ClearSerialRec()
                     If VXSerialPort.BytesToRead > 0 Then
                         SendSucess = False
