@@ -29,6 +29,7 @@ Partial Public Class mainForm
 
         SetSerialPort("LocalReceive")
         Cursor = Cursors.WaitCursor
+        UpdateLineFail = False
         If Settings = True Then
             UploadSettings()
         End If
