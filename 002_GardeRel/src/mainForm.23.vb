@@ -218,7 +218,7 @@ Partial Public Class mainForm
                     My.Application.DoEvents()
                 End While
                 serialTimer.Enabled = False
-                If Me.VXSerialPort.BytesToRead > 0 Then
+                If Me.VXSerialPort.BytesToRead >= 20 Then
                     cmdComplete = False
                     While (Me.VXSerialPort.BytesToRead > 0)
                         dl.Add(Me.VXSerialPort.ReadByte())
@@ -309,7 +309,7 @@ Partial Public Class mainForm
                     My.Application.DoEvents()
                 End While
                 serialTimer.Enabled = False
-                If Me.VXSerialPort.BytesToRead > 0 Then
+                If Me.VXSerialPort.BytesToRead >= 20 Then
                     cmdComplete = False
                     While (Me.VXSerialPort.BytesToRead > 0)
                         dl.Add(Me.VXSerialPort.ReadByte())
@@ -435,7 +435,7 @@ Partial Public Class mainForm
                     My.Application.DoEvents()
                 End While
                 serialTimer.Enabled = False
-                If Me.VXSerialPort.BytesToRead > 0 Then
+                If Me.VXSerialPort.BytesToRead >= 20 Then
                     cmdComplete = False
                     While (Me.VXSerialPort.BytesToRead > 0)
                         dl.Add(Me.VXSerialPort.ReadByte())
@@ -576,7 +576,7 @@ Partial Public Class mainForm
                     My.Application.DoEvents()
                 End While
                 serialTimer.Enabled = False
-                If Me.VXSerialPort.BytesToRead > 0 Then
+                If Me.VXSerialPort.BytesToRead >= 20 Then
                     cmdComplete = False
                     While (Me.VXSerialPort.BytesToRead > 0)
                         dl.Add(Me.VXSerialPort.ReadByte())
