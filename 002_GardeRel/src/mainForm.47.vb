@@ -218,12 +218,14 @@ Partial Public Class mainForm
             Me.Cursor = Cursors.Default
         End Try
 
-        CheckIndex()
-        updateView()
+        If OpenOK = True Then
+            CheckIndex()
+            updateView()
 
-        ' Cleared last, after all the padding and CreateFile calls, so the file opens marked as
-        ' unchanged.
-        fVXDatFiles.FlagSaveRequired = False
+            ' Cleared last, after all the padding and CreateFile calls, so the file opens marked as
+            ' unchanged.
+            fVXDatFiles.FlagSaveRequired = False
+        End If
 
     End Sub
 #End Region
