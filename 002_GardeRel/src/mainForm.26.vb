@@ -399,6 +399,14 @@ Partial Public Class mainForm
 
                     ' As in the dial-to-open download, the reply goes through fVXSerial's buffer,
                     ' not SerialReceivedList.
+                    If fVXSerial.ReceivedBytes.Count < 17 Then
+                        MsgBox(RM.GetString("UnableToDownload", culture))
+                        ToolStripProgressBar1.Value = 0
+                        fVXSerial.InfoStatus = ""
+                        ToolStripStatusLabel1.Text = ""
+                        updateView()
+                        Exit Sub
+                    End If
                     fDataRdWr.Update_received_ProxAccessLevel_Locations(fVXSerial, fVXDatFiles, contTabNo)
                     contTabNo = contTabNo + 16
                 Else
