@@ -1732,7 +1732,7 @@ Partial Public Class mainForm
                                                 If outsidetbName = "" Then
                                                     sevName = RM.GetString("FreeAccessButton", culture) & " " & "A1"
                                                 Else
-                                                    sevName = outsidetbName & RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
+                                                    sevName = RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
                                                 End If
                                                 sevData = "TB=" & (TempItem - 768).ToString
 
@@ -1741,7 +1741,7 @@ Partial Public Class mainForm
                                                 If outsidetbName = "" Then
                                                     sevName = RM.GetString("FreeAccessButton", culture) & " " & RM.GetString("Relay", culture)
                                                 Else
-                                                    sevName = outsidetbName & RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
+                                                    sevName = RM.GetString("FreeAccessButton", culture) & " " & outsidetbName
                                                 End If
                                                 sevData = "TB=" & (TempItem - 512).ToString
                                             ElseIf TempItem >= 256 Then
