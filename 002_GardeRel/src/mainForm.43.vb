@@ -597,7 +597,15 @@ Partial Public Class mainForm
             Catch Ex As Exception
 
                 ' Any failure while opening or reading the workbook ends the import before any
-                ' data line is written.
+                ' data line is written. Excel, if started, is closed and released first.
+                Try
+                    If excelBook IsNot Nothing Then excelBook.Close(False)
+                    If excelApp IsNot Nothing Then excelApp.Quit()
+                    If Sheet IsNot Nothing Then releaseObject(Sheet)
+                    If excelBook IsNot Nothing Then releaseObject(excelBook)
+                    If excelApp IsNot Nothing Then releaseObject(excelApp)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Me.Cursor = Cursors.Default
                 Exit Sub
