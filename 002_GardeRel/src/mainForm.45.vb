@@ -104,9 +104,8 @@ Partial Public Class mainForm
                         StrPos = StrPos & Mid(StrPos3, TmpCount, 1)
                     Next
 
-                    ' A name is added only when a comma follows it, and the number likewise. Each
-                    ' non-blank line therefore needs at least three commas to add one item to
-                    ' every list.
+                    ' A name or number with no comma after it takes the rest of the line, so each
+                    ' non-blank line adds one item to every list.
                     StrPos = ""
 
                     'read tele name
@@ -127,6 +126,12 @@ Partial Public Class mainForm
                         End If
                     Next
 
+                    If ExcelTeleName.Count < fids Then
+                        StrPos = Trim(StrPos.Replace(" ", ""))
+                        ExcelTeleName.Add(Mid(StrPos, 1, 32))
+                        Commapos = StrPos3.Length
+                    End If
+
                     StrPos = ""
 
                     'read tele num
@@ -146,6 +151,12 @@ Partial Public Class mainForm
                             StrPos = StrPos & Mid(StrPos3, TmpCount, 1)
                         End If
                     Next
+
+                    If ExcelTeleNumber.Count < fids Then
+                        StrPos = Trim(StrPos.Replace(" ", ""))
+                        ExcelTeleNumber.Add(Mid(StrPos, 1, 16))
+                        Commapos = StrPos3.Length
+                    End If
 
                     StrPos = ""
 
@@ -222,6 +233,14 @@ Partial Public Class mainForm
                     ToolStripProgressBar1.Value += 1
                 Next
             Catch ex As Exception
+                Try
+                    If oWorkbook IsNot Nothing Then oWorkbook.Close(False)
+                    If oApp IsNot Nothing Then oApp.Quit()
+                    releaseObject(oWorksheet)
+                    releaseObject(oWorkbook)
+                    releaseObject(oApp)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
@@ -491,6 +510,14 @@ Partial Public Class mainForm
                     ToolStripProgressBar1.Value += 1
                 Next
             Catch ex As Exception
+                Try
+                    If oWorkbook IsNot Nothing Then oWorkbook.Close(False)
+                    If oApp IsNot Nothing Then oApp.Quit()
+                    releaseObject(oWorksheet)
+                    releaseObject(oWorkbook)
+                    releaseObject(oApp)
+                Catch ex2 As Exception
+                End Try
                 MsgBox(RM.GetString("UnableToOpen", culture), MsgBoxStyle.Information, "Fenmenex")
                 Me.Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
