@@ -371,7 +371,8 @@ Partial Public Class mainForm
                 Case "TBTempCode3"
                     TBTempCode4.Focus()
                 Case "TBTempCode4"
-                    If VScrollBarTempCode.Value + 9 < VScrollBarTempCode.Maximum Then VScrollBarTempCode.Value += 1
+                    ' Five temp rows are shown, so the top row stops at 27 (rows 27 to 31).
+                    If VScrollBarTempCode.Value + 4 < VScrollBarTempCode.Maximum Then VScrollBarTempCode.Value += 1
             End Select
             ' Runs after every Down key, even when only focus moved, so the rows always match the
             ' scrollbar.
