@@ -133,11 +133,11 @@ Partial Public Class mainForm
                     callSetupVScrollBar.Value = CInt(aptName)
                     ' The position is then capped per model. For example, VXG apartment 495
                     ' scrolls to 490.
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then
                             callSetupVScrollBar.Value = 41
                         End If
-                    ElseIf fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
                         If callSetupVScrollBar.Value > 20 Then
                             callSetupVScrollBar.Value = 20
                         End If

@@ -115,9 +115,9 @@ Partial Public Class mainForm
                     callSetupVScrollBar.Value = adId
                     ' Caps the top row per model. For a VX1 entry with id 47 the bar stops at 41.
                     ' VXR has no cap.
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
-                    ElseIf fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
                         If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                     ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                         If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171

@@ -106,8 +106,10 @@ Partial Public Class mainForm
                     ' Caps the scroll position per model. For example, on a VX1 a match at entry
                     ' 45 scrolls to 41. VXR has no cap, so any entry up to its maxPointer of 8 is
                     ' set directly.
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                        If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                     ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                         If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                     ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -148,8 +150,10 @@ Partial Public Class mainForm
                             If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                                 callSetupVScrollBar.Value = CInt(RetStr)
-                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                                     If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                                ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                                    If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                                 ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                                     If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                                 ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -257,8 +261,10 @@ Partial Public Class mainForm
                 If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                     callSetupVScrollBar.Value = CInt(RetStr)
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                        If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                     ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                         If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                     ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -297,8 +303,10 @@ Partial Public Class mainForm
                             If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                                 callSetupVScrollBar.Value = CInt(RetStr)
-                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                                     If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                                ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                                    If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                                 ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                                     If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                                 ElseIf fVXSerial.DeviceType = "VXG" Then
