@@ -452,7 +452,9 @@ Partial Public Class mainForm
         Dim res As Boolean
 
         ' The searches run in a fixed order: name, telephone, code, then number. The first hit
-        ' ends the search. "Not found" shows only when all four fail.
+        ' ends the search. "Not found" shows only when all four fail. The search text is trimmed
+        ' first, as the four searches compare its length with the trimmed fields.
+        TBAPTFind.Text = Trim(TBAPTFind.Text)
         res = findaptName()
         If res Then Exit Sub
         res = findAptTele()

@@ -295,8 +295,8 @@ Partial Public Class mainForm
 
                     Dim tmpaptStr As String = LCase(aptstr)
 
-                    ' Substring match on the apartment number. The search text is not trimmed
-                    ' here.
+                    ' Substring match on the apartment number. BuAPTFind_Click trims the search
+                    ' text before the search.
                     If tmpaptStr.IndexOf(LCase(TBAPTFind.Text)) > -1 Then
 
                         Try
