@@ -132,14 +132,14 @@ Partial Public Class mainForm
             ' records 4 to 12. address stays in card units, 50 plus the card number.
             RangeTo = RangeTo * relaysPerCard
             RangeFrom = RangeFrom * relaysPerCard
-            If (RangeTo - RangeFrom) Mod 2 > 0 Then
+            If ((RangeTo - RangeFrom) \ relaysPerCard) Mod 2 = 0 Then
                 RangeTo -= 1
                 boolTODO = True
             End If
             ' Each pass packs two consecutive cards, 4 records each, into one 128-byte write
             ' starting at record i. address moves by 2 per pass, so it stays at 50 + i / 4.
-            ' Example: cards 1 to 3 give passes at record 4 (cards 51 and 52) and record 12 (cards
-            ' 53 and 54).
+            ' Example: cards 1 to 3 give a pass at record 4 (cards 51 and 52); card 53 goes in the
+            ' single-card write at record 12 below.
             For i As Integer = RangeFrom To RangeTo Step relaysPerCard * 2
                 ndx = 0
                 data = New Byte(127) {}                             'Will hold values to send
