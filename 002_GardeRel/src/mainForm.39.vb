@@ -66,9 +66,9 @@ Partial Public Class mainForm
 
 
         ' When Excel cannot be started, output falls back to CSV, and ".csv" is appended to the
-        ' chosen name.
+        ' chosen name unless it already ends with it.
         If errorFound = True Then
-            filename = filename & ".csv"
+            If Not filename.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then filename = filename & ".csv"
 
             Try
                 ' If this fails, the user is told, but the export still runs.
@@ -222,10 +222,10 @@ Partial Public Class mainForm
                             ' count must match the header written above.
                             s = Trim(Mid(RowStr, 1, 4)) & "," & Trim(Mid(RowStr, 5, 32)) & "," & Trim(Mid(RowStr, 37, 32)) & "," & Trim(Mid(RowStr, 99, 32)) & _
                                 "," & Trim(Mid(RowStr, 131, 32)) & "," & Trim(Mid(RowStr, 164, 32)) & "," & Trim(Mid(RowStr, 196, 32)) & "," & Trim(Mid(RowStr, 228, 32)) & "," & Trim(Mid(RowStr, 260, 32)) & _
-                                "," & Trim(Mid(RowStr, 292, 32)) & "," & Trim(Mid(RowStr, 324, 32)) & "," & Trim(Mid(RowStr, 75, 16))
+                                "," & Trim(Mid(RowStr, 292, 32)) & "," & Trim(Mid(RowStr, 324, 32)) & "," & CsvField(Trim(Mid(RowStr, 75, 16)))
                         Else
                             s = Trim(Mid(RowStr, 1, 4)) & "," & Trim(Mid(RowStr, 5, 32)) & "," & Trim(Mid(RowStr, 37, 32)) & "," & Trim(Mid(RowStr, 99, 32)) & _
-                                "," & Trim(Mid(RowStr, 131, 32)) & "," & Trim(Mid(RowStr, 75, 16))
+                                "," & Trim(Mid(RowStr, 131, 32)) & "," & CsvField(Trim(Mid(RowStr, 75, 16)))
                         End If
                         VXDatFiles.AddToListFordatFile(s)
                     Catch ex As Exception
@@ -260,7 +260,7 @@ Partial Public Class mainForm
                         ' Errors raised during cleanup are ignored so that the method can still
                         ' return.
                         Try
-                            objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
+                            objWorkBook.Close(False, Type.Missing, Type.Missing)
                             objExcel.Quit()
                             releaseObject(objExcel)
                             releaseObject(objWorkBook)
@@ -279,7 +279,7 @@ Partial Public Class mainForm
             ' This catches failures while setting up the progress bar or running the loop.
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
+                objWorkBook.Close(False, Type.Missing, Type.Missing)
                 objExcel.Quit()
                 releaseObject(objExcel)
                 releaseObject(objWorkBook)
