@@ -89,13 +89,21 @@ Partial Public Class mainForm
         Catch ex As Exception
 
             CaseOfFile = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+
+                End Try
+            End If
 
         End Try
 
         If CaseOfFile Then
 
             ' The extension is appended to the chosen name, so "list" becomes "list.csv".
-            strPathFile &= ".csv"
+            If Not strPathFile.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then strPathFile &= ".csv"
 
             Try
                 ObjetVXdatFiles.DataFileName = strPathFile
@@ -216,7 +224,7 @@ Partial Public Class mainForm
                         ' 2 and 3 right after divert 1, ahead of their stored position. A record
                         ' shorter than 162 characters yields empty fields from Mid rather than an
                         ' error.
-                        str = Trim(Mid(dataTeleDigit, 1, 4)) & "," & Trim(Mid(dataTeleDigit, 5, 32)) & "," & Trim(Mid(dataTeleDigit, 37, 32)) & "," & Trim(Mid(dataTeleDigit, 99, 32)) & "," & Trim(Mid(dataTeleDigit, 131, 32)) & "," & Trim(Mid(dataTeleDigit, 69, 6)) & "," & Trim(Mid(dataTeleDigit, 75, 16)) & "," & Trim(Mid(dataTeleDigit, 91, 6)) & "," & Trim(Mid(dataTeleDigit, 97, 1)) & "," & Trim(Mid(dataTeleDigit, 98, 1))
+                        str = Trim(Mid(dataTeleDigit, 1, 4)) & "," & Trim(Mid(dataTeleDigit, 5, 32)) & "," & Trim(Mid(dataTeleDigit, 37, 32)) & "," & Trim(Mid(dataTeleDigit, 99, 32)) & "," & Trim(Mid(dataTeleDigit, 131, 32)) & "," & CsvField(Trim(Mid(dataTeleDigit, 69, 6))) & "," & CsvField(Trim(Mid(dataTeleDigit, 75, 16))) & "," & Trim(Mid(dataTeleDigit, 91, 6)) & "," & Trim(Mid(dataTeleDigit, 97, 1)) & "," & Trim(Mid(dataTeleDigit, 98, 1))
                         ObjetVXdatFiles.AddToListFordatFile(str)
                     Catch ex As Exception
                         ToolStripProgressBar1.Value = 0
@@ -264,7 +272,7 @@ Partial Public Class mainForm
 
             Try
 
-                xlBook.Close()
+                xlBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlBook)
@@ -274,6 +282,7 @@ Partial Public Class mainForm
 
             End Try
 
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -400,12 +409,20 @@ Partial Public Class mainForm
         Catch ex As Exception
 
             CaseOfFile = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+
+                End Try
+            End If
 
         End Try
 
         If CaseOfFile Then
 
-            strPathFile &= ".csv"
+            If Not strPathFile.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then strPathFile &= ".csv"
 
             Try
                 ObjetVXdatFiles.DataFileName = strPathFile
@@ -480,7 +497,7 @@ Partial Public Class mainForm
                         Dim str As String
                         ' Record layout: 1-4 location, 5-36 phone, 37-52 name, 53 access. Records
                         ' shorter than 53 characters give empty trailing fields.
-                        str = Trim(Mid(dataTeleDigit, 1, 4)) & "," & Trim(Mid(dataTeleDigit, 5, 32)) & "," & Trim(Mid(dataTeleDigit, 37, 16)) & "," & Trim(Mid(dataTeleDigit, 53, 1))
+                        str = Trim(Mid(dataTeleDigit, 1, 4)) & "," & Trim(Mid(dataTeleDigit, 5, 32)) & "," & CsvField(Trim(Mid(dataTeleDigit, 37, 16))) & "," & Trim(Mid(dataTeleDigit, 53, 1))
                         ObjetVXdatFiles.AddToListFordatFile(str)
                     Catch ex As Exception
                         ToolStripProgressBar1.Value = 0
@@ -498,7 +515,7 @@ Partial Public Class mainForm
                         ' The workbook is closed unsaved and the COM objects are released, so no
                         ' spreadsheet process is left running.
                         Try
-                            xlBook.Close()
+                            xlBook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlBook)
@@ -506,6 +523,8 @@ Partial Public Class mainForm
                         Catch ex2 As Exception
 
                         End Try
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -519,7 +538,7 @@ Partial Public Class mainForm
 
             Try
 
-                xlBook.Close()
+                xlBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlBook)
@@ -529,6 +548,7 @@ Partial Public Class mainForm
 
             End Try
 
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -538,6 +558,9 @@ Partial Public Class mainForm
 
             If Not createdFile Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
