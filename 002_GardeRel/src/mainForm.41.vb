@@ -64,11 +64,18 @@ Partial Public Class mainForm
             ' Any failure starting Excel or creating the workbook switches the export to CSV
             ' instead of aborting.
             ExcelControlled = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+                End Try
+            End If
         End Try
         If ExcelControlled Then
-            ' The extension is appended to whatever name the user chose, so "list" becomes
-            ' "list.csv".
-            ExportFileName &= ".csv"
+            ' The extension is appended to the chosen name unless it already ends with it, so
+            ' "list" becomes "list.csv".
+            If Not ExportFileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then ExportFileName &= ".csv"
             Try
                 fExportDatFiles.DataFileName = ExportFileName
                 CreateStatus = True
@@ -152,7 +159,7 @@ Partial Public Class mainForm
                         ' ends the export, and the partial workbook is never saved.
                         MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         Try
-                            xlBook.Close()
+                            xlBook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlBook)
@@ -170,7 +177,7 @@ Partial Public Class mainForm
             ' swallow the resulting errors.
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                xlBook.Close()
+                xlBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlBook)
@@ -187,6 +194,9 @@ Partial Public Class mainForm
             CreateStatus = fExportDatFiles.CreateFile()
             If CreateStatus = False Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
         Else
             ' The workbook is saved only after every entry has been written. Excel is closed
@@ -275,9 +285,16 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             ExcelControlled = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+                End Try
+            End If
         End Try
         If ExcelControlled Then
-            ExportFileName &= ".csv"
+            If Not ExportFileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then ExportFileName &= ".csv"
             Try
                 fExportDatFiles.DataFileName = ExportFileName
                 CreateStatus = True
@@ -359,7 +376,7 @@ Partial Public Class mainForm
                     Catch ex As Exception
                         MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         Try
-                            xlBook.Close()
+                            xlBook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlBook)
@@ -375,7 +392,7 @@ Partial Public Class mainForm
         Catch ex As Exception
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                xlBook.Close()
+                xlBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlBook)
@@ -391,9 +408,27 @@ Partial Public Class mainForm
             CreateStatus = fExportDatFiles.CreateFile()
             If CreateStatus = False Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
         Else
-            xlSheet.SaveAs(ExportFileName)
+            Try
+                xlSheet.SaveAs(ExportFileName)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlBook)
+                    releaseObject(xlSheet)
+                Catch ex5 As Exception
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             xlBook.Close()
             xlApp.Quit()
             releaseObject(xlApp)
