@@ -94,8 +94,8 @@ Partial Public Class mainForm
 
         If mySave Then
 
-            ' The extension is always appended, so a chosen name "codes" becomes "codes.csv".
-            fileName = fileName & ".csv"
+            ' The extension is appended unless present, so a chosen name "codes" becomes "codes.csv".
+            If Not fileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then fileName = fileName & ".csv"
 
             Try
                 fVXDatFiles.DataFileName = fileName
@@ -201,7 +201,7 @@ Partial Public Class mainForm
                         ' padding.
                         cont = Trim(Mid(codeStr, 1, 4)) & "," &
                         Trim(Mid(codeStr, 5, 8)) & "," &
-                        Trim(Mid(codeStr, 13, 16)) & "," &
+                        CsvField(Trim(Mid(codeStr, 13, 16))) & "," &
                          Trim(Mid(codeStr, 29, 1)) & "," & Trim(Mid(codeStr, 30, 1)) & "," & Trim(Mid(codeStr, 31, 1)) & "," & Trim(Mid(codeStr, 32, 1)) & ","
                         fVXDatFiles.AddToListFordatFile(cont)
                     Catch e1 As Exception
@@ -226,7 +226,7 @@ Partial Public Class mainForm
                         Try
                             ' Errors during cleanup are ignored so the method still resets the
                             ' progress bar and exits.
-                            xlWorkbook.Close()
+                            xlWorkbook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlWorkbook)
@@ -248,7 +248,7 @@ Partial Public Class mainForm
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
 
             Try
-                xlWorkbook.Close()
+                xlWorkbook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlWorkbook)
@@ -271,6 +271,9 @@ Partial Public Class mainForm
 
             If (res = False) Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
