@@ -360,6 +360,14 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             ExcelNotLoaded = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+
+                End Try
+            End If
         End Try
 
         If ExcelNotLoaded Then
@@ -377,8 +385,8 @@ Partial Public Class mainForm
         End If
         If ExcelNotLoaded Then
 
-            ' Fields are joined with commas and no quoting. A value that contains a comma
-            ' therefore spreads over extra columns.
+            ' Fields are joined with commas. The data column can hold a name, so it is quoted
+            ' when it contains a comma (CsvField) and stays one column.
             sCsvData = RM.GetString("TheEvent", culture) & "," & _
                              RM.GetString("TheData", culture) & "," & _
                              RM.GetString("TheDate", culture) & "," & _
@@ -441,13 +449,14 @@ Partial Public Class mainForm
                     If ExcelNotLoaded Then
                         Try
                             ' A cell whose Value is Nothing throws here. The export then stops
-                            ' without a message, and no CSV file is written.
+                            ' with DatabaseError, and no CSV file is written.
                             sCsvData = Trim(datarow.Cells(0).Value.ToString) & "," & _
-                                            Trim(datarow.Cells(1).Value.ToString) & "," & _
+                                            CsvField(Trim(datarow.Cells(1).Value.ToString)) & "," & _
                                             Trim(datarow.Cells(2).Value.ToString) & "," & _
                                             Trim(datarow.Cells(3).Value.ToString)
                             tmpDatFile.AddToListFordatFile(sCsvData)
                         Catch ex As Exception
+                            MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                             ToolStripProgressBar1.Value = 0
                             Me.Cursor = Cursors.Default
                             Exit Sub
@@ -464,7 +473,7 @@ Partial Public Class mainForm
                             Try
                                 ' Errors during cleanup are swallowed so that a failed close does
                                 ' not stop the exit.
-                                xlWorkBook.Close()
+                                xlWorkBook.Close(False)
                                 xlApp.Quit()
                                 releaseObject(xlApp)
                                 releaseObject(xlWorkBook)
@@ -472,6 +481,7 @@ Partial Public Class mainForm
                             Catch ex2 As Exception
 
                             End Try
+                            MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                             ToolStripProgressBar1.Value = 0
                             Me.Cursor = Cursors.Default
                             Exit Sub
@@ -486,7 +496,7 @@ Partial Public Class mainForm
             ' user sees DatabaseError and nothing is saved.
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                xlWorkBook.Close()
+                xlWorkBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlWorkBook)
@@ -510,7 +520,23 @@ Partial Public Class mainForm
         Else
             ' The workbook is saved under the chosen name exactly as typed, with no extension
             ' added here.
-            xlWorkSheet.SaveAs(sCsvFileName)
+            Try
+                xlWorkSheet.SaveAs(sCsvFileName)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlWorkBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlWorkBook)
+                    releaseObject(xlWorkSheet)
+                Catch ex2 As Exception
+
+                End Try
+                ToolStripProgressBar1.Value = 0
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End Try
 
             ' The workbook is closed and Excel is quit before the COM references are released.
             xlWorkBook.Close()
