@@ -189,9 +189,9 @@ Partial Public Class mainForm
             End Try
             If IsError Then
 
-                ' The CSV fallback writes to the chosen name with ".csv" appended, whatever
-                ' extension the dialog returned.
-                m_strTo += ".csv"
+                ' The CSV fallback writes to the chosen name with ".csv" appended, unless the
+                ' name already ends with it.
+                If Not m_strTo.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then m_strTo += ".csv"
                 Try
                     newdatfile.DataFileName = m_strTo
                     rturn = True
@@ -303,7 +303,7 @@ Partial Public Class mainForm
                             ' saved; errors during cleanup are ignored so the method can still
                             ' return.
                             Try
-                                m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
+                                m_objBook.Close(False, Missing.Value, Missing.Value)
                                 m_objExcel.Quit()
                                 releaseObject(m_objExcel)
                                 releaseObject(m_objBook)
@@ -322,7 +322,7 @@ Partial Public Class mainForm
             Catch ex As Exception
                 MsgBox(RM.GetString("DatabaseError", culture))
                 Try
-                    m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
+                    m_objBook.Close(False, Missing.Value, Missing.Value)
                     m_objExcel.Quit()
                     releaseObject(m_objExcel)
                     releaseObject(m_objBook)
@@ -339,10 +339,28 @@ Partial Public Class mainForm
                 rturn = newdatfile.CreateFile()
                 If rturn = False Then
                     MsgBox(RM.GetString("NoCreate", culture))
+                    Me.Cursor = Cursors.Default
+                    Me.ToolStripProgressBar1.Value = 0
+                    Exit Sub
                 End If
             Else
                 ' Save comes before Close and Quit; the workbook must still be open to be written.
-                m_objSheet.SaveAs(m_strTo)
+                Try
+                    m_objSheet.SaveAs(m_strTo)
+                Catch ex As Exception
+                    MsgBox(RM.GetString("NoSave", culture))
+                    Try
+                        m_objBook.Close(False, Missing.Value, Missing.Value)
+                        m_objExcel.Quit()
+                        releaseObject(m_objExcel)
+                        releaseObject(m_objBook)
+                        releaseObject(m_objSheet)
+                    Catch ex1 As Exception
+                    End Try
+                    Me.Cursor = Cursors.Default
+                    Me.ToolStripProgressBar1.Value = 0
+                    Exit Sub
+                End Try
                 m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
                 m_objExcel.Quit()
                 ' All three COM references are released so the Excel process is not kept alive by
