@@ -240,9 +240,20 @@ Partial Public Class mainForm
             ' The class is created from its CLSID at run time and assigned to Excel.Application,
             ' so the registered class must expose that interface.
             Dim magicType As Type = Type.GetTypeFromCLSID(New Guid("00024500-0000-0000-C000-000000000046"))
-            oExcel = Activator.CreateInstance(magicType)
-            oBooks = oExcel.workbooks.open(importFileName)
-            oSheets = oBooks.Worksheets(1)
+            Try
+                oExcel = Activator.CreateInstance(magicType)
+                oBooks = oExcel.workbooks.open(importFileName)
+                oSheets = oBooks.Worksheets(1)
+            Catch ex As Exception
+                Try
+                    If oExcel IsNot Nothing Then oExcel.Quit()
+                    releaseObject(oExcel)
+                Catch ex2 As Exception
+                End Try
+                MsgBox(RM.GetString("UnableToOpen", culture))
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End Try
 
             ToolStripProgressBar1.Maximum = 1000
             ToolStripProgressBar1.Value = 0
