@@ -244,9 +244,10 @@ Public Class FirmwareTestModeVoLTETests
         Form.InTest = True
         Dim stepper As New System.Windows.Forms.Timer With {.Interval = 200}
         Dim during As New System.Windows.Forms.Timer With {.Interval = 700}
-        Dim commands As New Queue(Of String)({"AT", "AT+CSQ", "ATI"})
+        ' ATE1 first: the self test then reads each reply after the command's echo.
+        Dim commands As New Queue(Of String)({"ATE1", "AT", "AT+CSQ", "ATI"})
         Dim selfTested = False
-        ' Start Diag reads the line until Exit Diag, so the second timer types the three
+        ' Start Diag reads the line until Exit Diag, so the second timer types the
         ' commands, runs the self test, then leaves.
         AddHandler stepper.Tick, Sub()
                                      stepper.Stop()
@@ -277,6 +278,7 @@ Public Class FirmwareTestModeVoLTETests
             Assert.Contains(Form.RM.GetString("UARTCON", Form.culture) & " OK", lines)
             Assert.Contains(Form.RM.GetString("FIRMWAREVERSION", Form.culture) & " Manufacturer: stand-in LTE module", lines)
         Finally
+            Line.Core.Extras.Modem.Echo = False
             Form.InTest = False
             test.Dispose()
         End Try

@@ -238,6 +238,10 @@ Public Class LocalJobsTests
         Assert.DoesNotContain("02/01/20", f.LBHolidays.Items.Cast(Of Object).Select(Function(o) o.ToString()))
         Fire(f, "MCHolidays_DateSelected", f.MCHolidays, New DateRangeEventArgs(future, future))
         Assert.DoesNotContain(CType(Field(f, "HolidayDates"), Date()), Function(d) d = future)
+        ' Today's holiday is not old yet.
+        Fire(f, "MCHolidays_DateSelected", f.MCHolidays, New DateRangeEventArgs(Date.Today, Date.Today))
+        Fire(f, "BuRemoveOldHolidays_Click", f.BuRemoveOldHolidays)
+        Assert.Contains(Date.Today.ToString("dd/MM/yy"), f.LBHolidays.Items.Cast(Of Object).Select(Function(o) o.ToString()))
     End Sub
 
     <Fact>
@@ -288,6 +292,21 @@ Public Class LocalJobsTests
     End Sub
 
     <Fact>
+    Public Sub SettingsFileThatCannotBeMadeIsReportedAndTheFormStillStarts()
+        If File.Exists(SettingsFile) Then File.Delete(SettingsFile)
+        ' A folder in the file's place: the settings can be neither read nor made.
+        Directory.CreateDirectory(SettingsFile)
+        Try
+            Dim f As mainForm = Nothing
+            Dim msg = Answer("OK", Sub() f = New mainForm)
+            Assert.Equal(f.RM.GetString("NoCreate", f.culture), msg)
+            Assert.True(f.fVXDatFiles.GetListCount > 0)
+        Finally
+            Directory.Delete(SettingsFile)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub KeysReadUnderAnotherCaseStillGiveTheirText()
         Dim f = NewForm("VXC")
         Assert.Equal(f.RM.GetString("UnableOpenPort", f.culture), f.RM.GetString("Unableopenport", f.culture))
@@ -311,6 +330,50 @@ Public Class LocalJobsTests
         f.updateView()
         Assert.Equal(New Date(2011, 3, 24, 7, 30, 0), f.TBTimeON0.Value)
         Assert.Equal(#12/25/2026#, CType(Field(f, "HolidayDates"), Date())(0))
+    End Sub
+
+    <Fact>
+    Public Sub TimeBandsAndHolidaysLoadOnAMonthFirstMachine()
+        Dim dayFirst = Threading.Thread.CurrentThread.CurrentCulture
+        For Each model In {"VXC", "VXH"}
+            Dim f = NewForm(model)
+            f.fVXDatFiles.UpdateListLine("07301800" & f.fVXDatFiles(14).Substring(8), 14)
+            f.fVXDatFiles.UpdateListLine("25/12/26", 5400)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Try
+                f.updateView()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = dayFirst
+            End Try
+            Assert.Equal(New Date(2011, 3, 24, 7, 30, 0), f.TBTimeON0.Value)
+            If model = "VXH" Then Assert.Equal(#12/25/2026#, CType(Field(f, "HolidayDates"), Date())(0))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MasterCodeWithAPastedLetterWaitsForFourDigits()
+        Dim m As New MasterCode
+        m.TBMastercode1.Text = "1" : m.TBMastercode2.Text = "a" : m.TBMastercode3.Text = "3"
+        m.TBMastercode4.Text = "4"
+        Assert.Null(m.returnResult)
+        m.TBMastercode2.Text = "2" : m.TBMastercode4.Text = "" : m.TBMastercode4.Text = "4"
+        Assert.Equal("1234", m.returnResult)
+    End Sub
+
+    <Fact>
+    Public Sub KeypadNumberTooLongForTheDialFrameIsNotDialled()
+        Dim f = NewForm("VXE")
+        f.mobileDisplayTextBox.Text = New String("1"c, 19)
+        Fire(f, "mobileDigLabel1_Click", f.mobileDigLabelD)
+        Assert.Equal(New String("1"c, 19), f.mobileDisplayTextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClearATsOnAModelWithoutThemLeavesTheSerialPortReceivingAsBefore()
+        Dim f = NewForm("VX5")
+        f.fVXSerial.OnlineStatus = True
+        Fire(f, "ClearATToolStripMenuItem_Click", f.ClearATToolStripMenuItem)
+        Assert.Equal(1, f.VXSerialPort.ReceivedBytesThreshold)
     End Sub
 
     <Fact>

@@ -107,6 +107,20 @@ Public Class OutsideStandInTests
         Assert.Equal("Jones", Mid(form.fVXDatFiles(51), 75, 16).Trim())
     End Sub
 
+    <Fact>
+    Public Sub DialToOpenCsvWithAShortRowKeepsTheLaterRowsInPlace()
+        form.fVXSerial.DeviceType = "VXN"
+        form.updateView()
+        Dim file = Path.Combine(folder, "dto.csv")
+        IO.File.WriteAllLines(file, {"Loc,Tel,Name,Access", "1,0123456,Smith,1", "2,0765", "3,0111,Brown,0"})
+
+        Answering(file, Sub() form.ImportDTOFromExcelToolStripMenuItem1.PerformClick())
+
+        Assert.Equal("0765", Mid(form.fVXDatFiles(1051), 5, 32).Trim())
+        Assert.Equal("0111", Mid(form.fVXDatFiles(1052), 5, 32).Trim())
+        Assert.Equal("Brown", Mid(form.fVXDatFiles(1052), 37, 16).Trim())
+    End Sub
+
     ' The reader presents the card whose number is in ~/.prox-card.
     Private Sub HoldingCard(card As String, job As Action)
         Dim cardFile = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".prox-card")

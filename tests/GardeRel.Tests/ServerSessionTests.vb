@@ -129,6 +129,52 @@ Public Class ServerSessionTests
     End Sub
 
     <Fact>
+    Public Sub SessionUploadOfTwoVXJCardsKeepsTheSecondCard()
+        Dim form As New mainForm
+        form.fVXSerial.DeviceType = "VXJ"
+        Dim panel As New PanelCore("VXJ", False, "")
+        For card = 0 To 2
+            form.fVXDatFiles.UpdateListLine(Space(68) & ("ID" & card).PadRight(94), 50 + card)
+        Next
+        Invoke(form, "Server_UploadCalls", 0, 1)
+        For Each request In form.pendingRequests
+            panel.AnswerSession(Convert.FromBase64String(request))
+        Next
+        ' Card 1 owns records 3-5, its apartment number first.
+        Assert.Equal("ID1", System.Text.Encoding.ASCII.GetString(panel.Memory, 3 * 16, 3))
+    End Sub
+
+    <Fact>
+    Public Sub SessionUploadOfAVXKCardSendsAStarInWord4AsZero()
+        Dim form As New mainForm
+        form.fVXSerial.DeviceType = "VXK"
+        form.fVXDatFiles.UpdateListLine(form.fVXDatFiles(50).PadRight(162).Substring(0, 162) & "*", 50)
+        Invoke(form, "Server_UploadCalls", 0, 0)
+        ' W, address, count, then the card's five words: word 4 starts at byte 4 + 64.
+        Assert.Equal(0, Convert.FromBase64String(form.pendingRequests.Single())(4 + 64))
+    End Sub
+
+    <Fact>
+    Public Sub PanelHangingUpStopsTheServer()
+        Dim form As New mainForm
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        form.LaLocalIP.Text = "127.0.0.1"
+        form.TBPort.Text = port.ToString()
+        Dim sms = AnswerNext("OK")
+        Click(form, "BUConnectAsServer_Click")
+        WaitFor(Function() sms.IsCompleted)
+        ' The panel calls in and hangs up without a word.
+        Using panel As New Sockets.TcpClient("127.0.0.1", port)
+            WaitFor(Function() form.fVXSerial.ServerOnlineStatus)
+        End Using
+        WaitFor(Function() form.LaServer.Text = form.RM.GetString("ServerStopped", form.culture), 10)
+        Assert.False(form.fVXSerial.ServerOnlineStatus)
+    End Sub
+
+    <Fact>
     Public Sub SignalUpdateShowsTheBarsAndLevelAndTheSessionGoesOn()
         Dim form As New mainForm
         Dim panel As New PanelCore("VXE", False, "")
@@ -348,16 +394,19 @@ Public Class ServerSessionTests
         Dim form As New mainForm
         form.fVXSerial.DeviceType = "VXE"
         ' Dial-to-open 0 is list line 550, panel word 200, in the form an upload sends it.
+        ' The number is followed by the name (16 characters) and the access level and relays.
         Dim line As String = form.fVXDatFiles.GetListLine(550)
-        form.fVXDatFiles.UpdateListLine(line.Substring(0, 4) & "0123456789".PadRight(32) & line.Substring(36), 550)
+        Dim named = line.Substring(0, 4) & "0123456789".PadRight(32) & "FRONTDOORKEYPAD1" & "5100" & line.Substring(56)
+        form.fVXDatFiles.UpdateListLine(named, 550)
         Dim word As Byte() = form.fDataRdWr.Write_DTO_Location(form.fVXSerial, form.fVXDatFiles, 550, 200)
-        form.fVXDatFiles.UpdateListLine(line.Substring(0, 4) & Space(32) & line.Substring(36), 550)
+        form.fVXDatFiles.UpdateListLine(line.Substring(0, 4) & Space(32) & named.Substring(36), 550)
 
         Dim reply As New List(Of Byte) From {Asc("R"), &HC, &H80, 1}
         reply.AddRange(word.Skip(3).Take(16))
         form.pendingRequests.Add("read")
         Assert.Equal(3, Decode(form, reply.ToArray()))
         Assert.Equal("0123456789", form.fVXDatFiles.GetSubString(550, 4, 32).Trim())
+        Assert.Equal(named, form.fVXDatFiles.GetListLine(550))
         Assert.Empty(form.pendingRequests)
     End Sub
 

@@ -128,6 +128,28 @@ Public Class WebServiceTests
     End Sub
 
     <Fact>
+    Public Sub UploadOfASiteFileThatIsGoneSaysSoAndGoesBackToLogin()
+        Dim file = SavedSite()
+        Dim dialog As New datToCloud(Form.fVXDatFiles)
+        dialog.TBEmail.Text = "ann@site.test"
+        dialog.TBPassword.Text = "door1234"
+        Dim shown = Answering(DialogResult.Yes,
+            Sub()
+                Run(dialog, "BuNext_Click")
+                dialog.CoSites.SelectedIndex = 0
+                Run(dialog, "BuNext_Click")
+                dialog.CoGSMs.SelectedIndex = 0
+                IO.File.Delete(file)
+                Run(dialog, "BuNext_Click")
+            End Sub)
+
+        Assert.Equal(2, shown.Count)
+        Assert.Equal("MessageBoxForm: " & Form.RM.GetString("warningCloudUpload", Form.culture), shown(0))
+        Assert.Contains("site.dat", shown(1))
+        Assert.True(dialog.BuNext.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub UpdateCheckOffersTheNewerVersionTheServerNames()
         Dim shown = Answering(DialogResult.No, Sub() Form.GetType().GetMethod("checkUpdates", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, Nothing))
         Assert.Equal({"MessageBoxForm: " & Form.RM.GetString("NewVersion", Form.culture)}, shown)
