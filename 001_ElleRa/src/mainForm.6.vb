@@ -179,12 +179,19 @@ Partial Public Class mainForm
 
             Catch ex As Exception
                 IsError = True
+                Try
+                    If m_objExcel IsNot Nothing Then
+                        m_objExcel.Quit()
+                        releaseObject(m_objExcel)
+                    End If
+                Catch ex1 As Exception
+                End Try
             End Try
             If IsError Then
 
-                ' The CSV fallback writes to the chosen name with ".csv" appended, whatever
-                ' extension the dialog returned.
-                m_strTo += ".csv"
+                ' The CSV fallback writes to the chosen name with ".csv" appended, unless the
+                ' name already ends with it.
+                If Not m_strTo.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then m_strTo += ".csv"
                 Try
                     newdatfile.DataFileName = m_strTo
                     rturn = True
@@ -267,7 +274,7 @@ Partial Public Class mainForm
                             ' 5-36 telephone, 37-68 diversion, 69-74 apartment number, 75-90 name,
                             ' 91-96 access code, 97 and 98 the two flags; characters 1-4 are not
                             ' exported.
-                            m_strline = Trim(Mid(m_ss, 5, 32)) & "," & Trim(Mid(m_ss, 37, 32)) & "," & Trim(Mid(m_ss, 69, 6)) & "," & Trim(Mid(m_ss, 75, 16)) & "," & Trim(Mid(m_ss, 91, 6)) & "," & Trim(Mid(m_ss, 97, 1)) & "," & Trim(Mid(m_ss, 98, 1))
+                            m_strline = Trim(Mid(m_ss, 5, 32)) & "," & Trim(Mid(m_ss, 37, 32)) & "," & CsvField(Trim(Mid(m_ss, 69, 6))) & "," & CsvField(Trim(Mid(m_ss, 75, 16))) & "," & Trim(Mid(m_ss, 91, 6)) & "," & Trim(Mid(m_ss, 97, 1)) & "," & Trim(Mid(m_ss, 98, 1))
                             newdatfile.AddToListFordatFile(m_strline)
 
                         Catch ex As Exception
@@ -296,13 +303,15 @@ Partial Public Class mainForm
                             ' saved; errors during cleanup are ignored so the method can still
                             ' return.
                             Try
-                                m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
+                                m_objBook.Close(False, Missing.Value, Missing.Value)
                                 m_objExcel.Quit()
                                 releaseObject(m_objExcel)
                                 releaseObject(m_objBook)
                                 releaseObject(m_objSheet)
                             Catch ex1 As Exception
                             End Try
+                            MsgBox(RM.GetString("DatabaseError", culture))
+                            Me.Cursor = Cursors.Default
                             Me.ToolStripProgressBar1.Value = 0
                             Exit Sub
                             ' Some index wasn't found
@@ -313,13 +322,14 @@ Partial Public Class mainForm
             Catch ex As Exception
                 MsgBox(RM.GetString("DatabaseError", culture))
                 Try
-                    m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
+                    m_objBook.Close(False, Missing.Value, Missing.Value)
                     m_objExcel.Quit()
                     releaseObject(m_objExcel)
                     releaseObject(m_objBook)
                     releaseObject(m_objSheet)
                 Catch ex1 As Exception
                 End Try
+                Me.Cursor = Cursors.Default
                 Me.ToolStripProgressBar1.Value = 0
                 Exit Sub
                 ' Some index wasn't found
@@ -329,10 +339,28 @@ Partial Public Class mainForm
                 rturn = newdatfile.CreateFile()
                 If rturn = False Then
                     MsgBox(RM.GetString("NoCreate", culture))
+                    Me.Cursor = Cursors.Default
+                    Me.ToolStripProgressBar1.Value = 0
+                    Exit Sub
                 End If
             Else
                 ' Save comes before Close and Quit; the workbook must still be open to be written.
-                m_objSheet.SaveAs(m_strTo)
+                Try
+                    m_objSheet.SaveAs(m_strTo)
+                Catch ex As Exception
+                    MsgBox(RM.GetString("NoSave", culture))
+                    Try
+                        m_objBook.Close(False, Missing.Value, Missing.Value)
+                        m_objExcel.Quit()
+                        releaseObject(m_objExcel)
+                        releaseObject(m_objBook)
+                        releaseObject(m_objSheet)
+                    Catch ex1 As Exception
+                    End Try
+                    Me.Cursor = Cursors.Default
+                    Me.ToolStripProgressBar1.Value = 0
+                    Exit Sub
+                End Try
                 m_objBook.Close(Missing.Value, Missing.Value, Missing.Value)
                 m_objExcel.Quit()
                 ' All three COM references are released so the Excel process is not kept alive by
@@ -365,6 +393,15 @@ Partial Public Class mainForm
             GC.Collect()
         End Try
     End Sub
+
+    ' Only a field holding a comma is quoted: the import (ImportExcel) splits at every comma
+    ' and keeps quotes as text, so any other field must stay exactly as typed.
+    Private Function CsvField(ByVal s As String) As String
+        If s IsNot Nothing AndAlso s.IndexOf(","c) >= 0 Then
+            Return """" & s.Replace("""", """""") & """"
+        End If
+        Return s
+    End Function
 
     Private Sub ExportExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportExcelToolStripMenuItem.Click
 

@@ -400,14 +400,13 @@ Partial Public Class DataRdWr
                 templine += "2"
             End If
 
-            ' The byte minus 48 is an Integer, so bytes below 48 also pass. Any byte up to "9" is
-            ' written as received.
-            If tempByteList2(14) - 48 <= 9 Then
+            ' Only a digit "0" to "9" is written as received; any other byte gives "0".
+            If tempByteList2(14) >= 48 AndAlso tempByteList2(14) - 48 <= 9 Then
                 templine += ChrW(tempByteList2(14))
             Else
                 templine += "0"
             End If
-            templine += fVXDatfiles.GetSubStringtoEnd(DatFileLocation + EEAddr, 97)
+            templine += fVXDatfiles.GetSubStringtoEnd(DatFileLocation + EEAddr, 98)
         ElseIf WordPart = 1 Then
             Dim tempByteList2 As List(Of Byte) = fVXSerial.ReceivedBytes
             templine = fVXDatfiles.GetSubString(DatFileLocation + EEAddr, 0, 74) & fVXSerial.BytesToString(tempByteList2, 16) &
@@ -508,8 +507,8 @@ Partial Public Class DataRdWr
                 Else
                     templine = "0"
                 End If
-                ' Same upper-only test as for the digital apartments: bytes below 48 pass too.
-                If tempByteList2(3) - 48 <= 9 Then
+                ' Same digit test as for the digital apartments: any other byte gives "0".
+                If tempByteList2(3) >= 48 AndAlso tempByteList2(3) - 48 <= 9 Then
                     templine += ChrW(tempByteList2(3))
                 Else
                     templine += "0"
@@ -538,7 +537,7 @@ Partial Public Class DataRdWr
     Public Sub Update_received_DTO_Locations(ByRef fVXSerial As VXSerial, ByRef fVXDatfiles As VXdatFiles, ByVal DatFileLocation As Integer)
         Dim tempInteger As Integer = fVXSerial.GetTeleAsString.Count
         Dim templine As String = fVXDatfiles.GetSubString(DatFileLocation, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - tempInteger) &
-            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 35)
+            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 36)
         fVXDatfiles.UpdateListLine(templine, DatFileLocation)
     End Sub
 
@@ -687,7 +686,7 @@ Partial Public Class DataRdWr
     Public Sub Update_received_TempDTO_Locations(ByRef fVXSerial As VXSerial, ByRef fVXDatfiles As VXdatFiles, ByVal DatFileLocation As Integer)
         Dim tempInteger As Integer = fVXSerial.GetTeleAsString.Count
         Dim templine As String = fVXDatfiles.GetSubString(DatFileLocation, 0, 4) & fVXSerial.GetTeleAsString & Space(32 - tempInteger) &
-            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 35)
+            fVXDatfiles.GetSubStringtoEnd(DatFileLocation, 36)
         fVXDatfiles.UpdateListLine(templine, DatFileLocation)
     End Sub
 

@@ -29,6 +29,7 @@ Partial Public Class mainForm
 
         SetSerialPort("LocalReceive")
         Cursor = Cursors.WaitCursor
+        UpdateLineFail = False
         If Settings = True Then
             UploadSettings()
         End If
@@ -297,6 +298,7 @@ Partial Public Class mainForm
                     Loop
                 Catch ex As Exception
                     s = ex
+                    SendSucess = False
                     RepeatSend = 0
                 End Try
                 serialTimer.Enabled = False
@@ -315,7 +317,7 @@ Partial Public Class mainForm
             ' A reply counts only when exactly 20 bytes are waiting. Fewer bytes after the
             ' timeout, or extra bytes beyond one frame, fail this record and abort the whole
             ' download.
-            If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+            If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                 fVXSerial.ClearSerialRec()
                 If VXSerialPort.BytesToRead > 0 Then
                     SendSucess = False
@@ -361,6 +363,7 @@ Partial Public Class mainForm
                         Loop
                     Catch ex As Exception
                         s = ex
+                        SendSucess = False
                         RepeatSend = 0
                     End Try
                     serialTimer.Enabled = False
@@ -376,7 +379,7 @@ Partial Public Class mainForm
                     End If
                 Loop
 
-                If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+                If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                     fVXSerial.ClearSerialRec()
                     If VXSerialPort.BytesToRead > 0 Then
                         SendSucess = False
@@ -417,6 +420,7 @@ Partial Public Class mainForm
                         Loop
                     Catch ex As Exception
                         s = ex
+                        SendSucess = False
                         RepeatSend = 0
                     End Try
                     serialTimer.Enabled = False
@@ -432,7 +436,7 @@ Partial Public Class mainForm
                     End If
                 Loop
 
-                If SendSucess = True And VXSerialPort.BytesToRead = 20 Then
+                If SendSucess = True AndAlso VXSerialPort.BytesToRead = 20 Then
                     fVXSerial.ClearSerialRec()
                     If VXSerialPort.BytesToRead > 0 Then
                         SendSucess = False

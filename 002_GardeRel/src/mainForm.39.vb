@@ -54,13 +54,21 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             errorFound = True
+            If objExcel IsNot Nothing Then
+                Try
+                    objExcel.Quit()
+                    releaseObject(objExcel)
+                Catch ex2 As Exception
+
+                End Try
+            End If
         End Try
 
 
         ' When Excel cannot be started, output falls back to CSV, and ".csv" is appended to the
-        ' chosen name.
+        ' chosen name unless it already ends with it.
         If errorFound = True Then
-            filename = filename & ".csv"
+            If Not filename.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then filename = filename & ".csv"
 
             Try
                 ' If this fails, the user is told, but the export still runs.
@@ -214,14 +222,15 @@ Partial Public Class mainForm
                             ' count must match the header written above.
                             s = Trim(Mid(RowStr, 1, 4)) & "," & Trim(Mid(RowStr, 5, 32)) & "," & Trim(Mid(RowStr, 37, 32)) & "," & Trim(Mid(RowStr, 99, 32)) & _
                                 "," & Trim(Mid(RowStr, 131, 32)) & "," & Trim(Mid(RowStr, 164, 32)) & "," & Trim(Mid(RowStr, 196, 32)) & "," & Trim(Mid(RowStr, 228, 32)) & "," & Trim(Mid(RowStr, 260, 32)) & _
-                                "," & Trim(Mid(RowStr, 292, 32)) & "," & Trim(Mid(RowStr, 324, 32)) & "," & Trim(Mid(RowStr, 75, 16))
+                                "," & Trim(Mid(RowStr, 292, 32)) & "," & Trim(Mid(RowStr, 324, 32)) & "," & CsvField(Trim(Mid(RowStr, 75, 16)))
                         Else
                             s = Trim(Mid(RowStr, 1, 4)) & "," & Trim(Mid(RowStr, 5, 32)) & "," & Trim(Mid(RowStr, 37, 32)) & "," & Trim(Mid(RowStr, 99, 32)) & _
-                                "," & Trim(Mid(RowStr, 131, 32)) & "," & Trim(Mid(RowStr, 75, 16))
+                                "," & Trim(Mid(RowStr, 131, 32)) & "," & CsvField(Trim(Mid(RowStr, 75, 16)))
                         End If
                         VXDatFiles.AddToListFordatFile(s)
                     Catch ex As Exception
                         ' If any record fails, nothing is written and the export stops.
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -247,10 +256,11 @@ Partial Public Class mainForm
                             objWorkSheet.Cells(i + 2, 6) = Trim(Mid(RowStr, 75, 16))
                         End If
                     Catch ex As Exception
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                         ' Errors raised during cleanup are ignored so that the method can still
                         ' return.
                         Try
-                            objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
+                            objWorkBook.Close(False, Type.Missing, Type.Missing)
                             objExcel.Quit()
                             releaseObject(objExcel)
                             releaseObject(objWorkBook)
@@ -258,6 +268,7 @@ Partial Public Class mainForm
                         Catch ex2 As Exception
 
                         End Try
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -268,7 +279,7 @@ Partial Public Class mainForm
             ' This catches failures while setting up the progress bar or running the loop.
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
+                objWorkBook.Close(False, Type.Missing, Type.Missing)
                 objExcel.Quit()
                 releaseObject(objExcel)
                 releaseObject(objWorkBook)
@@ -276,6 +287,7 @@ Partial Public Class mainForm
             Catch ex2 As Exception
 
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -284,12 +296,31 @@ Partial Public Class mainForm
             ret_value = VXDatFiles.CreateFile
             If ret_value = False Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
             ' Save first, then close and quit, then release the COM objects. Releasing them
             ' earlier would leave Excel calls on released objects.
-            objWorkSheet.SaveAs(filename)
+            Try
+                objWorkSheet.SaveAs(filename)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    objWorkBook.Close(False, Type.Missing, Type.Missing)
+                    objExcel.Quit()
+                    releaseObject(objExcel)
+                    releaseObject(objWorkBook)
+                    releaseObject(objWorkSheet)
+                Catch ex2 As Exception
+
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
             objWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
             objExcel.Quit()
 

@@ -74,6 +74,17 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             mySave = True
+            Try
+                If xlWorkbook IsNot Nothing Then
+                    xlWorkbook.Close(False)
+                    releaseObject(xlWorkbook)
+                End If
+                If xlApp IsNot Nothing Then
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                End If
+            Catch e4 As Exception
+            End Try
 
         End Try
 
@@ -83,8 +94,8 @@ Partial Public Class mainForm
 
         If mySave Then
 
-            ' The extension is always appended, so a chosen name "codes" becomes "codes.csv".
-            fileName = fileName & ".csv"
+            ' The extension is appended unless present, so a chosen name "codes" becomes "codes.csv".
+            If Not fileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then fileName = fileName & ".csv"
 
             Try
                 fVXDatFiles.DataFileName = fileName
@@ -190,7 +201,7 @@ Partial Public Class mainForm
                         ' padding.
                         cont = Trim(Mid(codeStr, 1, 4)) & "," &
                         Trim(Mid(codeStr, 5, 8)) & "," &
-                        Trim(Mid(codeStr, 13, 16)) & "," &
+                        CsvField(Trim(Mid(codeStr, 13, 16))) & "," &
                          Trim(Mid(codeStr, 29, 1)) & "," & Trim(Mid(codeStr, 30, 1)) & "," & Trim(Mid(codeStr, 31, 1)) & "," & Trim(Mid(codeStr, 32, 1)) & ","
                         fVXDatFiles.AddToListFordatFile(cont)
                     Catch e1 As Exception
@@ -215,7 +226,7 @@ Partial Public Class mainForm
                         Try
                             ' Errors during cleanup are ignored so the method still resets the
                             ' progress bar and exits.
-                            xlWorkbook.Close()
+                            xlWorkbook.Close(False)
                             xlApp.Quit()
                             releaseObject(xlApp)
                             releaseObject(xlWorkbook)
@@ -223,6 +234,8 @@ Partial Public Class mainForm
                         Catch e3 As Exception
                         End Try
 
+                        MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
+                        Me.Cursor = Cursors.Default
                         ToolStripProgressBar1.Value = 0
                         Exit Sub
                     End Try
@@ -235,13 +248,14 @@ Partial Public Class mainForm
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
 
             Try
-                xlWorkbook.Close()
+                xlWorkbook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlWorkbook)
                 releaseObject(xlWorksheet)
             Catch e2 As Exception
             End Try
+            Me.Cursor = Cursors.Default
             ToolStripProgressBar1.Value = 0
             Exit Sub
         End Try
@@ -257,11 +271,29 @@ Partial Public Class mainForm
 
             If (res = False) Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
             End If
 
         Else
 
-            xlWorksheet.SaveAs(fileName)
+            Try
+                xlWorksheet.SaveAs(fileName)
+            Catch e5 As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlWorkbook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlWorkbook)
+                    releaseObject(xlWorksheet)
+                Catch e6 As Exception
+                End Try
+                Me.Cursor = Cursors.Default
+                ToolStripProgressBar1.Value = 0
+                Exit Sub
+            End Try
 
             ' The workbook is closed and Excel quit before the COM references are released.
             xlWorkbook.Close()

@@ -218,12 +218,14 @@ Partial Public Class mainForm
             Me.Cursor = Cursors.Default
         End Try
 
-        CheckIndex()
-        updateView()
+        If OpenOK = True Then
+            CheckIndex()
+            updateView()
 
-        ' Cleared last, after all the padding and CreateFile calls, so the file opens marked as
-        ' unchanged.
-        fVXDatFiles.FlagSaveRequired = False
+            ' Cleared last, after all the padding and CreateFile calls, so the file opens marked as
+            ' unchanged.
+            fVXDatFiles.FlagSaveRequired = False
+        End If
 
     End Sub
 #End Region
@@ -412,6 +414,7 @@ Partial Public Class mainForm
             updateprogressbar()
             updateView()
 
+            fVXSerial.PReceived = False
             i = 20
 
             ' Waits up to 20 seconds and pumps messages so the queue can drain. Success is judged

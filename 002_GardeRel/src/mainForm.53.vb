@@ -71,20 +71,19 @@ Partial Public Class mainForm
                 aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                 aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                 aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                ' Assigning the trimmed text to an Integer throws when the count field is not
-                ' numeric. The Catch then skips the whole entry, even if its match code would have
-                ' matched.
-                countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                ' A count field that is not numeric leaves countdigit at 0 and does not skip the
+                ' entry.
+                Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                 Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                 ' This guard keeps the Mid start position at 1 or more. Mid throws on a start of 0
                 ' or less.
-                If aptcheckstr.Length >= TBAPTFind.Text.Length Then
+                If aptcheckstr.Length >= Trim(TBAPTFind.Text).Length Then
 
                     ' Compares the search text with the last characters of the match code,
                     ' ignoring case. For example, with match code "A1023" and search "023", Mid
                     ' starts at 5 - 3 + 1 = 3 and returns "023", so they match.
-                    If Trim(LCase(TBAPTFind.Text)) = Trim(Mid(LCase(aptcheckstr), aptcheckstr.Length - TBAPTFind.Text.Length + 1, aptcheckstr.Length + 1)) Then
+                    If Trim(LCase(TBAPTFind.Text)) = Trim(Mid(LCase(aptcheckstr), aptcheckstr.Length - Trim(TBAPTFind.Text).Length + 1, aptcheckstr.Length + 1)) Then
                         findaptResult = True
                         Exit For
                     End If
@@ -107,8 +106,10 @@ Partial Public Class mainForm
                     ' Caps the scroll position per model. For example, on a VX1 a match at entry
                     ' 45 scrolls to 41. VXR has no cap, so any entry up to its maxPointer of 8 is
                     ' set directly.
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                        If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                     ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                         If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                     ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -136,22 +137,23 @@ Partial Public Class mainForm
                     aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                     aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                     aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                    countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                    Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                     Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                     Dim tmpaptcodStr As String = LCase(aptcheckstr)
 
                     ' Matches when the search text appears anywhere in the match code, ignoring
-                    ' case. This pass does not trim the search text, so surrounding spaces must
-                    ' also appear in the field.
-                    If tmpaptcodStr.IndexOf(LCase(TBAPTFind.Text)) > -1 Then
+                    ' case. This pass trims the search text, so surrounding spaces are ignored.
+                    If tmpaptcodStr.IndexOf(LCase(Trim(TBAPTFind.Text))) > -1 Then
 
                         Try
                             If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                                 callSetupVScrollBar.Value = CInt(RetStr)
-                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                                     If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                                ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                                    If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                                 ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                                     If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                                 ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -232,7 +234,7 @@ Partial Public Class mainForm
                 aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                 aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                 aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                 Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                 ' Keeps the Mid start position at 1 or more for the apartment number field.
@@ -259,8 +261,10 @@ Partial Public Class mainForm
                 If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                     callSetupVScrollBar.Value = CInt(RetStr)
-                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                    If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                         If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                    ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                        If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                     ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                         If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                     ElseIf fVXSerial.DeviceType = "VXG" Then
@@ -286,21 +290,23 @@ Partial Public Class mainForm
                     aptcheckstr = Trim(datLine.Substring(90, 6))      'match code from dat string
                     aptnostr = Trim(datLine.Substring(4, 32))         'Intercom no. from dat string
                     aptstr = Trim(datLine.Substring(36, 32))          'apartment no. from dat string
-                    countdigit = Trim(datLine.Substring(98, 32))      'check count from dat string
+                    Integer.TryParse(Trim(datLine.Substring(98, 32)), countdigit)      'check count from dat string
                     Dim optstr As String = Trim(datLine.Substring(130, 32))      'option string
 
                     Dim tmpaptStr As String = LCase(aptstr)
 
-                    ' Substring match on the apartment number. The search text is not trimmed
-                    ' here.
+                    ' Substring match on the apartment number. BuAPTFind_Click trims the search
+                    ' text before the search.
                     If tmpaptStr.IndexOf(LCase(TBAPTFind.Text)) > -1 Then
 
                         Try
                             If CInt(RetStr) >= 0 And CInt(RetStr) <= maxPointer Then
 
                                 callSetupVScrollBar.Value = CInt(RetStr)
-                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or fVXSerial.DeviceType = "VXL" Then
+                                If fVXSerial.DeviceType = "VX1" Or fVXSerial.DeviceType = "VX2" Or fVXSerial.DeviceType = "VXA" Or fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXL" Then
                                     If callSetupVScrollBar.Value > 41 Then callSetupVScrollBar.Value = 41
+                                ElseIf fVXSerial.DeviceType = "VXB" Or fVXSerial.DeviceType = "VXF" Then
+                                    If callSetupVScrollBar.Value > 20 Then callSetupVScrollBar.Value = 20
                                 ElseIf fVXSerial.DeviceType = "VX4" Or fVXSerial.DeviceType = "VXD" Or fVXSerial.DeviceType = "VXH" Or fVXSerial.DeviceType = "VXK" Or fVXSerial.DeviceType = "VXM" Then
                                     If callSetupVScrollBar.Value > 171 Then callSetupVScrollBar.Value = 171
                                 ElseIf fVXSerial.DeviceType = "VXG" Then

@@ -25,7 +25,7 @@ Partial Public Class mainForm
                 validIp = False
             End If
             Dim n As Integer = 0
-            While n <= 3
+            While validIp And n <= 3
                 If Not IsNumeric(words(n)) Then
                     validIp = False
                     Exit While
@@ -208,7 +208,12 @@ Partial Public Class mainForm
             Next
             'Test if this is the last event and if there is still more && ask for deleting
             If pendingRequests.Count = 1 Then
-                StoreEventsInXML(EventsArray)
+                Try
+                    StoreEventsInXML(EventsArray)
+                Catch ex As Exception
+                    MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                    Exit Sub
+                End Try
                 UpdateServerEventView = True
                 Select Case MessageBox.Show(RM.GetString("ClearEEEvents", culture), RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Case Windows.Forms.DialogResult.Yes

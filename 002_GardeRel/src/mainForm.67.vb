@@ -69,12 +69,14 @@ Partial Public Class mainForm
             NBUpperMemLocation = 4095
         Else
             ' Any other device type returns here before anything is sent and without a message.
+            SetSerialPort("ResetReceive")
             Exit Sub
         End If
 
 
         ' The range always covers six locations (2040 to 2045, or 4090 to 4095), so the loop runs
         ' six times. This matches the progress bar maximum of 6 set above.
+        Try
         For l = NrBytes To NBUpperMemLocation
             ' Stale bytes from an earlier exchange are dropped so that they cannot be read as the
             ' reply to this page.
@@ -122,6 +124,10 @@ Partial Public Class mainForm
             End If
 
         Next
+        Catch
+            SetSerialPort("ResetReceive")
+            Throw
+        End Try
 
         SetSerialPort("ResetReceive")
         MessageBox.Show(RM.GetString("ATsCleared", culture))
@@ -354,11 +360,19 @@ Partial Public Class mainForm
             End If
         Catch ex As Exception
             ExcelNotLoaded = True
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                Catch ex2 As Exception
+
+                End Try
+            End If
         End Try
 
         If ExcelNotLoaded Then
-            ' ".csv" is always appended, so a name chosen as "log.csv" becomes "log.csv.csv".
-            sCsvFileName += ".csv"
+            ' ".csv" is appended unless the chosen name already ends with it.
+            If Not sCsvFileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then sCsvFileName += ".csv"
             Try
                 tmpDatFile.DataFileName() = sCsvFileName
                 ' DataError is overwritten later by the result of CreateFile, where True means the
@@ -371,8 +385,8 @@ Partial Public Class mainForm
         End If
         If ExcelNotLoaded Then
 
-            ' Fields are joined with commas and no quoting. A value that contains a comma
-            ' therefore spreads over extra columns.
+            ' Fields are joined with commas. The data column can hold a name, so it is quoted
+            ' when it contains a comma (CsvField) and stays one column.
             sCsvData = RM.GetString("TheEvent", culture) & "," & _
                              RM.GetString("TheData", culture) & "," & _
                              RM.GetString("TheDate", culture) & "," & _
@@ -435,14 +449,16 @@ Partial Public Class mainForm
                     If ExcelNotLoaded Then
                         Try
                             ' A cell whose Value is Nothing throws here. The export then stops
-                            ' without a message, and no CSV file is written.
+                            ' with DatabaseError, and no CSV file is written.
                             sCsvData = Trim(datarow.Cells(0).Value.ToString) & "," & _
-                                            Trim(datarow.Cells(1).Value.ToString) & "," & _
+                                            CsvField(Trim(datarow.Cells(1).Value.ToString)) & "," & _
                                             Trim(datarow.Cells(2).Value.ToString) & "," & _
                                             Trim(datarow.Cells(3).Value.ToString)
                             tmpDatFile.AddToListFordatFile(sCsvData)
                         Catch ex As Exception
+                            MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                             ToolStripProgressBar1.Value = 0
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End Try
                     Else
@@ -457,7 +473,7 @@ Partial Public Class mainForm
                             Try
                                 ' Errors during cleanup are swallowed so that a failed close does
                                 ' not stop the exit.
-                                xlWorkBook.Close()
+                                xlWorkBook.Close(False)
                                 xlApp.Quit()
                                 releaseObject(xlApp)
                                 releaseObject(xlWorkBook)
@@ -465,7 +481,9 @@ Partial Public Class mainForm
                             Catch ex2 As Exception
 
                             End Try
+                            MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
                             ToolStripProgressBar1.Value = 0
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End Try
                     End If
@@ -478,7 +496,7 @@ Partial Public Class mainForm
             ' user sees DatabaseError and nothing is saved.
             MsgBox(RM.GetString("DatabaseError", culture), MsgBoxStyle.Information, "Fenmenex")
             Try
-                xlWorkBook.Close()
+                xlWorkBook.Close(False)
                 xlApp.Quit()
                 releaseObject(xlApp)
                 releaseObject(xlWorkBook)
@@ -487,12 +505,13 @@ Partial Public Class mainForm
 
             End Try
             ToolStripProgressBar1.Value = 0
+            Me.Cursor = Cursors.Default
             Exit Sub
         End Try
 
         If ExcelNotLoaded Then
-            ' CreateFile writes the collected lines in one go. A False return shows NoCreate, but
-            ' the final export message still follows.
+            ' CreateFile writes the collected lines in one go. A False return shows NoCreate in
+            ' place of the final export message.
             DataError = tmpDatFile.CreateFile()
             If Not DataError Then
                 MsgBox(RM.GetString("NoCreate", culture), MsgBoxStyle.Information, "Fenmenex")
@@ -501,7 +520,23 @@ Partial Public Class mainForm
         Else
             ' The workbook is saved under the chosen name exactly as typed, with no extension
             ' added here.
-            xlWorkSheet.SaveAs(sCsvFileName)
+            Try
+                xlWorkSheet.SaveAs(sCsvFileName)
+            Catch ex As Exception
+                MsgBox(RM.GetString("NoSave", culture), MsgBoxStyle.Information, "Fenmenex")
+                Try
+                    xlWorkBook.Close(False)
+                    xlApp.Quit()
+                    releaseObject(xlApp)
+                    releaseObject(xlWorkBook)
+                    releaseObject(xlWorkSheet)
+                Catch ex2 As Exception
+
+                End Try
+                ToolStripProgressBar1.Value = 0
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End Try
 
             ' The workbook is closed and Excel is quit before the COM references are released.
             xlWorkBook.Close()
@@ -512,7 +547,7 @@ Partial Public Class mainForm
         End If
         Me.Cursor = Cursors.Default
         ToolStripProgressBar1.Value = 0
-        MsgBox(RM.GetString("ExportExcel", culture) & sCsvFileName, MsgBoxStyle.Information, "Fenmenex")
+        If Not ExcelNotLoaded OrElse DataError Then MsgBox(RM.GetString("ExportExcel", culture) & sCsvFileName, MsgBoxStyle.Information, "Fenmenex")
 
     End Sub
 
