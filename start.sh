@@ -6,7 +6,7 @@
 # shows) makes the same panel also call the program's server for a remote session.
 set -e
 cd "$(dirname "$0")"
-dotnet build 002_GardeRel/src/GardeRel.vbproj -c Release -v q -nologo
+dotnet build GardeRel/src/GardeRel.vbproj -c Release -v q -nologo
 # The web service stand-in (stubs/web) on 127.0.0.1:$WEB_PORT; the program's web addresses
 # (My.Settings in GardeRel.exe.config) are pointed at it.
 dotnet build stubs/web/WebService.vbproj -c Release -v q -nologo
@@ -16,12 +16,12 @@ mono stubs/web/bin/Release/net48/WebService.exe "$WEB_PORT" "$WEB_DATA" "$WEB_UP
 WEB_PID=$!; trap 'kill $WEB_PID' EXIT
 echo "web service stand-in: 127.0.0.1:$WEB_PORT, uploads and log in $WEB_UPLOADS"
 sed -i -E "s#<value>https?://(cloud\.example|www\.google\.com|upgrade\.example|software\.example|api\.ipify\.org|ipv4\.icanhazip\.com|127\.0\.0\.1:[0-9]+)#<value>http://127.0.0.1:$WEB_PORT#" \
-  002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
+  GardeRel/src/bin/Release/net48/GardeRel.exe.config
 # All these addresses now share one loopback address, for which Mono (unlike .NET, which sets no
 # limit for loopback) keeps to 2 open connections, and the program leaves some answers open.
-grep -q connectionManagement 002_GardeRel/src/bin/Release/net48/GardeRel.exe.config || sed -i \
+grep -q connectionManagement GardeRel/src/bin/Release/net48/GardeRel.exe.config || sed -i \
   's#</configuration>#  <system.net><connectionManagement><add address="*" maxconnection="100" /></connectionManagement></system.net>\n</configuration>#' \
-  002_GardeRel/src/bin/Release/net48/GardeRel.exe.config
+  GardeRel/src/bin/Release/net48/GardeRel.exe.config
 export MONO_IOMAP=all LANG=en_GB.UTF-8
 # Mono's file dialogs open in the desktop folder and complain when it is missing.
 mkdir -p "$HOME/Desktop"
@@ -41,5 +41,5 @@ if [ "${PANEL:-1}" != 0 ]; then
   trap 'kill $WEB_PID $PANELPID $SOCAT' EXIT
   export LD_PRELOAD="$PWD/stubs/line/bin/ptyioctl.so"
 fi
-RUN="mono 002_GardeRel/src/bin/Release/net48/GardeRel.exe"
+RUN="mono GardeRel/src/bin/Release/net48/GardeRel.exe"
 if [ -z "$DISPLAY" ]; then xvfb-run -a -s "-screen 0 1400x1000x24" $RUN; else $RUN; fi
