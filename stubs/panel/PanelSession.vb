@@ -1,8 +1,8 @@
 ' Stand-in for the GSM door-entry panel's side of the program's remote server session
-' (mainForm.55.vb connectAsServer): after the SMS the panel calls the program's server over TCP,
-' names its model, asks for requests and answers each from the same PanelCore memory and
-' answers that serve the serial line. The program sends a request as "$" Base64 "$"; the panel
-' answers in bare Base64.
+' (connectAsServer in mainForm.ServerConnectAndDecode.vb): after the SMS the panel calls the
+' program's server over TCP, names its model, asks for requests and answers each from the same
+' PanelCore memory and answers that serve the serial line. The program sends a request as
+' "$" Base64 "$"; the panel answers in bare Base64.
 ' Panel.exe --server HOST:PORT [--port PATH] [--model VXE] [--memory FILE] ...
 ' (HOST:PORT: the program's LANIP and PORT; with --port the serial line runs beside it.)
 Partial Public Class PanelCore

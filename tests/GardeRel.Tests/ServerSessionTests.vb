@@ -4,7 +4,7 @@ Imports System.Threading
 Imports GardeRel
 Imports Panel
 
-' The program's remote server session (mainForm.55-66.vb): the request frames it queues, the
+' The program's remote server session (mainForm.Server*.vb): the request frames it queues, the
 ' replies it decodes, and jobs run over a session with the panel stand-in (stubs/panel).
 Public Class ServerSessionTests
 
