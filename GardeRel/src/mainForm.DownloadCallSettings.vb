@@ -418,8 +418,6 @@ Partial Public Class mainForm
         Dim DB0L As List(Of Byte) = New List(Of Byte)
         Dim ChkSumCalc As Byte
         Dim i As Integer
-        Dim Last_FileTextThing As String = ""
-        Dim ThisFileTextThing As String = ""
         Dim temp_ok As Boolean = False
         Dim FSRec As Integer = 50
         Dim CheckSumOK As Boolean
@@ -574,7 +572,6 @@ Partial Public Class mainForm
         Dim DB0L As List(Of Byte) = New List(Of Byte)
         Dim ChkSumCalc As Byte
         Dim i As Integer
-        Dim Last_FileTextThing As String = ""
         Dim temp_ok As Boolean = False
         Dim FSRec As Integer = 50
         Dim IsDB0 As Boolean = False

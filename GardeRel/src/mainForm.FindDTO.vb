@@ -3,7 +3,7 @@ Imports VX_GSM_ToolKit
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles BuFindDTOName.Click
+    Private Sub BuFindDTOName_Click(sender As System.Object, e As System.EventArgs) Handles BuFindDTOName.Click
         Dim loc As String = 0
         Dim tempDTO As String = ""
         Dim found = False
@@ -21,17 +21,17 @@ Partial Public Class mainForm
         Dim start As Integer = 550
         Dim count As Integer = 999
 
-        Dim http As String
+        Dim dtoLine As String
         ' Items 550 to 1549 hold the first list's 1000 entries. Any entry that throws is skipped
         ' and the scan goes on.
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.GetListLine(i + start)
+                dtoLine = Me.fVXDatFiles.GetListLine(i + start)
                 ' Record layout: chars 1-4 hold the slot location, 5-36 the 32-char number and
                 ' 37-52 the 16-char name. Mid is 1-based.
-                loc = Mid(http, 1, 4)
-                tempstring2 = Trim(Mid(http, 5, 32))
-                tempDTO = Trim(Mid(http, 37, 16))
+                loc = Mid(dtoLine, 1, 4)
+                tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                tempDTO = Trim(Mid(dtoLine, 37, 16))
                 If tempDTO.Length >= TBFindDTOName.Text.Length Then
 
                     ' Suffix match: Mid starts at Length - searchLength + 1, so the name "FRONT
@@ -74,11 +74,11 @@ foundEND:
             ' earlier substring match.
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.GetListLine(i + start)
+                    dtoLine = Me.fVXDatFiles.GetListLine(i + start)
 
-                    loc = Mid(http, 1, 4)
-                    tempstring2 = Trim(Mid(http, 5, 32))
-                    tempDTO = Trim(Mid(http, 37, 16))
+                    loc = Mid(dtoLine, 1, 4)
+                    tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                    tempDTO = Trim(Mid(dtoLine, 37, 16))
 
                     tempstring2 = tempDTO.ToLower
                     ' String.IndexOf is case-sensitive and is not affected by Option Compare Text,
@@ -139,13 +139,13 @@ foundEND:
             Or Me.fVXSerial.DeviceType = "VXN" _
             Or Me.fVXSerial.DeviceType = "VXO" Then
 
-            Dim http As String
+            Dim dtoLine As String
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.GetListLine(i + start)
-                    loc = Mid(http, 1, 4)
-                    tempstring2 = Trim(Mid(http, 5, 32))
-                    tempDTO = Trim(Mid(http, 37, 16))
+                    dtoLine = Me.fVXDatFiles.GetListLine(i + start)
+                    loc = Mid(dtoLine, 1, 4)
+                    tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                    tempDTO = Trim(Mid(dtoLine, 37, 16))
                     If tempstring2.Length >= TBFindDTO.Text.Length Then
 
                         ' Option Compare Text makes this = comparison case-insensitive. Entering
@@ -185,14 +185,14 @@ foundEND:
             start = 4800 'sets
             count = 31
 
-            Dim http2 As String
+            Dim setLine As String
             For i = 0 To count
                 Try
-                    http2 = Me.fVXDatFiles.GetListLine(i + start)
-                    loc = Mid(http2, 1, 4)
+                    setLine = Me.fVXDatFiles.GetListLine(i + start)
+                    loc = Mid(setLine, 1, 4)
                     ' Only the 32-char field after the location is compared here. The name field
                     ' is not read for sets.
-                    tempstring2 = Trim(Mid(http2, 5, 32))
+                    tempstring2 = Trim(Mid(setLine, 5, 32))
                     If tempstring2.Length >= TBFindDTO.Text.Length Then
 
                         If Trim(TBFindDTO.Text) = Trim(Mid(tempstring2, tempstring2.Length - TBFindDTO.Text.Length + 1, tempstring2.Length + 1)) Then
@@ -247,13 +247,13 @@ foundEND2:
         Dim start As Integer = 1550
         Dim count As Integer = 999
 
-        Dim http As String
+        Dim dtoLine As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.GetListLine(i + start)
-                loc = Mid(http, 1, 4)
-                tempstring2 = Trim(Mid(http, 5, 32))
-                tempDTO = Trim(Mid(http, 37, 16))
+                dtoLine = Me.fVXDatFiles.GetListLine(i + start)
+                loc = Mid(dtoLine, 1, 4)
+                tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                tempDTO = Trim(Mid(dtoLine, 37, 16))
                 If tempDTO.Length >= TBFindDTO2Name.Text.Length Then
 
                     ' Same suffix rule as the first list's name search, applied to the second
@@ -287,11 +287,11 @@ foundEND2:
         Else
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.GetListLine(i + start)
+                    dtoLine = Me.fVXDatFiles.GetListLine(i + start)
 
-                    loc = Mid(http, 1, 4)
-                    tempstring2 = Trim(Mid(http, 5, 32))
-                    tempDTO = Trim(Mid(http, 37, 16))
+                    loc = Mid(dtoLine, 1, 4)
+                    tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                    tempDTO = Trim(Mid(dtoLine, 37, 16))
 
                     tempstring2 = tempDTO.ToLower
                     ' Lowered on both sides because IndexOf ignores Option Compare Text.
@@ -340,13 +340,13 @@ foundEND2:
         Dim start As Integer = 1550
         Dim count As Integer = 999
 
-        Dim http As String
+        Dim dtoLine As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.GetListLine(i + start)
-                loc = Mid(http, 1, 4)
-                tempstring2 = Trim(Mid(http, 5, 32))
-                tempDTO = Trim(Mid(http, 37, 16))
+                dtoLine = Me.fVXDatFiles.GetListLine(i + start)
+                loc = Mid(dtoLine, 1, 4)
+                tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                tempDTO = Trim(Mid(dtoLine, 37, 16))
                 ' This is a suffix match on the number field of the second list, as in the first
                 ' list's number search.
                 If tempstring2.Length >= TBFindDTO2.Text.Length Then
@@ -400,13 +400,13 @@ foundEND:
         Dim start As Integer = 2550
         Dim count As Integer = 999
 
-        Dim http As String
+        Dim dtoLine As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.GetListLine(i + start)
-                loc = Mid(http, 1, 4)
-                tempstring2 = Trim(Mid(http, 5, 32))
-                tempDTO = Trim(Mid(http, 37, 16))
+                dtoLine = Me.fVXDatFiles.GetListLine(i + start)
+                loc = Mid(dtoLine, 1, 4)
+                tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                tempDTO = Trim(Mid(dtoLine, 37, 16))
                 If tempDTO.Length >= TBFindDTO3Name.Text.Length Then
 
                     ' Same suffix rule as the first list's name search, applied to the third list.
@@ -439,11 +439,11 @@ foundEND3:
         Else
             For i = 0 To count
                 Try
-                    http = Me.fVXDatFiles.GetListLine(i + start)
+                    dtoLine = Me.fVXDatFiles.GetListLine(i + start)
 
-                    loc = Mid(http, 1, 4)
-                    tempstring2 = Trim(Mid(http, 5, 32))
-                    tempDTO = Trim(Mid(http, 37, 16))
+                    loc = Mid(dtoLine, 1, 4)
+                    tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                    tempDTO = Trim(Mid(dtoLine, 37, 16))
 
                     tempstring2 = tempDTO.ToLower
                     ' Lowered on both sides because IndexOf ignores Option Compare Text.
@@ -492,13 +492,13 @@ foundEND3:
         Dim start As Integer = 2550
         Dim count As Integer = 999
 
-        Dim http As String
+        Dim dtoLine As String
         For i = 0 To count
             Try
-                http = Me.fVXDatFiles.GetListLine(i + start)
-                loc = Mid(http, 1, 4)
-                tempstring2 = Trim(Mid(http, 5, 32))
-                tempDTO = Trim(Mid(http, 37, 16))
+                dtoLine = Me.fVXDatFiles.GetListLine(i + start)
+                loc = Mid(dtoLine, 1, 4)
+                tempstring2 = Trim(Mid(dtoLine, 5, 32))
+                tempDTO = Trim(Mid(dtoLine, 37, 16))
                 ' This is a suffix match on the number field of the third list, as in the first
                 ' list's number search.
                 If tempstring2.Length >= TBFindDTO3.Text.Length Then

@@ -3,7 +3,7 @@ Imports VB = Microsoft.VisualBasic
 Imports Newtonsoft.Json
 Imports System
 Imports System.Threading
-Imports HID
+Imports HIDLibrary
 Imports System.IO.Ports
 Imports System.Collections.Generic
 Imports System.Text
@@ -18,7 +18,7 @@ Partial Public Class mainForm
 #Region "Form Helper Subs"
 
     Private Sub UpdateRecentList(ByVal LatestOpen As String)
-        Dim MooSuccess As Boolean
+        Dim fileCreated As Boolean
         Dim Recent(4) As String
         Dim JC As Integer
         Dim NotDone As Boolean
@@ -139,7 +139,7 @@ Partial Public Class mainForm
             OpenRecentToolStripMenuItem.Enabled = True
         End If
 
-        MooSuccess = fVXSettings.CreateFile()
+        fileCreated = fVXSettings.CreateFile()
 
     End Sub
 

@@ -124,7 +124,7 @@ Partial Public Class mainForm
             cmd = ConvertToBase64("W"c, sAddress, 1I, 16I, data, False)
             pendingRequests.Add(cmd)
         ElseIf fVXSerial.DeviceType = "VXI" Or fVXSerial.DeviceType = "VXN" Then '4 to 8 Relays
-            Dim boolTODO As Boolean = False
+            Dim lastCardAlone As Boolean = False
             Dim cardChunk = 3
             Dim relaysPerCard = 4
             address = 50 + RangeFrom
@@ -134,7 +134,7 @@ Partial Public Class mainForm
             RangeFrom = RangeFrom * relaysPerCard
             If ((RangeTo - RangeFrom) \ relaysPerCard) Mod 2 = 0 Then
                 RangeTo -= 1
-                boolTODO = True
+                lastCardAlone = True
             End If
             ' Each pass packs two consecutive cards, 4 records each, into one 128-byte write
             ' starting at record i. address moves by 2 per pass, so it stays at 50 + i / 4.
@@ -164,7 +164,7 @@ Partial Public Class mainForm
 
             ' The trimmed record is sent on its own as a 4-record, 64-byte write at RangeTo + 1,
             ' using the address the loop left behind.
-            If boolTODO Then
+            If lastCardAlone Then
                 data = New Byte(63) {}                             'Will hold values to send
                 ndx = 0
 
@@ -179,7 +179,7 @@ Partial Public Class mainForm
             End If
 
         ElseIf fVXSerial.DeviceType = "VXJ" Or fVXSerial.DeviceType = "VXO" Then '12 to 18 Relays
-            Dim boolTODO As Boolean = False
+            Dim lastCardAlone As Boolean = False
             Dim cardChunk = 2
             Dim relaysPerCard = 3
             address = 50 + RangeFrom
@@ -187,7 +187,7 @@ Partial Public Class mainForm
             RangeFrom = RangeFrom * relaysPerCard
             If ((RangeTo - RangeFrom) \ relaysPerCard) Mod 2 = 0 Then
                 RangeTo -= 1
-                boolTODO = True
+                lastCardAlone = True
             End If
             ' This is the same pairing as the 4-relay models with 3 records per card. Each pass
             ' writes 6 records (96 bytes) for cards address and address + 1, and i moves by 6.
@@ -214,7 +214,7 @@ Partial Public Class mainForm
             Next
 
             ' The trimmed record is sent on its own as a 3-record, 48-byte write at RangeTo + 1.
-            If boolTODO Then
+            If lastCardAlone Then
                 data = New Byte(47) {}                             'Will hold values to send
                 ndx = 0
 

@@ -59,9 +59,9 @@ Partial Public Class mainForm
         ' it, and the next accepted event clears it when it writes the deferred row.
         Dim EntranceEvent As Boolean = False
         Dim EventFound As Boolean = False
-        ' ResultCount is a colour class for the row, not a count. It is never reset between
-        ' events, so a branch that does not set it leaves the row coloured like the one before it.
-        Dim ResultCount As Integer = 0
+        ' rowColourClass is never reset between events, so a branch that does not set it leaves the
+        ' row coloured like the one before it.
+        Dim rowColourClass As Integer = 0
         Dim TempItem As Integer
         Dim TeleNo As Integer
         Dim FobOffset As Integer
@@ -225,7 +225,7 @@ Partial Public Class mainForm
                             If (EntranceEvent = True) And (Not Trim(sevName) = "3") Then
                                 alphaEventData = sevName
                                 sevName = RM.GetString("OutsideTBDTO", culture)
-                                ResultCount = 10
+                                rowColourClass = 10
                                 ' The pending row is named from the 27 event's saved DATA: record
                                 ' outsidetbValue + CodeDataOffset, characters 37 to 52. For
                                 ' example, saved DATA 7 on a premiumModel type reads record 557.
@@ -246,9 +246,9 @@ Partial Public Class mainForm
 
                                 EventList.Add(EventArray)
 
-                                ' This table is only ever reached with ResultCount 10, set just
+                                ' This table is only ever reached with rowColourClass 10, set just
                                 ' above, so only its Salmon entry is used.
-                                Select Case ResultCount
+                                Select Case rowColourClass
                                     Case 0
                                         ' Rows.Count - 2 is the row just added while the grid
                                         ' shows its trailing new-record row (AllowUserToAddRows
@@ -298,7 +298,7 @@ Partial Public Class mainForm
 
 
                                 sevName = RM.GetString("OutsideTBCall", culture)
-                                ResultCount = 10
+                                rowColourClass = 10
                                 sevData = outsidetbValue
                                 outsidetbDate = outsidetbValue1
                                 ' For example, saved DATA 4 on a type outside premiumModel reads
@@ -324,7 +324,7 @@ Partial Public Class mainForm
 
                                 ' Each case turns the code and its DATA into the row text
                                 ' (sevName), the detail column (sevData) and a colour class
-                                ' (ResultCount). For a code with no case here, or a branch that
+                                ' (rowColourClass). For a code with no case here, or a branch that
                                 ' sets none of these, the row shows the raw code and DATA text
                                 ' with the colour class of the previous row. Option Compare Text
                                 ' governs these string comparisons.
@@ -337,321 +337,321 @@ Partial Public Class mainForm
                                     Case "0"
                                         If outsidetbDate = "157" Then
                                             sevName = "2818 Input 8 triggered"
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "156" Then
                                             sevName = "2818 Input 7 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "155" Then
                                             sevName = "2818 Input 6 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "154" Then
                                             sevName = "2818 Input 5 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "153" Then
                                             sevName = "2818 Input 4 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "152" Then
                                             sevName = "2818 Input 3 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "151" Then
                                             sevName = "2818 Input 2 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "150" Then
                                             sevName = "2818 Input 1 triggered"
 
-                                            ResultCount = 14
+                                            rowColourClass = 14
 
                                         ElseIf outsidetbDate = "112" Then
                                             sevName = "Motor failure"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "111" Then
                                             sevName = "Rotary encoder 2 fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "110" Then
                                             sevName = "Cycles alarm"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "109" Then
                                             sevName = "Limit switch fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "108" Then
                                             sevName = "Stop fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "107" Then
                                             sevName = "Potentiomter fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "106" Then
                                             sevName = "Safety edge fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "105" Then
                                             sevName = "Report collision"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "104" Then
                                             sevName = "Photocell in opening fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "103" Then
                                             sevName = "Photocell in closing fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "102" Then
                                             sevName = "Inverter 2 fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "101" Then
                                             sevName = "Intverter 1 fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "100" Then
                                             sevName = "CMIS fault"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "61" Then
                                             sevName = "SIM, network or hardware error detected"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "60" Then
                                             sevName = "Error returned from modem"
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "31" Then
                                             sevName = "GSM (2G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "32" Then
                                             sevName = "GPRS"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "33" Then
                                             sevName = "EDGE"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "34" Then
                                             sevName = "WCDMA (3G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "35" Then
                                             sevName = "HSDPA (3G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "36" Then
                                             sevName = "HSUPA (3G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "37" Then
                                             sevName = "HSPA (3G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "38" Then
                                             sevName = "LTE (4G)"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "39" Then
                                             sevName = "TDS-CDMA"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "40" Then
                                             sevName = "TDS-HSDPA"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "41" Then
                                             sevName = "TDS-HSUPA"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "42" Then
                                             sevName = "TDS-HSPA"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "43" Then
                                             sevName = "CDMA"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "44" Then
                                             sevName = "EVDO"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "45" Then
                                             sevName = "HYBRID 1"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "46" Then
                                             sevName = "1XLTE"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "53" Then
                                             sevName = "EHRPD"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "54" Then
                                             sevName = "HYBRID"
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "22" Then
                                             sevName = RM.GetString("CON4G", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "21" Then
                                             sevName = RM.GetString("CON3G", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "20" Then
                                             sevName = RM.GetString("CON2G", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "19" Then
                                             sevName = RM.GetString("Registered", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "18" Then
                                             sevName = RM.GetString("NoService", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "17" Then
                                             sevName = RM.GetString("ServerDis", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "16" Then
                                             sevName = RM.GetString("ServerCon", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "15" Then
                                             sevName = RM.GetString("ServerConReq", culture)
 
-                                            ResultCount = 13
+                                            rowColourClass = 13
 
                                         ElseIf outsidetbDate = "14" Then
                                             sevName = RM.GetString("SMSFail", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "13" Then
                                             sevName = RM.GetString("SMSSent", culture)
 
-                                            ResultCount = 12
+                                            rowColourClass = 12
 
                                         ElseIf outsidetbDate = "12" Then
                                             sevName = RM.GetString("SMSRec", culture)
 
-                                            ResultCount = 12
+                                            rowColourClass = 12
 
                                         ElseIf outsidetbDate = "11" Then
                                             sevName = RM.GetString("BusFail", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "10" Then
                                             sevName = RM.GetString("HttpError", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "9" Then
                                             sevName = RM.GetString("LongTimerReset", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "8" Then
                                             sevName = RM.GetString("SettingsError", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "7" Then
                                             sevName = RM.GetString("ManualReset", culture)
 
-                                            ResultCount = 10
+                                            rowColourClass = 10
 
                                         ElseIf outsidetbDate = "6" Then
                                             sevName = RM.GetString("NightlyReset", culture)
 
-                                            ResultCount = 10
+                                            rowColourClass = 10
 
                                         ElseIf outsidetbDate = "5" Then
                                             sevName = RM.GetString("NoCarrier", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "4" Then
                                             sevName = RM.GetString("NotregisteredReset", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "3" Then
                                             sevName = RM.GetString("ResetEvent", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "2" Then
                                             sevName = RM.GetString("TimeoutReset", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         ElseIf outsidetbDate = "1" Then
                                             sevName = RM.GetString("PowerOn", culture)
 
-                                            ResultCount = 0
+                                            rowColourClass = 0
 
                                         Else
                                             sevName = "General event"
-                                            ResultCount = 100
+                                            rowColourClass = 100
                                         End If
                                         ' Every code 0 row has an empty detail. The three flags a
                                         ' later 27 reads are cleared here, so the 27 cannot name a
@@ -663,7 +663,7 @@ Partial Public Class mainForm
 
                                     Case "1"
                                         sevName = RM.GetString("FobGranted", culture)
-                                        ResultCount = 1
+                                        rowColourClass = 1
 
                                         ' TempItem keeps the fob number because sevData is
                                         ' replaced by the fob's name on the next step, and the
@@ -691,7 +691,7 @@ Partial Public Class mainForm
 
                                     Case "2"
                                         sevName = RM.GetString("FobDenied", culture)
-                                        ResultCount = 0
+                                        rowColourClass = 0
                                         outsidetbValue = sevData
                                         outsidetbValue1 = outsidetbDate
                                         If IsNumeric(sevData) Then
@@ -723,7 +723,7 @@ Partial Public Class mainForm
 
                                     Case "3"
                                         sevName = RM.GetString("CallingEvent", culture)
-                                        ResultCount = 2
+                                        rowColourClass = 2
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
@@ -784,7 +784,7 @@ Partial Public Class mainForm
 
                                     Case "4"
                                         sevName = RM.GetString("BusyEvent", culture)
-                                        ResultCount = 0
+                                        rowColourClass = 0
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
@@ -830,7 +830,7 @@ Partial Public Class mainForm
                                         outsidetbcall = False
                                         outsidetbdto = False
                                         sevName = RM.GetString("NoAnswerEvent", culture)
-                                        ResultCount = 3
+                                        rowColourClass = 3
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -872,7 +872,7 @@ Partial Public Class mainForm
                                         outsidetbcall = False
                                         outsidetbdto = False
                                         sevName = RM.GetString("EngagedEvent", culture)
-                                        ResultCount = 3
+                                        rowColourClass = 3
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -911,7 +911,7 @@ Partial Public Class mainForm
                                         End If
                                     Case "7"
                                         sevName = RM.GetString("SpeakEvent", culture)
-                                        ResultCount = 4
+                                        rowColourClass = 4
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -968,7 +968,7 @@ Partial Public Class mainForm
                                                 sevName = outsidetbName & RM.GetString("DoorOpenEvent1", culture)
                                             End If
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -1009,14 +1009,14 @@ Partial Public Class mainForm
 
                                     Case "9"
                                         sevName = RM.GetString("EndEvent", culture)
-                                        ResultCount = 5
+                                        rowColourClass = 5
                                         sevData = ""
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
                                     Case "10"
                                         sevName = RM.GetString("DivertingEvent", culture)
-                                        ResultCount = 2
+                                        rowColourClass = 2
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
 
                                             If CInt(sevData) > 0 Then
@@ -1071,7 +1071,7 @@ Partial Public Class mainForm
                                                 sevName = RM.GetString("DTOEvent1", culture) & outsidetbName
                                             End If
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
@@ -1138,7 +1138,7 @@ Partial Public Class mainForm
                                         End If
                                     Case "12"
                                         sevName = RM.GetString("DialInEvent", culture)
-                                        ResultCount = 6
+                                        rowColourClass = 6
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -1206,11 +1206,11 @@ Partial Public Class mainForm
                                         End If
                                     Case "13"
                                         sevName = RM.GetString("DialInCode", culture)
-                                        ResultCount = 6
+                                        rowColourClass = 6
                                         sevData = ""
                                     Case "14"
                                         sevName = RM.GetString("EntranceEvent", culture)
-                                        ResultCount = 2
+                                        rowColourClass = 2
                                         ' When DATA is not a number, the empty Catch leaves
                                         ' the door name empty, so the raw DATA text is shown.
                                         Try
@@ -1228,7 +1228,7 @@ Partial Public Class mainForm
                                         SearchFoundEntry = False
                                     Case "15"
                                         sevName = RM.GetString("CallCancelled", culture)
-                                        ResultCount = 5
+                                        rowColourClass = 5
                                         sevData = ""
                                     Case "16"
                                         outsidetbName = Trim(Mid(fVXDatFiles(3800), 21, 20))
@@ -1237,7 +1237,7 @@ Partial Public Class mainForm
                                         Else
                                             sevName = outsidetbName & RM.GetString("RelayLatchedCall1", culture)
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -1290,7 +1290,7 @@ Partial Public Class mainForm
                                         Else
                                             sevName = outsidetbName & RM.GetString("Aux1Call1", culture)
                                         End If
-                                        ResultCount = 7
+                                        rowColourClass = 7
                                         If (fVXSerial.DeviceType = "VX4") Or (fVXSerial.DeviceType = "VX6") Or (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
@@ -1353,7 +1353,7 @@ Partial Public Class mainForm
                                         Else
                                             sevName = RM.GetString("PTE", culture) & " - " & outsidetbName
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         sevData = ""
                                     Case "19"
                                         If (fVXSerial.DeviceType = "VXH") Or (fVXSerial.DeviceType = "VXK") Or (fVXSerial.DeviceType = "VXM") Then
@@ -1377,7 +1377,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevData = outsidetbName
                                             End If
-                                            ResultCount = 7
+                                            rowColourClass = 7
                                         ElseIf fVXSerial.DeviceType = "VXR" Then
                                             If sevData = "1" Or sevData = "2" Then
                                                 sevName = RM.GetString("AuxIn", culture) & "(" & sevData & ")"
@@ -1385,11 +1385,11 @@ Partial Public Class mainForm
                                                 sevName = RM.GetString("AuxIn", culture)
                                             End If
 
-                                            ResultCount = 9
+                                            rowColourClass = 9
                                             sevData = ""
                                         Else
                                             sevName = RM.GetString("AuxIn", culture)
-                                            ResultCount = 9
+                                            rowColourClass = 9
                                             sevData = ""
                                         End If
 
@@ -1467,7 +1467,7 @@ Partial Public Class mainForm
                                             End If
                                         End If
 
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                     Case "21"
                                         ' The DATA text picks the output and action. 6 and 5 use
                                         ' the name at characters 61 to 80 with class 8. 4 and 3
@@ -1481,7 +1481,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux2UnlatchSMS21", culture)
                                             End If
-                                            ResultCount = 8
+                                            rowColourClass = 8
                                             sevData = ""
                                         ElseIf outsidetbDate = "5" Then
                                             outsidetbName = Trim(Mid(fVXDatFiles(3800), 61, 20))
@@ -1490,7 +1490,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux2LatchSMS21", culture)
                                             End If
-                                            ResultCount = 8
+                                            rowColourClass = 8
                                             sevData = ""
                                         ElseIf outsidetbDate = "4" Then
                                             outsidetbName = Trim(Mid(fVXDatFiles(3800), 41, 20))
@@ -1499,7 +1499,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux1UnlatchSMS1", culture)
                                             End If
-                                            ResultCount = 7
+                                            rowColourClass = 7
                                             sevData = ""
                                         ElseIf outsidetbDate = "3" Then
                                             outsidetbName = Trim(Mid(fVXDatFiles(3800), 41, 20))
@@ -1508,7 +1508,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux1LatchSMS1", culture)
                                             End If
-                                            ResultCount = 7
+                                            rowColourClass = 7
                                             sevData = ""
                                         ElseIf outsidetbDate = "2" Then
                                             outsidetbName = Trim(Mid(fVXDatFiles(3800), 61, 20))
@@ -1517,7 +1517,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux2SMS1", culture)
                                             End If
-                                            ResultCount = 8
+                                            rowColourClass = 8
                                             sevData = ""
                                         Else
                                             If IsNumeric(outsidetbDate) Then
@@ -1553,7 +1553,7 @@ Partial Public Class mainForm
                                                     sevData = ""
                                                 End If
                                             End If
-                                            ResultCount = 7
+                                            rowColourClass = 7
                                         End If
                                     Case "22"
                                         If (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Then
@@ -1563,7 +1563,7 @@ Partial Public Class mainForm
                                             Else
                                                 sevName = outsidetbName & RM.GetString("Aux2Call1", culture)
                                             End If
-                                            ResultCount = 7
+                                            rowColourClass = 7
                                             If CInt(sevData) > 0 Then
                                                 If CInt(sevData) > 50 Then
                                                     outsidetbName = Trim(Mid(fVXDatFiles(CInt(sevData - 50) + CodeNoOffset), 75, 16))
@@ -1629,12 +1629,12 @@ Partial Public Class mainForm
                                             Else
                                                 ' Outside the listed types, only an event with empty
                                                 ' DATA gets a text here. Otherwise the raw code
-                                                ' stays as the row text, and ResultCount keeps the
+                                                ' stays as the row text, and rowColourClass keeps the
                                                 ' previous row's class. The same holds for the last
                                                 ' branches of cases 25, 26 and 28.
                                                 If outsidetbDate = "" Then
                                                     sevName = RM.GetString("Aux2SMS", culture)
-                                                    ResultCount = 8
+                                                    rowColourClass = 8
                                                     sevData = ""
                                                 End If
                                             End If
@@ -1646,7 +1646,7 @@ Partial Public Class mainForm
                                         Else
                                             sevName = RM.GetString("DTOEvent1", culture) & outsidetbName
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
@@ -1658,7 +1658,7 @@ Partial Public Class mainForm
                                         End If
                                         If outsidetbDate = "" Then
                                             sevName = RM.GetString("RelayLatchSMS", culture)
-                                            ResultCount = 1
+                                            rowColourClass = 1
                                             sevData = ""
                                         End If
                                     Case "24"
@@ -1668,7 +1668,7 @@ Partial Public Class mainForm
                                         Else
                                             sevName = RM.GetString("DTOEvent1", culture) & outsidetbName
                                         End If
-                                        ResultCount = 1
+                                        rowColourClass = 1
                                         ConstEntryEvent = False
                                         outsidetbcall = False
                                         outsidetbdto = False
@@ -1680,13 +1680,13 @@ Partial Public Class mainForm
                                         End If
                                         If outsidetbDate = "" Then
                                             sevName = RM.GetString("RelayUnlatchSMS", culture)
-                                            ResultCount = 1
+                                            rowColourClass = 1
                                             sevData = ""
                                         End If
                                     Case "25"
                                         If (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXG") Or (fVXSerial.DeviceType = "VXH") Or (fVXSerial.DeviceType = "VXI") Or (fVXSerial.DeviceType = "VXJ") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXK") Or (fVXSerial.DeviceType = "VXM") Or (fVXSerial.DeviceType = "VXN") Or (fVXSerial.DeviceType = "VXO") Or (fVXSerial.DeviceType = "VXR") Then
                                             sevName = RM.GetString("SMSUSER", culture)
-                                            ResultCount = 1
+                                            rowColourClass = 1
                                             ' Names the SMS user from record DATA +
                                             ' ConstUsersOffset, characters 13 to 28. It also sets
                                             ' outsidetbdto, so a following 27 names its user the
@@ -1703,7 +1703,7 @@ Partial Public Class mainForm
                                         Else
                                             If outsidetbDate = "" Then
                                                 sevName = RM.GetString("Aux1LatchSMS", culture)
-                                                ResultCount = 7
+                                                rowColourClass = 7
                                                 sevData = ""
                                             End If
                                         End If
@@ -1751,12 +1751,12 @@ Partial Public Class mainForm
                                                 sevName = RM.GetString("FreeAccessEnd", culture)
                                                 sevData = "TB=" & TempItem.ToString
                                             End If
-                                            ResultCount = 11
+                                            rowColourClass = 11
                                         Else
 
                                             If outsidetbDate = "" Then
                                                 sevName = RM.GetString("Aux1UnlatchSMS", culture)
-                                                ResultCount = 7
+                                                rowColourClass = 7
                                                 sevData = ""
                                             End If
 
@@ -1765,7 +1765,7 @@ Partial Public Class mainForm
                                     Case "27"
                                         If (fVXSerial.DeviceType = "VXA") Or (fVXSerial.DeviceType = "VXB") Or (fVXSerial.DeviceType = "VXC") Or (fVXSerial.DeviceType = "VXD") Or (fVXSerial.DeviceType = "VXE") Or (fVXSerial.DeviceType = "VXF") Or (fVXSerial.DeviceType = "VXG") Or (fVXSerial.DeviceType = "VXI") Or (fVXSerial.DeviceType = "VXJ") Or (fVXSerial.DeviceType = "VXH") Or (fVXSerial.DeviceType = "VXL") Or (fVXSerial.DeviceType = "VXR") Or (fVXSerial.DeviceType = "VXN") Or (fVXSerial.DeviceType = "VXO") Or (fVXSerial.DeviceType = "VXK") Or (fVXSerial.DeviceType = "VXM") Then
                                             sevName = RM.GetString("OutsideTB", culture)
-                                            ResultCount = 10
+                                            rowColourClass = 10
                                             ' How a 27 is named depends on the flags left by the
                                             ' most recent case that set or cleared them. After a
                                             ' denied fob (code 2), the lookup goes through
@@ -1802,13 +1802,13 @@ Partial Public Class mainForm
                                             outsidetbdto = False
                                         Else
                                             sevName = RM.GetString("Aux2LatchSMS", culture)
-                                            ResultCount = 8
+                                            rowColourClass = 8
                                             sevData = ""
                                         End If
                                     Case "28"
                                         If (fVXSerial.DeviceType = "VXD") Or (fVXSerial.DeviceType = "VXH") Or (fVXSerial.DeviceType = "VXK") Or (fVXSerial.DeviceType = "VXM") Then
                                             sevName = RM.GetString("DoorOpened", culture)
-                                            ResultCount = 0
+                                            rowColourClass = 0
                                             ' On these types a door number is added to 3800: door
                                             ' 1 reads record 3801, with the name at characters 1
                                             ' to 20.
@@ -1822,14 +1822,14 @@ Partial Public Class mainForm
                                         Else
                                             If outsidetbDate = "" Then
                                                 sevName = RM.GetString("Aux2UnlatchSMS", culture)
-                                                ResultCount = 8
+                                                rowColourClass = 8
                                                 sevData = ""
                                             End If
                                         End If
 
                                     Case "29"
                                         sevName = RM.GetString("AlarmFromApt", culture)
-                                        ResultCount = 0
+                                        rowColourClass = 0
                                         sevData = RM.GetString("PhoneID", culture) & sevData
                                         SearchFoundEntry = False
                                     Case "30"
@@ -1843,13 +1843,13 @@ Partial Public Class mainForm
                                             ' ConstUsersOffset, characters 13 to 28.
                                             If CInt(sevData) > 399 Then
                                                 sevName = RM.GetString("TempCodeGranted", culture)
-                                                ResultCount = 1
+                                                rowColourClass = 1
                                                 sevData = (CInt(sevData) - 400).ToString
                                                 outsidetbDate = sevData
                                                 sevData = RM.GetString("Location", culture) & " " & outsidetbDate
                                             Else
                                                 sevName = RM.GetString("CodeGranted", culture)
-                                                ResultCount = 1
+                                                rowColourClass = 1
                                                 sevData = Trim(Mid(fVXDatFiles(CInt(sevData) + ConstUsersOffset), 13, 16))
                                                 If Trim(sevData) = "" Then
                                                     sevData = RM.GetString("Location", culture) & " " & outsidetbDate
@@ -1857,7 +1857,7 @@ Partial Public Class mainForm
                                             End If
                                         Else
                                             sevName = RM.GetString("CodeGranted", culture)
-                                            ResultCount = 1
+                                            rowColourClass = 1
                                             ' The text "1001" is matched before any lookup and
                                             ' shown as the trade code.
                                             If sevData = "1001" Then
@@ -1880,7 +1880,7 @@ Partial Public Class mainForm
                                         End If
                                     Case "31"
                                         sevName = RM.GetString("CodeDenied", culture)
-                                        ResultCount = 0
+                                        rowColourClass = 0
                                         ConstEntryEvent = False
                                         ' Unlike case 2, this sets outsidetbcall, so a following
                                         ' 27 names its user through ConstUsersOffset rather than
@@ -1927,7 +1927,7 @@ Partial Public Class mainForm
                                 ' is used for code 27 rows and for manual and nightly resets. 13
                                 ' is used for network and server state, and 14 for input triggers.
                                 ' 100, from "General event", falls through to White.
-                                Select Case ResultCount
+                                Select Case rowColourClass
                                     Case 0
                                         DataGridView1.Rows(DataGridView1.Rows.Count - 2).DefaultCellStyle.BackColor = Color.Red
                                     Case 1
