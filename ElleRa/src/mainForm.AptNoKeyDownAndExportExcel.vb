@@ -11,7 +11,7 @@ Partial Public Class mainForm
 
 #Region " TBAptNo_KeyDown even handler "
 
-    Private Sub TBAptNo0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub openTeleNoTextBox0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Down Then
             ' Rows are told apart by the control's Name string, so renaming any of these text
             ' boxes silently drops it from arrow-key movement.

@@ -718,7 +718,7 @@ Partial Public Class Testfrm
     ''' The port is closed before BaudRate is changed. Errors from both steps are ignored, so the
     ''' connect attempt runs even if they failed. The port is left at 19200 afterwards.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestConnect485.Click
+    Private Sub TestConnect485_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestConnect485.Click
 
         'disables the serial port
         Try

@@ -2,7 +2,6 @@ Option Compare Text
 Imports System.IO.Ports
 Imports System.Threading
 Imports System.Text
-Imports HID_Libray
 Imports HIDLibrary
 Imports Newtonsoft.Json
 Partial Public Class Testfrm
@@ -507,7 +506,7 @@ Partial Public Class Testfrm
             tVXSerial.OnlineStatus = False
         End Try
     End Sub
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ISDProgCB.CheckedChanged
+    Private Sub ISDProgCB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ISDProgCB.CheckedChanged
 
         Dim tries As Integer = 3
         ' Diagnostic mode is left first, so the mode command is not sent while the unit is in

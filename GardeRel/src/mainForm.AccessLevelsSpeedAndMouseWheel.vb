@@ -203,7 +203,7 @@ Partial Public Class mainForm
         End If
     End Sub
 
-    Private Sub TESThttpsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles datCloudMenuItem.Click
+    Private Sub datCloudMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles datCloudMenuItem.Click
         Dim IsConnected As Boolean
         Dim datCloudInst As datToCloud
 
@@ -305,7 +305,7 @@ Partial Public Class mainForm
         End If
     End Sub
 
-    Private Sub GroupBox6_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GBTempDTOs.MouseWheel
+    Private Sub GBTempDTOs_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GBTempDTOs.MouseWheel
         Dim eh As System.Windows.Forms.HandledMouseEventArgs = e
         eh.Handled = True
 

@@ -36,7 +36,7 @@ Partial Public Class mainForm
     Dim LastProxReadUser As String
     Dim LastproxReadSite As String
 
-    Private Sub TBAptNo03_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles openTeleNo3TextBox0.KeyDown, openName3TextBox0.KeyDown, openName3TextBox9.KeyDown, openTeleNo3TextBox1.KeyDown, openTeleNo3TextBox9.KeyDown, openName3TextBox1.KeyDown, openName3TextBox8.KeyDown, openTeleNo3TextBox2.KeyDown, openTeleNo3TextBox8.KeyDown, openName3TextBox2.KeyDown, openName3TextBox7.KeyDown, openTeleNo3TextBox3.KeyDown, openTeleNo3TextBox7.KeyDown, openName3TextBox3.KeyDown, openName3TextBox6.KeyDown, openTeleNo3TextBox4.KeyDown, openTeleNo3TextBox6.KeyDown, openName3TextBox4.KeyDown, openName3TextBox5.KeyDown, openTeleNo3TextBox5.KeyDown
+    Private Sub openTeleNo3TextBox0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles openTeleNo3TextBox0.KeyDown, openName3TextBox0.KeyDown, openName3TextBox9.KeyDown, openTeleNo3TextBox1.KeyDown, openTeleNo3TextBox9.KeyDown, openName3TextBox1.KeyDown, openName3TextBox8.KeyDown, openTeleNo3TextBox2.KeyDown, openTeleNo3TextBox8.KeyDown, openName3TextBox2.KeyDown, openName3TextBox7.KeyDown, openTeleNo3TextBox3.KeyDown, openTeleNo3TextBox7.KeyDown, openName3TextBox3.KeyDown, openName3TextBox6.KeyDown, openTeleNo3TextBox4.KeyDown, openTeleNo3TextBox6.KeyDown, openName3TextBox4.KeyDown, openName3TextBox5.KeyDown, openTeleNo3TextBox5.KeyDown
         If e.KeyCode = Keys.Down Then
             ' Option Compare Text makes these name matches case-insensitive.
             Select Case CType(sender, TextBox).Name

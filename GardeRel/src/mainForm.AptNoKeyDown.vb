@@ -14,7 +14,7 @@ Partial Public Class mainForm
     ''' Only Up and Down are acted on. Other keys pass through with no refresh. The arrows move
     ''' within one column and never jump between the name and number columns.
     ''' </summary>
-    Private Sub TBAptNo0_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles openTeleNoTextBox0.KeyDown, openTeleNoTextBox1.KeyDown, openTeleNoTextBox2.KeyDown, openTeleNoTextBox3.KeyDown, openTeleNoTextBox4.KeyDown, openTeleNoTextBox5.KeyDown, openTeleNoTextBox6.KeyDown, openTeleNoTextBox7.KeyDown, openTeleNoTextBox8.KeyDown, openTeleNoTextBox9.KeyDown, openNameTextBox0.KeyDown, openNameTextBox1.KeyDown, openNameTextBox2.KeyDown, openNameTextBox3.KeyDown, openNameTextBox4.KeyDown, openNameTextBox5.KeyDown, openNameTextBox6.KeyDown, openNameTextBox7.KeyDown, openNameTextBox8.KeyDown, openNameTextBox9.KeyDown
+    Private Sub openTeleNoTextBox0_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles openTeleNoTextBox0.KeyDown, openTeleNoTextBox1.KeyDown, openTeleNoTextBox2.KeyDown, openTeleNoTextBox3.KeyDown, openTeleNoTextBox4.KeyDown, openTeleNoTextBox5.KeyDown, openTeleNoTextBox6.KeyDown, openTeleNoTextBox7.KeyDown, openTeleNoTextBox8.KeyDown, openTeleNoTextBox9.KeyDown, openNameTextBox0.KeyDown, openNameTextBox1.KeyDown, openNameTextBox2.KeyDown, openNameTextBox3.KeyDown, openNameTextBox4.KeyDown, openNameTextBox5.KeyDown, openNameTextBox6.KeyDown, openNameTextBox7.KeyDown, openNameTextBox8.KeyDown, openNameTextBox9.KeyDown
         If e.KeyCode = Keys.Down Then
             ' DirectCast throws if sender is not a TextBox. Every event in the Handles list
             ' belongs to a TextBox, so this holds.
@@ -143,7 +143,7 @@ Partial Public Class mainForm
     ''' second set of boxes. A change to one handler must be made in the other as well, or the two
     ''' lists will scroll differently.
     ''' </summary>
-    Private Sub TBAptNo02_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles openTeleNo2TextBox0.KeyDown, openTeleNo2TextBox1.KeyDown, openTeleNo2TextBox2.KeyDown, openTeleNo2TextBox3.KeyDown, openTeleNo2TextBox4.KeyDown, openTeleNo2TextBox5.KeyDown, openTeleNo2TextBox6.KeyDown, openTeleNo2TextBox7.KeyDown, openTeleNo2TextBox8.KeyDown, openTeleNo2TextBox9.KeyDown, openName2TextBox0.KeyDown, openName2TextBox1.KeyDown, openName2TextBox2.KeyDown, openName2TextBox3.KeyDown, openName2TextBox4.KeyDown, openName2TextBox5.KeyDown, openName2TextBox6.KeyDown, openName2TextBox7.KeyDown, openName2TextBox8.KeyDown, openName2TextBox9.KeyDown
+    Private Sub openTeleNo2TextBox0_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles openTeleNo2TextBox0.KeyDown, openTeleNo2TextBox1.KeyDown, openTeleNo2TextBox2.KeyDown, openTeleNo2TextBox3.KeyDown, openTeleNo2TextBox4.KeyDown, openTeleNo2TextBox5.KeyDown, openTeleNo2TextBox6.KeyDown, openTeleNo2TextBox7.KeyDown, openTeleNo2TextBox8.KeyDown, openTeleNo2TextBox9.KeyDown, openName2TextBox0.KeyDown, openName2TextBox1.KeyDown, openName2TextBox2.KeyDown, openName2TextBox3.KeyDown, openName2TextBox4.KeyDown, openName2TextBox5.KeyDown, openName2TextBox6.KeyDown, openName2TextBox7.KeyDown, openName2TextBox8.KeyDown, openName2TextBox9.KeyDown
         If e.KeyCode = Keys.Down Then
             Dim inputBox = DirectCast(sender, TextBox)
             Select Case inputBox.Name

@@ -307,7 +307,7 @@ Partial Public Class mainForm
 
     End Sub
 
-    Private Sub NUDCODEAL0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
+    Private Sub TBCode0_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
         Handles TBCode0.KeyDown, TBCode1.KeyDown, TBCode2.KeyDown, TBCode3.KeyDown, TBCode4.KeyDown, _
         TBCode5.KeyDown, TBCode6.KeyDown, TBCode7.KeyDown, TBCode8.KeyDown, TBCode9.KeyDown, _
         TBTempCode0.KeyDown, TBTempCode1.KeyDown, TBTempCode2.KeyDown, TBTempCode3.KeyDown, TBTempCode4.KeyDown, _

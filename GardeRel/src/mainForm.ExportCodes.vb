@@ -8,7 +8,7 @@ Imports System.Net.Sockets
 
 Imports System.Text
 
-Imports HID.Enumerations
+Imports HIDLibrary
 
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form

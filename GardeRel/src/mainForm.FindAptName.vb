@@ -8,7 +8,7 @@ Imports System.IO
 Imports System.IO.Ports
 Imports System.Windows.Forms
 Imports System.Security.Cryptography
-Imports HID
+Imports HIDLibrary
 Imports Microsoft.Win32
 Imports Newtonsoft.Json
 Imports System.Runtime.Serialization.Formatters.Binary

@@ -8,7 +8,7 @@ Imports Microsoft.VisualBasic.Financial
 Imports System.Security.Cryptography
 Imports System.Drawing
 Imports System.Net.Sockets
-Imports HID.HID
+Imports HIDLibrary
 Imports System.Runtime.InteropServices
 Imports System.ComponentModel.Design
 Imports Newtonsoft.Json

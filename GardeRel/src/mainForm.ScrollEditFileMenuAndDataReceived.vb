@@ -52,7 +52,7 @@ Partial Public Class mainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub VScrollBar1_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles callSetup_RVScrollBar.Scroll
+    Private Sub callSetup_RVScrollBar_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles callSetup_RVScrollBar.Scroll
         If e.Type = ScrollEventType.EndScroll Then
             ScrollApts()
         End If

@@ -3,7 +3,7 @@ Option Compare Text
 Imports VX_Software_Intercom
 Imports system.IO
 Imports Newtonsoft.Json
-Imports HID
+Imports HIDLibrary
 Imports System.Drawing.Printing
 
 

@@ -174,7 +174,7 @@ Partial Public Class mainForm
 
     End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles BuUpdateTempDTO0.Click, BuUpdateTempDTO1.Click, BuUpdateTempDTO2.Click, BuUpdateTempDTO3.Click, BuUpdateTempDTO4.Click
+    Private Sub BuUpdateTempDTO0_Click(sender As Object, e As EventArgs) Handles BuUpdateTempDTO0.Click, BuUpdateTempDTO1.Click, BuUpdateTempDTO2.Click, BuUpdateTempDTO3.Click, BuUpdateTempDTO4.Click
 
         Dim IA As Integer
 
@@ -333,7 +333,7 @@ Partial Public Class mainForm
         End If
     End Sub
 
-    Private Sub TBProxUser_LostFocus(sender As Object, e As EventArgs) Handles LaCardNo0.LostFocus, LaCardNo1.LostFocus, LaCardNo2.LostFocus, LaCardNo3.LostFocus, LaCardNo4.LostFocus, LaCardNo5.LostFocus, LaCardNo6.LostFocus, LaCardNo7.LostFocus, LaCardNo8.LostFocus, LaCardNo9.LostFocus
+    Private Sub LaCardNo0_LostFocus(sender As Object, e As EventArgs) Handles LaCardNo0.LostFocus, LaCardNo1.LostFocus, LaCardNo2.LostFocus, LaCardNo3.LostFocus, LaCardNo4.LostFocus, LaCardNo5.LostFocus, LaCardNo6.LostFocus, LaCardNo7.LostFocus, LaCardNo8.LostFocus, LaCardNo9.LostFocus
         'update the raw .dat file array from the page text.
         Me.Cursor = Cursors.WaitCursor
         updatedatList()

@@ -335,11 +335,11 @@ Partial Public Class mainForm
     End Sub
 
     ''' <summary>
-    ''' Shared by several text boxes despite its name. Any change marks the data unsaved, including
+    ''' Shared by several text boxes. Any change marks the data unsaved, including
     ''' a change made in code. Assigning Text below raises this handler again, which rechecks the
     ''' new value.
     ''' </summary>
-    Private Sub auxModeComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles masterCodeTextBox.TextChanged, masterNumberTextBox.TextChanged, balanceCheckTextBox.TextChanged, aux2MessageTextBox.TextChanged, aux3MessageTextBox.TextChanged, aux1MessageTextBox.TextChanged
+    Private Sub settingsTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles masterCodeTextBox.TextChanged, masterNumberTextBox.TextChanged, balanceCheckTextBox.TextChanged, aux2MessageTextBox.TextChanged, aux3MessageTextBox.TextChanged, aux1MessageTextBox.TextChanged
         fVXDatFiles.FlagSaveRequired = True
         Select Case CType(sender, TextBox).Name
 
