@@ -1158,8 +1158,8 @@ Done:
                 sendBuffer(3) = CByte(&H8)
                 sendBuffer(4) = CByte(&H2)
                 sendBuffer(5) = CByte(&H5)
-                sendBuffer(6) = CByte(0)
-                sendBuffer(7) = CByte(0)
+                sendBuffer(6) = 0
+                sendBuffer(7) = 0
                 calcedCRC = CType(getCRC(sendBuffer, crcInit), Byte())
                 sendBuffer(6) = calcedCRC(1)
                 sendBuffer(7) = calcedCRC(0)
@@ -1207,8 +1207,8 @@ Done:
             For j = 0 To 127
                 tempByte(j + 4) = FirmwareBytes(i * 128 + j)
             Next
-            tempByte(132) = CByte(0)
-            tempByte(133) = CByte(0)
+            tempByte(132) = 0
+            tempByte(133) = 0
             calcedCRC = CType(getCRC(tempByte, crcInit), Byte())
             tempByte(132) = calcedCRC(1)
             tempByte(133) = calcedCRC(0)

@@ -57,8 +57,8 @@ Public Class PanelExtras
 
     Private Function TestCommand(frame As Byte()) As List(Of Byte())
         Dim out As New List(Of Byte())
-        Dim sub1 As Char = ChrW(frame(1))
-        If sub1 = "7"c OrElse sub1 = "8"c Then
+        Dim subCommand As Char = ChrW(frame(1))
+        If subCommand = "7"c OrElse subCommand = "8"c Then
             ' The command line ends at CR (7) or at the padding (8); the answer's lines go back
             ' without the empty ones.
             Dim text As String = ""
@@ -74,8 +74,8 @@ Public Class PanelExtras
             Return out
         End If
         out.Add(Ack)
-        Select Case sub1
-            Case "1"c, "2"c : VoiceProgramming = (sub1 = "1"c)
+        Select Case subCommand
+            Case "1"c, "2"c : VoiceProgramming = (subCommand = "1"c)
             Case "3"c
                 ' The I/O test: the GSM checks, then each input as the panel sees it change.
                 out.AddRange(Pause(2))
@@ -97,7 +97,7 @@ Public Class PanelExtras
                 RecordStart = DateTime.MinValue
             Case "p"c : Console.WriteLine("Playing the recorded message (" & RecordedSeconds.ToString("0.0") & " s)")
         End Select
-        Console.WriteLine("Test mode '" & sub1 & "'" & If(Diagnostics, " (diagnostics)", ""))
+        Console.WriteLine("Test mode '" & subCommand & "'" & If(Diagnostics, " (diagnostics)", ""))
         Return out
     End Function
 
