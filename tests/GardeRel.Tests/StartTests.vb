@@ -10,6 +10,8 @@ Public Class StartTests
     <Fact>
     Public Sub ConstructorMakesNewSettingsFileAndFillsDefaultList()
         If File.Exists(SettingsFile) Then File.Delete(SettingsFile)
+        ' A default form left by an earlier test would skip the constructor.
+        Global.GardeRel.My.MyProject.Forms.mainForm = Nothing
         Dim form = Global.GardeRel.My.MyProject.Forms.mainForm
         Assert.True(File.Exists(SettingsFile))
         Assert.Equal("EN", File.ReadAllLines(SettingsFile)(0).Trim())
