@@ -468,7 +468,6 @@ Partial Public Class mainForm
         ' on the last before the reset.
         ToolStripProgressBar1.Maximum = 25
         c = 0.25
-        UpdateLineFail = False
         fVXSerial.InfoStatus = RM.GetString("UploadingHolidays", culture)
         updateView()
         If (fVXSerial.DeviceType = "VXE" Or fVXSerial.DeviceType = "VXF" Or _
