@@ -393,6 +393,7 @@ Public Class UploadVoLTEFile
                         Threading.Thread.Sleep(5000)
 
                         '5 - Select VF_UK_VoLTE
+                        row = 999
                         For count = 0 To CBFile.Items.Count - 1
                             Item = CBFile.Items(count)
                             If Item.Contains("VF_UK_VoLTE") Then
@@ -400,15 +401,16 @@ Public Class UploadVoLTEFile
                                 Exit For
                             End If
                         Next
-                        ' When no entry matches, row keeps its earlier value, which is 0 on first
-                        ' use, so that entry is selected instead.
-                        CBFile.SelectedIndex = row
-                        SelectVoLTEFile()
-                        WaitForAck()
+                        ' When no entry matches, nothing is selected or activated.
+                        If row <> 999 Then
+                            CBFile.SelectedIndex = row
+                            SelectVoLTEFile()
+                            WaitForAck()
 
-                        '6 - Activate VoLTE File
-                        ActivateVoLTEFile()
-                        WaitForAck()
+                            '6 - Activate VoLTE File
+                            ActivateVoLTEFile()
+                            WaitForAck()
+                        End If
 
                         '7 remove  ROW_Gen_VoLTE file from location 0 - default is VF_UK_VoLTE
                         row = 999
@@ -565,6 +567,7 @@ Public Class UploadVoLTEFile
                         Exit Sub
                     Else
                         '14 Select VF_UK_VoLTE
+                        row = 999
                         For count = 0 To CBFile.Items.Count - 1
                             Item = CBFile.Items(count)
                             If Item.Contains("VF_UK_VoLTE") Then
@@ -572,13 +575,15 @@ Public Class UploadVoLTEFile
                                 Exit For
                             End If
                         Next
-                        CBFile.SelectedIndex = row
-                        SelectVoLTEFile()
-                        WaitForAck()
+                        If row <> 999 Then
+                            CBFile.SelectedIndex = row
+                            SelectVoLTEFile()
+                            WaitForAck()
 
-                        '16 Activate VoLTE File
-                        ActivateVoLTEFile()
-                        WaitForAck()
+                            '16 Activate VoLTE File
+                            ActivateVoLTEFile()
+                            WaitForAck()
+                        End If
 
                         '11 remove  ROW_Generic_3GPP file from location 0 - default is VF_UK_VoLTE
                         row = 999
@@ -743,8 +748,9 @@ Public Class UploadVoLTEFile
         Dim lastByte, ByteRead As Byte
 
         ' Waits up to 100 passes of about 50 ms each, roughly 5 s, until RecReply holds at least
-        ' two printable characters. It does not clear RecReply, so text left from an earlier reply
-        ' ends the wait at once. Unlike the other read loops it never sets ReceivedAck.
+        ' two printable characters. RecReply is cleared first, so only the reply to the command
+        ' just sent ends the wait. Unlike the other read loops it never sets ReceivedAck.
+        RecReply = ""
         Do While timecheck > 0 And RecReply.Length < 2
             Threading.Thread.Sleep(50)
             Application.DoEvents()
@@ -840,7 +846,7 @@ Public Class UploadVoLTEFile
         ' The file is opened only to read its length, which goes into the LOAD command.
         ' Timer1_Tick sends the bytes themselves once '>' is seen, and '>' is only seen while one
         ' of the read loops is running.
-        Dim fs As New FileStream(TBFIle.Text, FileMode.Open)
+        Dim fs As New FileStream(TBFIle.Text, FileMode.Open, FileAccess.Read)
         Dim read As New BinaryReader(fs)
         fs.Position = 0
         FileLength = fs.Length
@@ -866,7 +872,7 @@ Public Class UploadVoLTEFile
             TBAT_Reply.AppendText(vbCrLf & mainForm.RM.GetString("SendingFile", mainForm.culture) & vbCrLf)
             ProgressBar1.Maximum = tFile.GetListCount
             ProgressBar1.Value = 0
-            fs = New FileStream(TBFIle.Text, FileMode.Open)
+            fs = New FileStream(TBFIle.Text, FileMode.Open, FileAccess.Read)
             read = New BinaryReader(fs)
             fs.Position = 0
             ' ReDim takes the upper bound, so LfSend has exactly fs.Length elements. An empty file

@@ -196,6 +196,12 @@ Public Class FirmwareTestModeVoLTETests
             If listed.IndexOf(links(0)) > listed.IndexOf(links(1)) Then Exit For
             For Each l In links : IO.File.Delete(l) : Next
         Next
+        ' The module holds its stock file and the one the wizard selects and activates.
+        Dim modem = Line.Core.Extras.Modem
+        modem.Configs.Clear()
+        modem.Configs.AddRange({"ROW_Generic_3GPP", "VF_UK_VoLTE"})
+        modem.Selected = "ROW_Generic_3GPP"
+        modem.Active = "ROW_Generic_3GPP"
         Dim content = Text.Encoding.ASCII.GetBytes(vbNullChar & "WIZ_VoLTE" & vbNullChar)
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "VoLTE"))
         IO.File.WriteAllBytes(Path.Combine(Application.StartupPath, "VoLTE", "mcfg_sw.mbn"), content)
@@ -207,7 +213,14 @@ Public Class FirmwareTestModeVoLTETests
                                    End Sub
         CloseMessageBoxes()
         pressNext.Start()
+        Dim replies As String = ""
         Try
+            Run(volte, "BuVoLTEWizard_Click", Nothing, EventArgs.Empty)
+            replies = volte.Controls.Find("TBAT_Reply", True)(0).Text
+            ' A second run on the same module, which no longer holds VF_UK_VoLTE.
+            modem.Active = "WIZ_VoLTE"
+            modem.Configs.Remove("VF_UK_VoLTE")
+            pressNext.Start()
             Run(volte, "BuVoLTEWizard_Click", Nothing, EventArgs.Empty)
         Finally
             For Each l In links : IO.File.Delete(l) : Next
@@ -215,8 +228,12 @@ Public Class FirmwareTestModeVoLTETests
             Directory.Delete(Path.Combine(Application.StartupPath, "VoLTE"), True)
             volte.Dispose()
         End Try
-        Assert.Equal({Form.RM.GetString("VoLTESuccess", Form.culture) & vbCrLf & Form.RM.GetString("FollowInstructions", Form.culture)}, Shown.ToArray())
-        Assert.Equal(content, Line.Core.Extras.Modem.ConfigData("WIZ_VoLTE"))
+        Dim success = Form.RM.GetString("VoLTESuccess", Form.culture) & vbCrLf & Form.RM.GetString("FollowInstructions", Form.culture)
+        Assert.Equal({success, success}, Shown.ToArray())
+        Assert.Equal(content, modem.ConfigData("WIZ_VoLTE"))
+        ' Each command waits for its reply: the module's OK to SELECT comes before ACTIVE is sent.
+        Dim selected = replies.IndexOf("""SELECT"",""VF_UK_VoLTE""")
+        Assert.Contains("OK", replies.Substring(selected, replies.IndexOf("""ACTIVE""", selected) - selected))
     End Sub
 
     <Fact>
