@@ -229,6 +229,7 @@ Partial Public Class mainForm
             updateView()
         Else
             If fVXSerial.ServerOnlineStatus = True Then
+                updatedatList()
                 If fVXDatFiles.FlagSaveRequired Then
                     Dim result As DialogResult = MessageBox.Show(RM.GetString("UploadWarning", culture),
                                                                  RM.GetString("FenmenexGSMIntercom", culture), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -541,7 +542,7 @@ Partial Public Class mainForm
     ''' Uploads one door code through the server only. With just the serial link online, it shows
     ''' GoOnline and stops.
     ''' </summary>
-    Private Sub BuUpdateCode0_Click(sender As Object, e As EventArgs) Handles BuUpdateCode0.Click, BuUpdateCode1.Click, BuUpdateCode2.Click, BuUpdateCode3.Click, BuUpdateCode4.Click, BuUpdateCode5.Click, BuUpdateCode6.Click, BuUpdateCode7.Click, BuUpdateCode8.Click 'uploads a single door code
+    Private Sub BuUpdateCode0_Click(sender As Object, e As EventArgs) Handles BuUpdateCode0.Click, BuUpdateCode1.Click, BuUpdateCode2.Click, BuUpdateCode3.Click, BuUpdateCode4.Click, BuUpdateCode5.Click, BuUpdateCode6.Click, BuUpdateCode7.Click, BuUpdateCode8.Click, BuUpdateCode9.Click 'uploads a single door code
         updatedatList()
         updateView()
         Dim cNo As Integer

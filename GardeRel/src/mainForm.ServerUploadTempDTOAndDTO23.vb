@@ -478,7 +478,7 @@ Partial Public Class mainForm
 
     ''' <summary>
     ''' Queues the second output table, 1000 records at 1900..2899 sent in 125 writes of eight,
-    ''' followed by its access levels.
+    ''' followed by its access levels on VXK and VXM.
     ''' </summary>
     Private Sub Server_UploadDTO2()
         Dim DataB() As Byte
@@ -508,7 +508,9 @@ Partial Public Class mainForm
         Next
 
         ' Access levels are 16-entry blocks at 3836..3899. The address moves 16 per block, and 64
-        ' blocks cover 1024 entries, which is enough for the 1000 records.
+        ' blocks cover 1024 entries, which is enough for the 1000 records. Only VXK and VXM have
+        ' them, as in the serial upload: on VXH these locations hold the third table.
+        If fVXSerial.DeviceType <> "VXK" And fVXSerial.DeviceType <> "VXM" Then Exit Sub
         Index = 3836
         Address = &H60E
         For Cycles As Integer = 0 To 7
@@ -529,8 +531,9 @@ Partial Public Class mainForm
     End Sub
 
     ''' <summary>
-    ''' Queues one entry of the second table: its 16-byte record at 1900 + Index and its one
-    ''' access-level byte. Index should stay within 0..999, the range the bulk upload writes.
+    ''' Queues one entry of the second table: its 16-byte record at 1900 + Index and, on VXK and
+    ''' VXM, its one access-level byte. Index should stay within 0..999, the range the bulk upload
+    ''' writes.
     ''' </summary>
     Private Sub Server_UploadDTO2Single(Index As Integer)
         Dim DataB() As Byte
@@ -553,6 +556,8 @@ Partial Public Class mainForm
         pendingRequests.Add(Request)
 
         ' For example, Index 999 gives block 62 (location 3898, address &H60E + 992) and byte 7.
+        ' Only VXK and VXM have these blocks; on VXH the location holds a third-table record.
+        If fVXSerial.DeviceType <> "VXK" And fVXSerial.DeviceType <> "VXM" Then Exit Sub
         Dim IndexM As Integer = Index \ 16
         Dim IndexN As Integer = Index Mod 16
 

@@ -155,6 +155,48 @@ Public Class ServerSessionTests
     End Sub
 
     <Fact>
+    Public Sub SessionUploadOfTheSecondDialToOpenTableOnVXHLeavesTheThirdTablesLastRecords()
+        Dim form As New mainForm
+        form.fVXSerial.DeviceType = "VXH"
+        Dim panel As New PanelCore("VXH", False, "")
+        ' Entry 936 of the third table (record 2550 + 936) is the panel's location 3836.
+        form.fVXDatFiles.UpdateListLine("936 0123456789".PadRight(98), 2550 + 936)
+        Invoke(form, "Server_UploadDTO3")
+        For Each request In form.pendingRequests
+            panel.AnswerSession(Convert.FromBase64String(request))
+        Next
+        Dim third = panel.Memory.Skip(3836 * 16).Take(64 * 16).ToArray()
+        form.pendingRequests.Clear()
+        Invoke(form, "Server_UploadDTO2")
+        Invoke(form, "Server_UploadDTO2Single", 999)
+        For Each request In form.pendingRequests
+            panel.AnswerSession(Convert.FromBase64String(request))
+        Next
+        Assert.Equal(third, panel.Memory.Skip(3836 * 16).Take(64 * 16).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TenthCodeRowAndTemporaryDialToOpenUploadWhatTheRowsShow()
+        Dim form As New mainForm
+        form.fVXSerial.DeviceType = "VXE"
+        form.ChangeView()
+        form.updateView()
+        form.fVXDatFiles.DataFileName = Path.Combine(Path.GetTempPath(), "garderel-server-" & Guid.NewGuid().ToString("N") & ".dat")
+        form.fVXSerial.ServerOnlineStatus = True
+        Dim click = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        click.Invoke(form.BuUpdateCode9, {EventArgs.Empty})
+        Assert.NotEmpty(form.pendingRequests)
+        File.Delete(form.fVXDatFiles.DataFileName)
+
+        form.pendingRequests.Clear()
+        form.TBTempDTONo0.Text = "0123456"
+        form.fVXDatFiles.FlagSaveRequired = False
+        click.Invoke(form.BuUploadTempDTO, {EventArgs.Empty})
+        Assert.Contains("0123456", form.fVXDatFiles(4800 + CInt(form.TBTempDTOID0.Text)))
+        Assert.NotEmpty(form.pendingRequests)
+    End Sub
+
+    <Fact>
     Public Sub PanelHangingUpStopsTheServer()
         Dim form As New mainForm
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
