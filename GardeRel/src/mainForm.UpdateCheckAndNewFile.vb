@@ -51,8 +51,12 @@ Partial Public Class mainForm
         Dim oldFilename As String
 
         bResult = False
-        ' Kept so that a failed creation can restore the previous file name.
+        ' Kept so that a failed creation can restore the previous file name and records.
         oldFilename = fVXDatFiles.DataFileName
+        Dim oldLines As New List(Of String)
+        For i As Integer = 0 To fVXDatFiles.GetListCount - 1
+            oldLines.Add(fVXDatFiles(i))
+        Next
         dResult = datSaveFileDialog.ShowDialog()
         If dResult = Windows.Forms.DialogResult.OK Then
             fVXDatFiles.DataFileName = datSaveFileDialog.FileName
@@ -63,6 +67,8 @@ Partial Public Class mainForm
             Else
                 fVXSerial.InfoStatus = RM.GetString("UnableToCreate", culture)
                 fVXDatFiles.DataFileName = oldFilename
+                fVXDatFiles.clearListForDatFile()
+                oldLines.ForEach(AddressOf fVXDatFiles.AddToListFordatFile)
             End If
         End If
         ' This also runs when the dialog is cancelled, so the title always matches the current

@@ -444,7 +444,8 @@ Partial Public Class mainForm
 
         'Enable 755
         linestring = ""
-
+        ' No control shows this setting, so the record keeps the value it holds.
+        templinestring = Trim(fVXDatFiles(39))
         linelen = templinestring.Length
         linelen = 98 - linelen
         linestring = templinestring & Space(linelen)

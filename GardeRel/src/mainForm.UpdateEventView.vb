@@ -27,15 +27,13 @@ Partial Public Class mainForm
     ''' EventList entry are always added together, so entry i describes grid row i.
     ''' </summary>
     Private Sub UpdateEventView(ByVal EventDateFrom As Date, ByVal EventDateTo As Date, ByVal EventCode As List(Of Integer))
-        ' The range bounds are turned into text here and parsed back with CDate for every event.
-        ' So they go through the same culture-dependent parsing as the log's own DATE and TIME
-        ' text. The "/" in the format becomes the current culture's date separator. The range only
-        ' lines up with the log when the current culture reads the log's date text day-first, the
-        ' same way as these strings: in a month-first culture, 05/03/24 is read as 3 May rather
-        ' than 5 March.
-        Dim sDateFrom As String = Format(EventDateFrom, "dd/MM/yy")
+        ' The range bounds are turned into text here and parsed back for every event, the dates
+        ' day-first like the log's own DATE text whatever the machine's date order, so 05/03/24
+        ' is 5 March also in a month-first culture.
+        Dim dayFirst As New Globalization.CultureInfo("en-GB")
+        Dim sDateFrom As String = EventDateFrom.ToString("dd/MM/yy", dayFirst)
         Dim sTimeFrom As String = Format(EventDateFrom, "HH:mm:ss")
-        Dim sDateTo As String = Format(EventDateTo, "dd/MM/yy")
+        Dim sDateTo As String = EventDateTo.ToString("dd/MM/yy", dayFirst)
         Dim sTimeTo As String = Format(EventDateTo, "HH:mm:ss")
 
         Dim LoggingEnabled As Boolean
@@ -166,20 +164,20 @@ Partial Public Class mainForm
                                 ' strictly between the two, any time passes. After the end date
                                 ' nothing passes. CDate of a time-only string gives that time on
                                 ' one fixed base date, so the time tests compare time of day only.
-                                If CDate(sevDate) = CDate(sDateFrom) Then
+                                If Date.Parse(sevDate, dayFirst) = Date.Parse(sDateFrom, dayFirst) Then
                                     If CDate(sevTime) >= CDate(sTimeFrom) Then
                                         LoggingEnabled = True
                                     Else
                                         LoggingEnabled = False
                                     End If
-                                ElseIf (CDate(sevDate) > CDate(sDateFrom)) Then
-                                    If (CDate(sevDate) = CDate(sDateTo)) Then
+                                ElseIf (Date.Parse(sevDate, dayFirst) > Date.Parse(sDateFrom, dayFirst)) Then
+                                    If (Date.Parse(sevDate, dayFirst) = Date.Parse(sDateTo, dayFirst)) Then
                                         If (CDate(sevTime) <= CDate(sTimeTo)) Then
                                             LoggingEnabled = True
                                         Else
                                             LoggingEnabled = False
                                         End If
-                                    ElseIf (CDate(sevDate) <= CDate(sDateTo)) Then
+                                    ElseIf (Date.Parse(sevDate, dayFirst) <= Date.Parse(sDateTo, dayFirst)) Then
                                         LoggingEnabled = True
                                     End If
                                 End If

@@ -344,11 +344,12 @@ Partial Public Class mainForm
             Try
 
                 If Trim(fVXDatFiles(36)) <> "" Then
-                    ' Record 36 layout: characters 1-2 and 3-4 are the first two date fields, and
-                    ' 5-6 a two-digit year placed in the 2000s. A 32-character number starts at 7
-                    ' and a 96-character text at 39. An empty record leaves all three controls
-                    ' unchanged; a bad date resets them to today and blank.
-                    ServiceDateTimePicker.Value = Mid(fVXDatFiles(36), 1, 2) & "/" & Mid(fVXDatFiles(36), 3, 2) & "/20" & Mid(fVXDatFiles(36), 5, 2) & " 00:00:00"
+                    ' Record 36 layout: characters 1-2 are the day, 3-4 the month and 5-6 a
+                    ' two-digit year placed in the 2000s, whatever the machine's date order. A
+                    ' 32-character number starts at 7 and a 96-character text at 39. An empty
+                    ' record leaves all three controls unchanged; a bad date resets them to today
+                    ' and blank.
+                    ServiceDateTimePicker.Value = New Date(2000 + CInt(Mid(fVXDatFiles(36), 5, 2)), CInt(Mid(fVXDatFiles(36), 3, 2)), CInt(Mid(fVXDatFiles(36), 1, 2)))
 
                     TBServiceNumber.Text = Trim(Mid(fVXDatFiles(36), 7, 32))
                     TBServiceText.Text = Trim(Mid(fVXDatFiles(36), 39, 96))

@@ -82,6 +82,41 @@ Public Class LocalJobsTests
     End Sub
 
     <Fact>
+    Public Sub SaveLeavesThe755RecordAsItWasWhateverDisableSilentHashIs()
+        Dim f = NewForm("VXE")
+        f.CBDSHARP.Checked = True
+        f.updatedatList()
+        Assert.Equal("1", Trim(f.fVXDatFiles(38)))
+        Assert.Equal("0", Trim(f.fVXDatFiles(39)))
+    End Sub
+
+    <Fact>
+    Public Sub NewFileThatCannotBeMadeKeepsTheOpenSite()
+        Dim dat = Path.Combine(Dir, "site.dat")
+        Dim f = NewForm("VXC")
+        f.nameTextBox0.Text = "Smith"
+        f.updatedatList()
+        f.fVXDatFiles.DataFileName = dat
+        f.datSaveFileDialog.InitialDirectory = Dir
+        ' No file can be made in /proc, not even by root.
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim shown = CType(GetType(CommonDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.datSaveFileDialog), Form)
+                               If shown Is Nothing OrElse Not shown.Visible Then Exit Sub
+                               t.Stop()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.datSaveFileDialog), ComboBox).Text = "/proc/new.dat"
+                               CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.datSaveFileDialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Fire(f, "NewMenuItem_Click", f.NewMenuItem)
+        t.Dispose()
+        Assert.Equal(f.RM.GetString("UnableToCreate", f.culture), f.fVXSerial.InfoStatus)
+        Assert.Equal(dat, f.fVXDatFiles.DataFileName)
+        Assert.Contains("Smith", f.fVXDatFiles(50))
+        Assert.Equal("Smith", f.nameTextBox0.Text)
+    End Sub
+
+    <Fact>
     Public Sub OpeningOldLayoutsPadsThemTo5600Or8000Lines()
         Dim f = NewForm("VXC")
         Dim full = Enumerable.Range(0, f.fVXDatFiles.GetListCount).Select(Function(i) f.fVXDatFiles(i)).ToArray()
@@ -339,6 +374,7 @@ Public Class LocalJobsTests
             Dim f = NewForm(model)
             f.fVXDatFiles.UpdateListLine("07301800" & f.fVXDatFiles(14).Substring(8), 14)
             f.fVXDatFiles.UpdateListLine("25/12/26", 5400)
+            f.fVXDatFiles.UpdateListLine("251226" & f.fVXDatFiles(36).Substring(6), 36)
             Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
             Try
                 f.updateView()
@@ -346,6 +382,7 @@ Public Class LocalJobsTests
                 Threading.Thread.CurrentThread.CurrentCulture = dayFirst
             End Try
             Assert.Equal(New Date(2011, 3, 24, 7, 30, 0), f.TBTimeON0.Value)
+            Assert.Equal(#12/25/2026#, f.ServiceDateTimePicker.Value)
             If model = "VXH" Then Assert.Equal(#12/25/2026#, CType(Field(f, "HolidayDates"), Date())(0))
         Next
     End Sub

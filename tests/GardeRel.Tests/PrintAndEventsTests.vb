@@ -148,18 +148,24 @@ Public Class PrintAndEventsTests
         Dim form = OpenedEvents()
         Assert.Equal(SampleEvents.Length, Rows(form).Count)
 
-        WhenShown(Of EventSearch)(Sub(s)
-                                      s.DateTimePickerFrom.Value = New Date(2024, 3, 10)
-                                      s.DateTimePickerTo.Value = New Date(2024, 3, 20, 23, 59, 59)
-                                      s.CBEvent99.Checked = False
-                                      s.CBEvent3.Checked = True
-                                      Click(s.BuEventFind)
-                                  End Sub)
-        Click(form.BuEventSearch)
+        ' The same search on a machine that reads dates day-first and on one that reads them
+        ' month-first: the log's dates are day-first either way.
+        For Each Culture In {"en-GB", "en-US"}
+            Thread.CurrentThread.CurrentCulture = New CultureInfo(Culture)
+            WhenShown(Of EventSearch)(Sub(s)
+                                          s.DateTimePickerFrom.Value = New Date(2024, 3, 10)
+                                          s.DateTimePickerTo.Value = New Date(2024, 3, 20, 23, 59, 59)
+                                          s.CBEvent99.Checked = False
+                                          s.CBEvent3.Checked = True
+                                          Click(s.BuEventFind)
+                                      End Sub)
+            Click(form.BuEventSearch)
+            Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
 
-        Dim Shown = Rows(form)
-        Assert.Equal({"12/03/24", "13/03/24"}, Shown.Select(Function(r) r(2)))
-        Assert.All(Shown, Sub(r) Assert.Equal(form.RM.GetString("CallingEvent", form.culture), r(0)))
+            Dim Shown = Rows(form)
+            Assert.Equal({"12/03/24", "13/03/24"}, Shown.Select(Function(r) r(2)))
+            Assert.All(Shown, Sub(r) Assert.Equal(form.RM.GetString("CallingEvent", form.culture), r(0)))
+        Next
 
         ' RESET shows every event again.
         Click(form.BuClearSearch)
